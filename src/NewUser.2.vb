@@ -5,7 +5,7 @@ Imports System.IO
 Partial Public Class NewUser
     Inherits System.Windows.Forms.Form
 
-    Dim SQL As SQLControl
+    Dim SQL As SQLControl = ModuleLogin.SQL
     ''' <summary>
     ''' Says which date field the shared calendar zlich writes into: 0 when it is closed, and 1 to 7
     ''' for birth date, issue date, probation start, the three contract dates and the end date, in

@@ -197,7 +197,7 @@ Partial Public Class NewUser
             ' The insert and the delete are separate calls. If the delete fails after the insert
             ' succeeded, the employee stays in both DataWork and Resigned. No message or log line
             ' is written in that case.
-            SQL.ExecQuery("DELETE DataWork WHERE Maso_NV=@manv;", False)
+            SQL.ExecQuery("DELETE FROM DataWork WHERE Maso_NV=@manv;", False)
             If SQL.HasException(True) Then Exit Sub
             MessageBox.Show("Bạn đã chuyển nhân viên " & txt_hovaten.Text & " (" & txt_masonv.Text & ") sang trạng thái nghỉ việc thành công!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             ' The log entry is written only after both the insert and the delete have succeeded.

@@ -180,9 +180,9 @@ Partial Public Class NewUser
     Private Sub khoitao_lanhdld()
 
         'Lan_HDLD
-        ExecQuery("SELECT Distinct Lan_HDLD FROM HDLD WHERE Lan_HDLD <> '' ;", False)
-        If HasException(True) Then Exit Sub
-        cb_lanhdld.DataSource = DBDT
+        SQL.ExecQuery("SELECT Distinct Lan_HDLD FROM HDLD WHERE Lan_HDLD <> '' ;", False)
+        If SQL.HasException(True) Then Exit Sub
+        cb_lanhdld.DataSource = SQL.DBDT
         cb_lanhdld.DisplayMember = "Lan_HDLD"
         ' Binding selects the first row, so Text is cleared afterwards to start with no round
         ' chosen.
@@ -192,9 +192,9 @@ Partial Public Class NewUser
     Private Sub khoitao_sothangthuviec()
 
         'Thu_viec
-        ExecQuery("SELECT * FROM HDLD Order by Thu_viec Asc ;", False)
-        If HasException(True) Then Exit Sub
-        cb_sothangthuviec.DataSource = DBDT
+        SQL.ExecQuery("SELECT * FROM HDLD Order by Thu_viec Asc ;", False)
+        If SQL.HasException(True) Then Exit Sub
+        cb_sothangthuviec.DataSource = SQL.DBDT
         cb_sothangthuviec.DisplayMember = "Thu_viec"
         ' The default is set after DataSource, because binding replaces the selection with the
         ' first row.
@@ -203,9 +203,9 @@ Partial Public Class NewUser
 
     Private Sub khoitao_HDLD1()
         'Loai_HDLD
-        ExecQuery("SELECT Distinct Loai_HDLD FROM HDLD WHERE Loai_HDLD <> '' ;", False)
-        If HasException(True) Then Exit Sub
-        cb_loaihdld1.DataSource = DBDT
+        SQL.ExecQuery("SELECT Distinct Loai_HDLD FROM HDLD WHERE Loai_HDLD <> '' ;", False)
+        If SQL.HasException(True) Then Exit Sub
+        cb_loaihdld1.DataSource = SQL.DBDT
         cb_loaihdld1.DisplayMember = "Loai_HDLD"
         cb_loaihdld1.ValueMember = "Loai_HDLD"
         ' Rounds 1 and 2 default to "1 năm"; round 3 defaults to "Không thời hạn".
@@ -214,9 +214,9 @@ Partial Public Class NewUser
 
     Private Sub khoitao_HDLD2()
         'Loai_HDLD
-        ExecQuery("SELECT Distinct Loai_HDLD FROM HDLD WHERE Loai_HDLD <> '' ;", False)
-        If HasException(True) Then Exit Sub
-        cb_loaihdld2.DataSource = DBDT
+        SQL.ExecQuery("SELECT Distinct Loai_HDLD FROM HDLD WHERE Loai_HDLD <> '' ;", False)
+        If SQL.HasException(True) Then Exit Sub
+        cb_loaihdld2.DataSource = SQL.DBDT
         cb_loaihdld2.DisplayMember = "Loai_HDLD"
         cb_loaihdld2.ValueMember = "Loai_HDLD"
         cb_loaihdld2.Text = "1 năm"
@@ -224,9 +224,9 @@ Partial Public Class NewUser
 
     Private Sub khoitao_HDLD3()
         'Loai_HDLD
-        ExecQuery("SELECT Distinct Loai_HDLD FROM HDLD WHERE Loai_HDLD <> '' ;", False)
-        If HasException(True) Then Exit Sub
-        cb_loaihdld3.DataSource = DBDT
+        SQL.ExecQuery("SELECT Distinct Loai_HDLD FROM HDLD WHERE Loai_HDLD <> '' ;", False)
+        If SQL.HasException(True) Then Exit Sub
+        cb_loaihdld3.DataSource = SQL.DBDT
         cb_loaihdld3.DisplayMember = "Loai_HDLD"
         cb_loaihdld3.ValueMember = "Loai_HDLD"
         cb_loaihdld3.Text = "Không thời hạn"
@@ -235,13 +235,13 @@ Partial Public Class NewUser
     Private Sub khoitao_bophan()
 
         If Radio_resort.Checked = True Then
-            ExecQuery("SELECT Distinct Bo_phan FROM Posion WHERE Khoi=N'Khối Resort';", False)
+            SQL.ExecQuery("SELECT Distinct Bo_phan FROM Posion WHERE Khoi=N'Khối Resort';", False)
         Else
-            ExecQuery("SELECT Distinct Bo_phan FROM Posion WHERE Khoi=N'Khối Lụa';", False)
+            SQL.ExecQuery("SELECT Distinct Bo_phan FROM Posion WHERE Khoi=N'Khối Lụa';", False)
         End If
 
-        If HasException(True) Then Exit Sub
-        cb_phongban.DataSource = DBDT
+        If SQL.HasException(True) Then Exit Sub
+        cb_phongban.DataSource = SQL.DBDT
         cb_phongban.DisplayMember = "Bo_phan"
         ' No department is preselected; the user must pick one.
         cb_phongban.Text = ""
@@ -250,9 +250,9 @@ Partial Public Class NewUser
     Private Sub khoitao_quoctich()
         'Quốc tịch
         'Quoc_tich
-        ExecQuery("SELECT * FROM Quoctich Order by Quoc_tich Asc ;", False)
-        If HasException(True) Then Exit Sub
-        cb_quoctich.DataSource = DBDT
+        SQL.ExecQuery("SELECT * FROM Quoctich Order by Quoc_tich Asc ;", False)
+        If SQL.HasException(True) Then Exit Sub
+        cb_quoctich.DataSource = SQL.DBDT
         cb_quoctich.DisplayMember = "Quoc_tich"
         cb_quoctich.Text = "Việt Nam"
     End Sub
@@ -260,9 +260,9 @@ Partial Public Class NewUser
     Private Sub khoitao_TP_tt()
         'Tỉnh thành phố
         'Tinh_TP
-        ExecQuery("SELECT Distinct Tinh_TP FROM Address Order by Tinh_TP ;", False)
-        If HasException(True) Then Exit Sub
-        cb_TP_tt.DataSource = DBDT
+        SQL.ExecQuery("SELECT Distinct Tinh_TP FROM Address Order by Tinh_TP ;", False)
+        If SQL.HasException(True) Then Exit Sub
+        cb_TP_tt.DataSource = SQL.DBDT
         cb_TP_tt.DisplayMember = "Tinh_TP"
         cb_TP_tt.ValueMember = "Tinh_TP"
 
@@ -282,11 +282,11 @@ Partial Public Class NewUser
 
         'Tỉnh thành phố
         'Tinh_TP
-        ExecQuery("SELECT Distinct Tinh_TP FROM Address Order by Tinh_TP ;", False)
-        If HasException(True) Then Exit Sub
+        SQL.ExecQuery("SELECT Distinct Tinh_TP FROM Address Order by Tinh_TP ;", False)
+        If SQL.HasException(True) Then Exit Sub
         ' A BindingSource gives this list its own current position. A choice here then does not
         ' move another combo bound straight to the same table.
-        cb_TP_nq.DataSource = New BindingSource(DBDT, Nothing)
+        cb_TP_nq.DataSource = New BindingSource(SQL.DBDT, Nothing)
 
         cb_TP_nq.DisplayMember = "Tinh_TP"
 

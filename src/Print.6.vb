@@ -88,7 +88,7 @@ Partial Public Class Print
             ' Day, month and year all come from the same date five days before leaving, so month
             ' and year rolls stay consistent. For example, 02/01/2023 becomes 28, 12 and 2022. The
             ' values carry no leading zero.
-            .Execute(FindText:="[DAY]", ReplaceWith:=Day(ngay.AddDays(-5)), Replace:=Word.WdReplace.wdReplaceAll)
+            .Execute(FindText:="[DAY]", ReplaceWith:=Microsoft.VisualBasic.DateAndTime.Day(ngay.AddDays(-5)), Replace:=Word.WdReplace.wdReplaceAll)
         End With
         With doc.Content.Find
             .Execute(FindText:="[MONTH]", ReplaceWith:=Month(ngay.AddDays(-5)), Replace:=Word.WdReplace.wdReplaceAll)

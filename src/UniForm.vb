@@ -61,7 +61,7 @@ Partial Public Class UniForm
     ''' Declared without New, so this holds Nothing until something assigns it, and any member call
     ''' before then throws a NullReferenceException.
     ''' </summary>
-    Private SQL As SQLControl
+    Private SQL As SQLControl = ModuleLogin.SQL
     ''' <summary>
     ''' All four share the String type from this single declaration and start as Nothing, so calling
     ''' a String method on one before it is set throws.
