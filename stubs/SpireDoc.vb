@@ -61,6 +61,9 @@ Namespace Spire.Doc
 
         Friend ReadOnly Paragraphs As New List(Of Paragraph)
         Private index, offset As Integer
+        ' Fonts live for the whole job: on Mono, glyphs of a font disposed during the job can
+        ' go missing from the printed page.
+        Private ReadOnly fonts As New Dictionary(Of String, Font)
 
         Protected Overrides Sub OnBeginPrint(e As PrintEventArgs)
             index = 0
@@ -68,25 +71,34 @@ Namespace Spire.Doc
             MyBase.OnBeginPrint(e)
         End Sub
 
+        Protected Overrides Sub OnEndPrint(e As PrintEventArgs)
+            MyBase.OnEndPrint(e)
+            For Each f In fonts.Values
+                f.Dispose()
+            Next
+            fonts.Clear()
+        End Sub
+
         Protected Overrides Sub OnPrintPage(e As PrintPageEventArgs)
             MyBase.OnPrintPage(e)
-            ' Drawn in points, the margins (hundredths of an inch) turned to points: Mono's
-            ' printer graphics take the default unit as points, not as hundredths of an inch.
-            e.Graphics.PageUnit = GraphicsUnit.Point
-            Dim m As Rectangle = e.MarginBounds
-            Dim area As New RectangleF(m.X * 0.72F, m.Y * 0.72F, m.Width * 0.72F, m.Height * 0.72F)
-            ' Mono sizes printed fonts as if points were 1/96 inch; the measured height of a
-            ' probe font against its height at 72 dpi gives the factor to draw true sizes.
-            Dim fix As Single
-            Using probe As New Font("Times New Roman", 12)
-                fix = probe.GetHeight(72) / e.Graphics.MeasureString("M", probe).Height
-            End Using
+            ' Mono's printer graphics (not its preview) take each unit as a point where .NET takes a
+            ' hundredth of an inch, and draw fonts 96/72 too large: there the page is laid out in
+            ' points and fonts are made 72/96 of their size.
+            Dim area As RectangleF = e.MarginBounds
+            Dim fix As Single = 1
+            If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintController.IsPreview Then
+                e.Graphics.PageUnit = GraphicsUnit.Point
+                area = New RectangleF(area.X * 0.72F, area.Y * 0.72F, area.Width * 0.72F, area.Height * 0.72F)
+                fix = 0.75F
+            End If
             Dim y As Single = area.Top
             Do While index < Paragraphs.Count
                 Dim p As Paragraph = Paragraphs(index)
                 Dim rest As String = If(p.Text = "", " ", p.Text.Substring(offset))
-                Using f As New Font("Times New Roman", p.Size * fix, If(p.Bold, FontStyle.Bold, FontStyle.Regular)),
-                      fmt As New StringFormat(StringFormatFlags.LineLimit)
+                Dim key As String = (p.Size * fix) & If(p.Bold, "b", "")
+                If Not fonts.ContainsKey(key) Then fonts(key) = New Font("Times New Roman", p.Size * fix, If(p.Bold, FontStyle.Bold, FontStyle.Regular))
+                Dim f As Font = fonts(key)
+                Using fmt As New StringFormat(StringFormatFlags.LineLimit)
                     If p.Center Then fmt.Alignment = StringAlignment.Center
                     Dim fitted, lines As Integer
                     Dim size As SizeF = e.Graphics.MeasureString(rest, f, New SizeF(area.Width, area.Bottom - y), fmt, fitted, lines)
@@ -96,7 +108,7 @@ Namespace Spire.Doc
                         Exit Do
                     End If
                     e.Graphics.DrawString(rest.Substring(0, fitted), f, Brushes.Black, New RectangleF(area.Left, y, area.Width, area.Bottom - y), fmt)
-                    y += size.Height + p.Size / 6
+                    y += size.Height + area.Height / 300
                     If fitted < rest.Length Then
                         offset += fitted
                         Exit Do
