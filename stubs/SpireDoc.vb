@@ -40,7 +40,6 @@ Namespace Spire.Doc
                 para.Center = p.Elements(W + "pPr").Elements(W + "jc").Any(Function(j) CStr(j.Attribute(W + "val")) = "center")
                 Dim rPr As XElement = p.Elements(W + "r").Elements(W + "rPr").FirstOrDefault()
                 If rPr IsNot Nothing Then
-                    para.Bold = rPr.Element(W + "b") IsNot Nothing
                     If rPr.Element(W + "sz") IsNot Nothing Then para.Size = CSng(CInt(rPr.Element(W + "sz").Attribute(W + "val")) / 2)
                 End If
                 printer.Paragraphs.Add(para)
@@ -55,15 +54,14 @@ Namespace Spire.Doc
         Friend Class Paragraph
             Public Text As String = ""
             Public Center As Boolean
-            Public Bold As Boolean
             Public Size As Single = 11
         End Class
 
         Friend ReadOnly Paragraphs As New List(Of Paragraph)
         Private index, offset As Integer
-        ' Fonts live for the whole job: on Mono, glyphs of a font disposed during the job can
-        ' go missing from the printed page.
-        Private ReadOnly fonts As New Dictionary(Of String, Font)
+        ' One regular font per size for the whole job: on Mono, a page that mixes bold and regular
+        ' faces loses glyphs in the printed file.
+        Private ReadOnly fonts As New Dictionary(Of Single, Font)
 
         Protected Overrides Sub OnBeginPrint(e As PrintEventArgs)
             index = 0
@@ -95,9 +93,8 @@ Namespace Spire.Doc
             Do While index < Paragraphs.Count
                 Dim p As Paragraph = Paragraphs(index)
                 Dim rest As String = If(p.Text = "", " ", p.Text.Substring(offset))
-                Dim key As String = (p.Size * fix) & If(p.Bold, "b", "")
-                If Not fonts.ContainsKey(key) Then fonts(key) = New Font("Times New Roman", p.Size * fix, If(p.Bold, FontStyle.Bold, FontStyle.Regular))
-                Dim f As Font = fonts(key)
+                If Not fonts.ContainsKey(p.Size) Then fonts(p.Size) = New Font("Times New Roman", p.Size * fix)
+                Dim f As Font = fonts(p.Size)
                 Using fmt As New StringFormat(StringFormatFlags.LineLimit)
                     If p.Center Then fmt.Alignment = StringAlignment.Center
                     Dim fitted, lines As Integer
