@@ -395,7 +395,7 @@ Partial Public Class NewUser
             txt_cty.Text = .Item("Thuoc_congty").ToString
             ' Only this one company name selects Radio_28. Every other value, including empty,
             ' selects Radio_41.
-            If txt_cty.Text = "Doanh nghiệp Sao Mai Mẫu" Then
+            If txt_cty.Text = "Xí nghiệp Sao Mai" Then
                 Radio_28.Checked = True
             Else
                 Radio_41.Checked = True
@@ -407,7 +407,7 @@ Partial Public Class NewUser
             ' "file missing".
             If txt_url_avatar.Text <> "" Then
                 'Có hình
-                If FileExists(txt_url_avatar.Text) = 1 Then
+                If FileExists(txt_url_avatar.Text) = True Then
                     img_avatar_show.Visible = True
                     img_avatar_no.Visible = False
                     img_avatar_error.Visible = False

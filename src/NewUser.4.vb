@@ -136,7 +136,7 @@ Partial Public Class NewUser
         Else
             ' Only this exact company name highlights Radio_28. Any other text, including empty,
             ' highlights Radio_41 instead.
-            If txt_cty.Text = "Doanh nghiệp Dệt Hòa Bình" Then
+            If txt_cty.Text = "Xí nghiệp Sao Mai" Then
                 Radio_28.ForeColor = Color.Blue
                 Radio_41.ForeColor = Color.Black
             Else
@@ -228,7 +228,7 @@ Partial Public Class NewUser
         Else
             ' Only the text "Resort" highlights Radio_resort. Any other value highlights
             ' Radio_lua.
-            If txt_thuockhoi.Text = "Resort" Then
+            If txt_thuockhoi.Text = "Khối Resort" Then
                 Radio_resort.ForeColor = Color.Blue
                 Radio_lua.ForeColor = Color.Black
             Else

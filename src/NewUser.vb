@@ -41,7 +41,7 @@ Partial Public Class NewUser
     ''' <summary>
     ''' Closing this form also closes the Family and Print forms, so neither stays open without it.
     ''' </summary>
-    Private Sub NewUser_Closed(sender As Object, e As EventArgs)
+    Private Sub NewUser_Closed(sender As Object, e As EventArgs) Handles Me.Closed
 
         Family.Close()
         Print.Close()
@@ -110,7 +110,7 @@ Partial Public Class NewUser
 
         'Tên công ty
         Radio_28.Checked = True
-        txt_cty.Text = "Doanh nghiệp Mẫu"
+        txt_cty.Text = "Xí nghiệp Sao Mai"
 
         'Khối
         Radio_resort.Checked = True
@@ -306,7 +306,7 @@ Partial Public Class NewUser
     ''' This fires on both show and hide, and each time it resets the whole form through
     ''' khoitaodulieu.
     ''' </summary>
-    Private Sub NewUser_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub NewUser_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         ' The group and company names are kept encrypted in the InfoCompany section of the ini
         ' file and decrypted with PassSecurity.
         Label_tentapdoan.Text = AES_Decrypt(SQL.objIniFile.GetString("InfoCompany", "Group", ""), PassSecurity)
