@@ -211,13 +211,6 @@ Partial Class NewUser
         Me.Panel_thuockhoi.SuspendLayout()
         Me.Panel1.SuspendLayout()
         Me.StatusStrip1.SuspendLayout()
-        CType(Me.img_bg, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.img_UserInfo, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.zlich, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.List_Find, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.img_avatar_show, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.img_avatar_no, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.img_avatar_error, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'Panel_Info
@@ -1708,13 +1701,6 @@ Partial Class NewUser
         Me.Name = "NewUser"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Thông tin nhân viên"
-        CType(Me.img_avatar_error, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.img_avatar_no, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.img_avatar_show, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.List_Find, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.zlich, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.img_UserInfo, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.img_bg, System.ComponentModel.ISupportInitialize).EndInit()
         Me.StatusStrip1.ResumeLayout(False)
         Me.StatusStrip1.PerformLayout()
         Me.Panel1.ResumeLayout(False)
