@@ -1692,8 +1692,6 @@ Partial Class NewUser
         '
         'NewUser
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1300, 800)
         Me.Controls.Add(Me.Panel_Info)
         Me.Controls.Add(Me.Panel_NewUser)
