@@ -1,7 +1,7 @@
 Partial Public Class Family
     Inherits System.Windows.Forms.Form
 
-    Private Sub Family_Closed(sender As Object, e As EventArgs)
+    Private Sub Family_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         Call checkclose()
     End Sub
 
@@ -66,6 +66,7 @@ Partial Public Class Family
         ' would replace relationship text already loaded.
         Call khoitao_quanhe()
         Call Select_nhanthan()
+        Call khoa_thannhan()
     End Sub
 
     Private Sub Select_nhanthan()
@@ -291,7 +292,7 @@ Partial Public Class Family
         cb_quanhe_10.ValueMember = "Quanhe10"
     End Sub
 
-    Private Sub Family_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub Family_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         khoitaodulieu()
     End Sub
     Private Sub btn_next_Click(sender As Object, e As EventArgs) Handles btn_next.Click

@@ -328,6 +328,14 @@ Partial Public Class NewUser
     End Sub
 
     ''' <summary>
+    ''' Opens the household of the employee in txt_masonv; Family reads the number and name from
+    ''' this form when it becomes visible.
+    ''' </summary>
+    Private Sub btn_thannhan_Click(sender As Object, e As EventArgs) Handles btn_thannhan.Click
+        Family.Show()
+    End Sub
+
+    ''' <summary>
     ''' Closing the chat socket here ends the chat session when the user logs out.
     ''' </summary>
     Private Sub btn_thoat_Click(sender As Object, e As EventArgs) Handles btn_thoat.Click
