@@ -64,7 +64,7 @@ Public Class FamilyTests
                 Assert.True(CBool(R("Is_chuho")))
                 Assert.Equal(New Date(1992, 3, 5), R("Ngaysinh_1"))
                 Assert.True(IsDBNull(R("Ngaysinh_2")))
-                Assert.Equal(1, SQL.truyvan("SELECT * FROM Log WHERE Info LIKE '%thân nhân của NLĐ[FAM01]%'", SQL.DBCon).Rows.Count)
+                Assert.Equal(" đã cập nhật thân nhân của NLĐ[FAM01]:Trần Văn Hộ thành công!", SQL.truyvan("SELECT Info FROM Log ORDER BY Time DESC LIMIT 1", SQL.DBCon).Rows(0)(0))
 
                 f = MoThanNhan("FAM01")
                 Assert.True(f.cb_nvchuho.Checked)
