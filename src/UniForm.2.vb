@@ -2,7 +2,7 @@ Partial Public Class UniForm
     Inherits System.Windows.Forms.Form
 
     '#######################################################################################################  
-    Private Sub UniForm_Closed(sender As Object, e As EventArgs)
+    Private Sub UniForm_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         ' This sub has no Handles clause, so checkclose runs on closing only where the sub is
         ' attached to the Closed event.
         checkclose()

@@ -66,6 +66,19 @@ Partial Public Class UniForm
         Sizedp_ht()
     End Sub
 
+    ''' <summary>
+    ''' Puts the size picked on the return tab into txt_size_ht.
+    ''' </summary>
+    Private Sub Sizedp_ht()
+        If radio_free_ht.Checked = True Then txt_size_ht.Text = "Free Size"
+        If radio_s_ht.Checked = True Then txt_size_ht.Text = "S"
+        If radio_m_ht.Checked = True Then txt_size_ht.Text = "M"
+        If radio_l_ht.Checked = True Then txt_size_ht.Text = "L"
+        If radio_xl_ht.Checked = True Then txt_size_ht.Text = "XL"
+        If radio_xxl_ht.Checked = True Then txt_size_ht.Text = "XXL"
+        If radio_xxxl_ht.Checked = True Then txt_size_ht.Text = "XXXL"
+    End Sub
+
 
     Private Sub txt_manv_ht_TextChanged(sender As Object, e As EventArgs) Handles txt_manv_ht.TextChanged
         Dim dt As New DataTable
@@ -263,7 +276,7 @@ Partial Public Class UniForm
         Report_Main.Show()
     End Sub
 
-    Private Sub UniForm_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub UniForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         cPanel.WindowState = FormWindowState.Normal
     End Sub
 

@@ -283,7 +283,7 @@ Partial Public Class UniForm
         lb_soluongnhanvien.Text = "Tổng nhân viên: [" & dtb3.Rows.Count & "]"
     End Sub
 
-    Private Sub UniForm_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub UniForm_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         khoitaodulieu()
     End Sub
     Private Sub tv_ds_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles tv_ds.AfterSelect
@@ -508,6 +508,7 @@ Partial Public Class UniForm
         gr_caythumuc.Visible = True
         Call LoadTreeview()
         gr_dphienco.Visible = False
+        gr_xuatkho.Visible = False
         gr_dsdp.Visible = True
 
         Panel_hoantra.Visible = False
@@ -548,6 +549,7 @@ Partial Public Class UniForm
 
         gr_dphienco.Visible = False
         gr_dsdp.Visible = True
+        gr_xuatkho.Visible = False
 
         Panel_hoantra.Visible = False
         Panel_khaibao.Visible = False
@@ -580,5 +582,84 @@ Partial Public Class UniForm
             cb_lock_xk.Enabled = False
         End If
 
+    End Sub
+    ''' <summary>
+    ''' Opens the return tab. The issued and returned lists take the tree's place, and lv_id is
+    ''' reloaded to show the current remaining stock.
+    ''' </summary>
+    Private Sub khoitaohoantra()
+        gr_caythumuc.Visible = False
+        gr_dphienco.Visible = False
+        gr_dsdp.Visible = True
+
+        Panel_hoantra.Visible = True
+        Panel_khaibao.Visible = False
+        Panel_nhapkho.Visible = False
+        Panel_xuatkho.Visible = False
+
+        txt_makho_ht.Text = ""
+        txt_manv_ht.Text = ""
+        txt_tennv_ht.Text = ""
+        txt_madp_ht.Text = ""
+        txt_tendp_ht.Text = ""
+        txt_soluongmuon_ht.Text = ""
+        txt_soluong_ht.Text = ""
+        txt_soluongmat_ht.Text = ""
+        txt_dongia_ht.Text = ""
+        txt_tiendenbu_ht.Text = ""
+        lb_donvimuon_ht.Text = ""
+        lb_donvi_ht.Text = ""
+        lb_donvimat_ht.Text = ""
+        txt_ngaytra.Text = Format(Today.Day, "00") & "/" & Format(Today.Month, "00") & "/" & Today.Year
+
+        radio_free_ht.Checked = True
+        Call Sizedp_ht()
+
+        btn_add_ht.Visible = True
+
+        Panel_hoantra.Parent = img_bg
+        Panel_hoantra.BackColor = Color.Transparent
+        Call LoadLv_id()
+
+        gr_xuatkho.Location = New Point(3, 12)
+        gr_xuatkho.Size = New Size(330, 619)
+        gr_xuatkho.Parent = img_bg
+        gr_xuatkho.BackColor = Color.Transparent
+        Call Loaddsxk()
+
+        Panel_hoantra.Size = New System.Drawing.Size(518, 499)
+        Panel_hoantra.Location = New System.Drawing.Point(339, 115)
+
+        lb_Title.Text = "HOÀN TRẢ ĐỒNG PHỤC"
+        If Permisson = True Then
+            cb_lock_ht.Enabled = True
+        Else
+            cb_lock_ht.Enabled = False
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' Puts the size picked on the receipt tab into txt_size_nk.
+    ''' </summary>
+    Private Sub Sizedp()
+        If radio_free.Checked = True Then txt_size_nk.Text = "Free Size"
+        If radio_s.Checked = True Then txt_size_nk.Text = "S"
+        If radio_m.Checked = True Then txt_size_nk.Text = "M"
+        If radio_l.Checked = True Then txt_size_nk.Text = "L"
+        If radio_xl.Checked = True Then txt_size_nk.Text = "XL"
+        If radio_xxl.Checked = True Then txt_size_nk.Text = "XXL"
+        If radio_xxxl.Checked = True Then txt_size_nk.Text = "XXXL"
+    End Sub
+    ''' <summary>
+    ''' Puts the size picked on the declaration tab into txt_size_kb.
+    ''' </summary>
+    Private Sub Sizedp_kb()
+        If radio_free_kb.Checked = True Then txt_size_kb.Text = "Free Size"
+        If radio_s_kb.Checked = True Then txt_size_kb.Text = "S"
+        If radio_m_kb.Checked = True Then txt_size_kb.Text = "M"
+        If radio_l_kb.Checked = True Then txt_size_kb.Text = "L"
+        If radio_xl_kb.Checked = True Then txt_size_kb.Text = "XL"
+        If radio_xxl_kb.Checked = True Then txt_size_kb.Text = "XXL"
+        If radio_xxxl_kb.Checked = True Then txt_size_kb.Text = "XXXL"
     End Sub
 End Class
