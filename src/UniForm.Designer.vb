@@ -1684,8 +1684,6 @@ Partial Class UniForm
         '
         'UniForm
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1390, 700)
         Me.Controls.Add(Me.lv_timkiem)
         Me.Controls.Add(Me.zlich)
