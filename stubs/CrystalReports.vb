@@ -75,11 +75,13 @@ Namespace CrystalDecisions.Windows.Forms
                 If rpt Is Nothing Then Return
                 For Each sec In rpt.Sections
                     Dim cot = sec.ReportObjects.OfType(Of CrystalDecisions.CrystalReports.Engine.FieldObject)().ToList()
+                    Dim dong As New FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
                     For Each t In sec.ReportObjects.OfType(Of CrystalDecisions.CrystalReports.Engine.TextObject)()
-                        trang.Controls.Add(New Label With {.Name = t.Name, .Text = t.Text, .AutoSize = True, .Margin = New Padding(6)})
+                        dong.Controls.Add(New Label With {.Name = t.Name, .Text = t.Text, .AutoSize = True, .Margin = New Padding(6)})
                     Next
+                    If dong.Controls.Count > 0 Then trang.Controls.Add(dong)
                     If cot.Count > 0 Then
-                        Dim grid As New DataGridView With {.ReadOnly = True, .AllowUserToAddRows = False, .RowHeadersVisible = False,
+                        Dim grid As New DataGridView With {.ReadOnly = True, .AllowUserToAddRows = False, .RowHeadersVisible = False, .BackgroundColor = Color.White,
                             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells, .Width = Math.Max(Me.ClientSize.Width - 30, 300)}
                         For Each c In cot
                             grid.Columns.Add(c.Name, c.Heading)

@@ -41,7 +41,7 @@ Public Class ReportTests
     End Function
 
     Private Shared Function BangChu(r As Report_Main) As String
-        Return r.CrystalReportViewer1.Controls(0).Controls.OfType(Of Label)().Single(Function(l) l.Name = "txt_tienbangchu").Text
+        Return r.CrystalReportViewer1.Controls.Find("txt_tienbangchu", True).Single().Text
     End Function
 
     <Fact>
