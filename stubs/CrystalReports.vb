@@ -86,11 +86,9 @@ Namespace CrystalDecisions.Windows.Forms
                         For Each c In cot
                             grid.Columns.Add(c.Name, c.Heading)
                         Next
-                        If rpt.DataSource IsNot Nothing Then
-                            For Each r As System.Data.DataRow In rpt.DataSource.Rows
-                                grid.Rows.Add(cot.Select(Function(c) If(TypeOf r(c.Name) Is Date, CDate(r(c.Name)).ToString("dd/MM/yyyy"), r(c.Name))).ToArray())
-                            Next
-                        End If
+                        For Each r As System.Data.DataRow In rpt.DataSource.Rows
+                            grid.Rows.Add(cot.Select(Function(c) If(TypeOf r(c.Name) Is Date, CDate(r(c.Name)).ToString("dd/MM/yyyy"), r(c.Name))).ToArray())
+                        Next
                         grid.Height = grid.ColumnHeadersHeight + (grid.Rows.Count + 1) * grid.RowTemplate.Height
                         trang.Controls.Add(grid)
                     End If
