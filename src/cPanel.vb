@@ -6,6 +6,11 @@ Public Class cPanel
         NewUser.Show()
     End Sub
 
+    Private Sub btn_dongphuc_Click(sender As Object, e As EventArgs) Handles btn_dongphuc.Click
+        UniForm.Show()
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
     Private Sub cPanel_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         checkclose()
     End Sub
