@@ -327,6 +327,10 @@ Partial Public Class NewUser
         AccountManager.Show()
     End Sub
 
+    Private Sub btn_print_Click(sender As Object, e As EventArgs) Handles btn_print.Click
+        Print.Show()
+    End Sub
+
     ''' <summary>
     ''' Closing the chat socket here ends the chat session when the user logs out.
     ''' </summary>

@@ -10,7 +10,7 @@ Partial Public Class Print
     ''' Fills the offer letter template from the NewUser form, saves a .docx and a PDF per start
     ''' month, then prints or previews it, logs the action and keeps only the chosen file types.
     ''' </summary>
-    Private Sub btn_print_offer_Click(sender As Object, e As EventArgs)
+    Private Sub btn_print_offer_Click(sender As Object, e As EventArgs) Handles btn_print_offer.Click
         ' The literal "  /  /" counts as an unfilled start date.
         If NewUser.txt_luongthuviec.Text = "" Or NewUser.txt_ngaythuviec.Text = "  /  /" Or NewUser.lb_luongthuviec.Text = "" Then
             MessageBox.Show("Thông tin về lương thử việc, ngày thử việc, lương thử việc chưa cập nhật!", "THÔNG BÁO",

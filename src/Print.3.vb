@@ -9,7 +9,7 @@ Imports Spire.Doc.Documents
 Partial Public Class Print
     Inherits System.Windows.Forms.Form
 
-    Private Sub btn_print_contact_1_Click(sender As Object, e As EventArgs)
+    Private Sub btn_print_contact_1_Click(sender As Object, e As EventArgs) Handles btn_print_contact_1.Click
         ' "  /  /" is what the date mask shows when nothing has been typed.
         If NewUser.txt_luongchinhthuc.Text = "" Or NewUser.txt_ngayhdld1.Text = "  /  /" Or NewUser.lb_luongbhxh.Text = "" Then
             MessageBox.Show("Thông tin về lương chính thức, ngày ký HĐLĐ lần 1, lương BHXH chưa cập nhật!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

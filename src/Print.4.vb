@@ -11,7 +11,7 @@ Imports Spire.Doc.Fields
 Partial Public Class Print
     Inherits Form
 
-    Private Sub btn_print_contact_3_Click(sender As Object, e As EventArgs)
+    Private Sub btn_print_contact_3_Click(sender As Object, e As EventArgs) Handles btn_print_contact_3.Click
         If NewUser.txt_luongchinhthuc.Text = "" Or NewUser.txt_ngayhdld3.Text = "  /  /" Or NewUser.lb_luongbhxh.Text = "" Then
             MessageBox.Show("Thông tin về lương chính thức, ngày ký HĐLĐ lần 3, lương BHXH chưa cập nhật!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub

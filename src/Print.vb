@@ -35,7 +35,7 @@ Partial Public Class Print
     ''' Visibility changes both when the form is shown and when it is hidden, so each change resets
     ''' the options.
     ''' </summary>
-    Private Sub Print_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub Print_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         khoitaodulieu()
     End Sub
 
