@@ -754,6 +754,11 @@ Module ModuleLogin
     Sub threadstop()
         If Not lenh Is Nothing Then
             If lenh.IsAlive Then
+                ' On Mono an aborted ShowDialog leaves Loading open and later message boxes unshown:
+                ' the form is closed on its own thread first.
+                For Each f As Form In Application.OpenForms.OfType(Of Loading)().ToList()
+                    f.Invoke(Sub() f.Close())
+                Next
                 lenh.Abort()
             End If
         End If
