@@ -713,7 +713,7 @@ Module ModuleLogin
             Else
                 ' A tens digit of 1 reads "mười" and leaves bChuc unset, so 11 ends in "một". Only
                 ' from "hai mươi" upward does a final 1 become "mốt".
-                If Microsoft.VisualBasic.Left(sSoTien, 1) = 1 Then sTemp += "mười " : Else : sTemp += sSoDoc(Microsoft.VisualBasic.Left(sSoTien, 1)) & "mươi " : bChuc = True
+                If Microsoft.VisualBasic.Left(sSoTien, 1) = 1 Then sTemp += "mười " Else sTemp += sSoDoc(Microsoft.VisualBasic.Left(sSoTien, 1)) & "mươi " : bChuc = True
             End If
             sSoTien = Microsoft.VisualBasic.Right(sSoTien, 1)
         End If
@@ -721,7 +721,7 @@ Module ModuleLogin
         If Microsoft.VisualBasic.Right(sSoTien, 1) <> 0 Then
             If Microsoft.VisualBasic.Left(sSoTien, 1) = 5 And Not bDu Then
                 ' A 5 after a tens word becomes "lăm". A group that is a single digit keeps "năm".
-                If sHold.Length = 1 Then sTemp += "năm " : Else : sTemp += "lăm "
+                If sHold.Length = 1 Then sTemp += "năm " Else sTemp += "lăm "
             Else
                 If Microsoft.VisualBasic.Left(sSoTien, 1) = 1 And bChuc And Not bDu And sTemp <> "" Then
                     sTemp += "mốt "

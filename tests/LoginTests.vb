@@ -105,6 +105,9 @@ Public Class ModuleLoginRuleTests
     <InlineData("1250000", "Một triệu hai trăm năm mươi nghìn ")>
     <InlineData("21", "Hai mươi mốt ")>
     <InlineData("105", "Một trăm linh năm ")>
+    <InlineData("12000000", "Mười hai triệu ")>
+    <InlineData("15", "Mười lăm ")>
+    <InlineData("5", "Năm ")>
     Public Sub VNDSpellsAmounts(so As String, chu As String)
         Assert.Equal(chu, VND(so))
     End Sub

@@ -18,15 +18,15 @@ Public Class NoticeTests
         Assert.Equal("127.0.0.1", GetIPAddress())
         Forms.Chat.Startlisten()
         Try
-            LogAdd("admin", " đã thêm mới NLĐ[00001]:Nguyễn Văn An thành công!")
+            LogAdd("admin", " đã thêm mới NLĐ[99901]:Thử Thông Báo thành công!")
             Dim popup = ChoPopup()
             Assert.NotNull(popup)
             popup.Invoke(Sub()
                              Assert.Equal(".:THÔNG BÁO:.", popup.lb_title.Text)
-                             Assert.Equal("[admin] đã thêm mới NLĐ[00001]:Nguyễn Văn An thành công!", popup.RichTextBox1.Text)
+                             Assert.Equal("[admin] đã thêm mới NLĐ[99901]:Thử Thông Báo thành công!", popup.RichTextBox1.Text)
                              popup.Close()
                          End Sub)
-            Assert.Equal(1, SQL.truyvan("SELECT * FROM Log WHERE Username = 'admin' AND Info LIKE '%Nguyễn Văn An%'", SQL.DBCon).Rows.Count)
+            Assert.Equal(1, SQL.truyvan("SELECT * FROM Log WHERE Username = 'admin' AND Info LIKE '%Thử Thông Báo%'", SQL.DBCon).Rows.Count)
         Finally
             Forms.Chat.Closesocket()
             SQL.ExecQuery("DELETE FROM IP_Online;")
