@@ -327,6 +327,10 @@ Partial Public Class NewUser
         AccountManager.Show()
     End Sub
 
+    Private Sub btn_print_Click(sender As Object, e As EventArgs) Handles btn_print.Click
+        Print.Show()
+    End Sub
+
     ''' <summary>
     ''' Opens the household of the employee in txt_masonv; Family reads the number and name from
     ''' this form when it becomes visible.
