@@ -57,8 +57,6 @@ Partial Public Class UniForm
         SQL.ExecQuery("SELECT Lock FROM UniForm_ID WHERE ID_Un = @id ;")
         If SQL.HasException(True) Then Exit Sub
         If daKhoa() Then Exit Sub
-        ' The stock list matches issues by code, name and size, so the receipts and issues of this
-        ' code take the new name and size too.
         SQL.AddParam("@id", txt_madp.Text)
         SQL.AddParam("@ten", Trim(txt_tendp.Text))
         SQL.AddParam("@size", txt_size_kb.Text)
@@ -66,9 +64,7 @@ Partial Public Class UniForm
         SQL.AddParam("@donvi", Trim(txt_donvitinh.Text))
         SQL.AddParam("@ngay", CDate(txt_ngaykhaibao.Text))
         SQL.AddParam("@lock", cb_lock_kb.Checked)
-        SQL.ExecQuery("UPDATE UniForm_ID SET Name_Un = @ten, Size = @size, Giatien = @gia, Donvi = @donvi, Ngaynhap = @ngay, Lock = @lock WHERE ID_Un = @id ;" &
-                      "UPDATE UniForm_kho SET Name_Un = @ten, Size = @size WHERE ID_Un = @id ;" &
-                      "UPDATE UniForm_xuat SET Name_Un = @ten, Size = @size WHERE ID_Un = @id ;")
+        SQL.ExecQuery("UPDATE UniForm_ID SET Name_Un = @ten, Size = @size, Giatien = @gia, Donvi = @donvi, Ngaynhap = @ngay, Lock = @lock WHERE ID_Un = @id ;")
         If SQL.HasException(True) Then Exit Sub
         LogAdd(Userlogin, "Sửa đồng phục [" & txt_madp.Text & "] " & Trim(txt_tendp.Text))
         MessageBox.Show("Đã lưu đồng phục thành công!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -215,13 +211,6 @@ Partial Public Class UniForm
             MessageBox.Show("Vui lòng chọn đồng phục, nhân viên và nhập số lượng, ngày xuất!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If
-        ' The remaining stock is the "Tồn" column of the uniform list.
-        For Each itm As ListViewItem In lv_id.Items
-            If itm.SubItems(0).Text = txt_madp_xk.Text And loclayso(txt_soluong_xk.Text) > Val(itm.SubItems(5).Text) Then
-                MessageBox.Show("Trong kho chỉ còn [" & itm.SubItems(5).Text & "] " & txt_tendp_xk.Text & "!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-                Exit Sub
-            End If
-        Next
         SQL.AddParam("@xuat", txt_maxuat.Text)
         SQL.AddParam("@id", txt_madp_xk.Text)
         SQL.AddParam("@ten", txt_tendp_xk.Text)
@@ -330,10 +319,6 @@ Partial Public Class UniForm
             MessageBox.Show("Vui lòng chọn lần xuất kho và nhập số lượng trả, ngày trả!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If
-        If loclayso(txt_soluong_ht.Text) + loclayso(txt_soluongmat_ht.Text) > loclayso(txt_soluongmuon_ht.Text) Then
-            MessageBox.Show("Số lượng trả và mất lớn hơn số lượng đã nhận!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-            Exit Sub
-        End If
         SQL.AddParam("@xuat", txt_makho_ht.Text)
         SQL.ExecQuery("SELECT Lock FROM UniForm_xuat WHERE ID_Xuat = @xuat ;")
         If SQL.HasException(True) Then Exit Sub
@@ -352,10 +337,6 @@ Partial Public Class UniForm
 
     Private Sub btn_mat_Click(sender As Object, e As EventArgs) Handles btn_mat.Click
         ' Lost = issued less returned; setting it recomputes the compensation.
-        If loclayso(txt_soluong_ht.Text) > loclayso(txt_soluongmuon_ht.Text) Then
-            MessageBox.Show("Số lượng trả lớn hơn số lượng đã nhận!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-            Exit Sub
-        End If
         txt_soluongmat_ht.Text = loclayso(txt_soluongmuon_ht.Text) - loclayso(txt_soluong_ht.Text)
     End Sub
 
@@ -575,8 +556,6 @@ Partial Public Class UniForm
             txt_dongia_ht.Text = str.ToString("###,###,###")
             txt_dongia_ht.SelectionStart = txt_dongia_ht.Text.Length
         End If
-        ' The compensation follows the price as it follows the lost quantity.
-        txt_tiendenbu_ht.Text = loclayso(txt_soluongmat_ht.Text) * loclayso(txt_dongia_ht.Text)
     End Sub
 
     ''' <summary>

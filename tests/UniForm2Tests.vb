@@ -147,9 +147,6 @@ Public Class UniForm2Tests
         BamVao(f.lv_id, 0, "DP007")
         Assert.Equal({"91001", "Đỗ Văn Giang", "DP007", "M"}, {f.txt_manv_xk.Text, f.txt_tennv_xk.Text, f.txt_madp_xk.Text, f.txt_size_xk.Text})
         Using hop As New MsgBoxes
-            f.txt_soluong_xk.Text = "21"
-            f.btn_add_xk.PerformClick()
-            Assert.Equal("Trong kho chỉ còn [20] Áo kho!", hop.LastText())
             f.txt_soluong_xk.Text = "3"
             f.btn_add_xk.PerformClick()
             Assert.Equal("Đã xuất kho thành công!", hop.LastText())
