@@ -9,15 +9,6 @@ Imports System.Reflection
 Public Class NewUser2Tests
     Inherits ProgramTest
 
-    Private Shared Sub Xoa(ParamArray maso() As String)
-        For Each ma In maso
-            For Each bang In {"DataWork", "Resigned", "Family"}
-                SQL.AddParam("@ma", ma)
-                SQL.ExecQuery("DELETE FROM " & bang & " WHERE Maso_NV=@ma;")
-            Next
-        Next
-    End Sub
-
     ''' <summary>A row with what the form needs to load it and to pass the required-field check.</summary>
     Private Shared Sub Them(bang As String, ma As String, hoten As String, Optional cot As String = "Url_Avatar", Optional giatri As Object = "")
         Xoa(ma)
@@ -27,24 +18,6 @@ Public Class NewUser2Tests
         SQL.AddParam("@email", ma & "@congty.vn")
         SQL.AddParam("@giatri", giatri)
         SQL.ExecQuery("INSERT INTO " & bang & " (Maso_NV, Hoten, Ngaysinh, So_dien_thoai, Email, Thuockhoi, Bophan, Chucvu, Nop_CMND, Nop_Vanbang, Luong_thuviec, Luong_chinhthuc, Luong_BHXH, " & cot & ") VALUES (@ma, @hoten, '1991-04-02', @sdt, @email, N'Khối Resort', N'Lễ tân', N'Nhân viên Lễ tân', false, false, 0, 0, 0, @giatri);")
-    End Sub
-
-    Private Shared Function Dem(bang As String, ma As String) As Integer
-        SQL.AddParam("@ma", ma)
-        SQL.ExecQuery("SELECT * FROM " & bang & " WHERE Maso_NV=@ma;")
-        Return SQL.RecordCount
-    End Function
-
-    Private Shared Function MoManHinh() As NewUser
-        Userlogin = "admin"
-        Forms.cPanel.Show()
-        Forms.cPanel.btn_nhansu.PerformClick()
-        Return Forms.NewUser
-    End Function
-
-    Private Shared Sub Dong()
-        Forms.NewUser.Hide()
-        Forms.cPanel.Hide()
     End Sub
 
     Private Shared Function MaTrongDanhSach(f As NewUser) As String()

@@ -7,34 +7,6 @@ Imports System.Reflection
 Public Class NewUserTests
     Inherits ProgramTest
 
-    Private Shared Sub Xoa(ParamArray maso() As String)
-        For Each ma In maso
-            For Each bang In {"DataWork", "Resigned", "Family"}
-                SQL.AddParam("@ma", ma)
-                SQL.ExecQuery("DELETE FROM " & bang & " WHERE Maso_NV=@ma;")
-            Next
-        Next
-    End Sub
-
-    Private Shared Function Dem(bang As String, ma As String) As Integer
-        SQL.AddParam("@ma", ma)
-        SQL.ExecQuery("SELECT * FROM " & bang & " WHERE Maso_NV=@ma;")
-        Return SQL.RecordCount
-    End Function
-
-    ''' <summary>cPanel's button opens the screen; showing it resets it (NewUser_VisibleChanged).</summary>
-    Private Shared Function MoManHinh() As NewUser
-        Userlogin = "admin"
-        Forms.cPanel.Show()
-        Forms.cPanel.btn_nhansu.PerformClick()
-        Return Forms.NewUser
-    End Function
-
-    Private Shared Sub Dong()
-        Forms.NewUser.Hide()
-        Forms.cPanel.Hide()
-    End Sub
-
     ''' <summary>Raises the control's Leave as the focus moving away would.</summary>
     Private Shared Sub Roi(c As Control)
         GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
@@ -369,3 +341,34 @@ Public Class NewUserTests
         TypeData = 0
     End Sub
 End Class
+
+''' <summary>The staff screen as cPanel opens it, and the rows its tests add, for every NewUser test.</summary>
+Friend Module ManHinhNhanSu
+    Friend Sub Xoa(ParamArray maso() As String)
+        For Each ma In maso
+            For Each bang In {"DataWork", "Resigned", "Family"}
+                SQL.AddParam("@ma", ma)
+                SQL.ExecQuery("DELETE FROM " & bang & " WHERE Maso_NV=@ma;")
+            Next
+        Next
+    End Sub
+
+    Friend Function Dem(bang As String, ma As String) As Integer
+        SQL.AddParam("@ma", ma)
+        SQL.ExecQuery("SELECT * FROM " & bang & " WHERE Maso_NV=@ma;")
+        Return SQL.RecordCount
+    End Function
+
+    ''' <summary>cPanel's button opens the screen; showing it resets it (NewUser_VisibleChanged).</summary>
+    Friend Function MoManHinh() As NewUser
+        Userlogin = "admin"
+        Forms.cPanel.Show()
+        Forms.cPanel.btn_nhansu.PerformClick()
+        Return Forms.NewUser
+    End Function
+
+    Friend Sub Dong()
+        Forms.NewUser.Hide()
+        Forms.cPanel.Hide()
+    End Sub
+End Module
