@@ -754,12 +754,17 @@ Module ModuleLogin
     Sub threadstop()
         If Not lenh Is Nothing Then
             If lenh.IsAlive Then
-                ' On Mono an aborted ShowDialog leaves Loading open and later message boxes unshown:
-                ' the form is closed on its own thread first.
-                For Each f As Form In Application.OpenForms.OfType(Of Loading)().ToList()
-                    f.Invoke(Sub() f.Close())
+                ' On Mono an aborted ShowDialog leaves the thread's windows in a broken state: once
+                ' Loading is up it is closed on its own thread, which then ends by itself.
+                For i As Integer = 1 To 50
+                    Dim f As Loading = Application.OpenForms.OfType(Of Loading)().FirstOrDefault()
+                    If f IsNot Nothing AndAlso f.IsHandleCreated Then
+                        f.Invoke(Sub() f.Close())
+                        Exit For
+                    End If
+                    Thread.Sleep(100)
                 Next
-                lenh.Abort()
+                If Not lenh.Join(1000) Then lenh.Abort()
             End If
         End If
     End Sub

@@ -269,10 +269,8 @@ Partial Public Class NewUser
 
     ''' <summary>
     ''' The list is a pop-over and hides when the pointer leaves it, as lv_timkiem does on UniForm.
-    ''' The grid's scroll bars are child controls, so the pointer moving onto them keeps it open.
     ''' </summary>
     Private Sub List_Find_MouseLeave(sender As Object, e As EventArgs) Handles List_Find.MouseLeave
-        If List_Find.ClientRectangle.Contains(List_Find.PointToClient(Cursor.Position)) Then Exit Sub
         List_Find.Visible = False
     End Sub
 

@@ -43,7 +43,6 @@ Public Class NewUser2Tests
                 f.btn_dsnghiviec.PerformClick()
                 Assert.Contains("94002", MaTrongDanhSach(f))
                 Assert.DoesNotContain("94001", MaTrongDanhSach(f))
-                Cursor.Position = Point.Empty
                 GetType(Control).GetMethod("OnMouseLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.List_Find, {EventArgs.Empty})
                 Assert.False(f.List_Find.Visible)
             Finally

@@ -47,4 +47,16 @@ Public MustInherit Class ProgramTest
         SQL.objIniFile = New clsINI(IO.Path.GetDirectoryName(GetType(SQLControl).Assembly.Location) & "\RalreMex.ini")
         SQL.DBCon.ConnectionString = "Host=127.0.0.1;Database=ralremex_test;Username=ralremex;Password=ralremex"
     End Sub
+
+    ''' <summary>
+    ''' Start and Login stay open, hidden, while the program runs, and checkclose counts them among
+    ''' the open forms (a miscount ends the thread's message loop): so they are there for every test.
+    ''' </summary>
+    Public Sub New()
+        If Forms.Start.IsHandleCreated Then Return
+        Forms.Start.Show()
+        Forms.Start.Hide()
+        Forms.Login.Show()
+        Forms.Login.Hide()
+    End Sub
 End Class
