@@ -6,16 +6,19 @@ Imports System.Text
 ''' <summary>
 ''' Activity notices between the machines in IP_Online. Each machine listens on TCP port 45533
 ''' (the port CheckIPOnline probes) from login to logout; a message arrives as user, type and text
-''' separated by tabs and goes to Notice_Run.
+''' separated by tabs and is handed to the thread that started listening (Login's, the UI thread),
+''' which runs Notice_Run.
 ''' </summary>
 Public Class Chat
     Public ColorType As Color = Color.Black
     Private listener As TcpListener
+    Private ngucanh As Threading.SynchronizationContext
 
     Public Sub Startlisten()
         If listener IsNot Nothing Then Exit Sub
         listener = New TcpListener(IPAddress.Any, 45533)
         listener.Start()
+        ngucanh = New WindowsFormsSynchronizationContext()
         Dim nghe As New Threading.Thread(AddressOf Nhantin) With {.IsBackground = True}
         nghe.Start(listener)
     End Sub
@@ -25,7 +28,7 @@ Public Class Chat
             Do
                 Using client As TcpClient = CType(server, TcpListener).AcceptTcpClient(), reader As New StreamReader(client.GetStream(), Encoding.UTF8)
                     Dim tin As String() = reader.ReadToEnd().Split(New Char() {vbTab}, 3)
-                    If tin.Length = 3 Then Notice_Run(tin(0), tin(2), Val(tin(1)))
+                    If tin.Length = 3 Then ngucanh.Post(Sub(x) Notice_Run(tin(0), tin(2), Val(tin(1))), Nothing)
                 End Using
             Loop
         Catch ex As SocketException

@@ -769,12 +769,13 @@ Module ModuleLogin
         End If
     End Sub
     ''' <summary>
-    ''' Each call starts a new thread and stores it in lenh2, replacing the previous reference. Type
-    ''' codes are 0 chat, 1 online, 2 offline, 3 notice, 4 new and 5 update. Any other value only
-    ''' sets Chat.ColorType to black. Notice.ShowDialog blocks this thread until the pop-up closes.
+    ''' Runs on the program's UI thread, to which Chat's listener hands each message. Type codes are
+    ''' 0 chat, 1 online, 2 offline, 3 notice, 4 new and 5 update. Any other value only sets
+    ''' Chat.ColorType to black. Notice.Show returns at once; a notice that comes while the pop-up is
+    ''' open refills it.
     ''' </summary>
     Public Sub Notice_Run(ByVal User As String, ByVal sms As String, ByVal Type As Integer)
-        lenh2 = New Thread(Sub()
+        Dim xuly As New Action(Sub()
                                If Type = 0 Then
                                    ' The user's own messages are right-aligned with a blue body.
                                    ' Messages from others are left-aligned in black.
@@ -844,7 +845,7 @@ Module ModuleLogin
                                        ' The chat pop-up shows only while Chat is hidden and the
                                        ' ini key NoticeChat under RalreMex equals 1.
                                        If SQL.objIniFile.GetString("RalreMex", "NoticeChat", "") = 1 Then
-                                           Notice.ShowDialog()
+                                           Notice.Show()
                                        End If
 
                                    End If
@@ -896,7 +897,7 @@ Module ModuleLogin
                                            If Notice.RichTextBox1.Height = 51 Then
                                                Notice.Height = 130
                                            End If
-                                           Notice.ShowDialog()
+                                           Notice.Show()
                                        End If
 
                                    Else
@@ -939,7 +940,7 @@ Module ModuleLogin
                                                If Notice.RichTextBox1.Height = 51 Then
                                                    Notice.Height = 130
                                                End If
-                                               Notice.ShowDialog()
+                                               Notice.Show()
                                            End If
                                        Else
                                            If Type = 3 Then
@@ -980,7 +981,7 @@ Module ModuleLogin
                                                    If Notice.RichTextBox1.Height = 51 Then
                                                        Notice.Height = 130
                                                    End If
-                                                   Notice.ShowDialog()
+                                                   Notice.Show()
                                                End If
                                            Else
                                                If Type = 4 Then
@@ -1012,7 +1013,7 @@ Module ModuleLogin
 
                                                        Notice.RichTextBox1.SelectionFont = New Font("Segoe UI", 8, FontStyle.Bold)
                                                        Notice.RichTextBox1.Select(0, 0)
-                                                       Notice.ShowDialog()
+                                                       Notice.Show()
                                                    End If
                                                Else
                                                    If Type = 5 Then
@@ -1043,7 +1044,7 @@ Module ModuleLogin
                                                            End If
                                                            Notice.RichTextBox1.SelectionFont = New Font("Segoe UI", 8, FontStyle.Bold)
                                                            Notice.RichTextBox1.Select(0, 0)
-                                                           Notice.ShowDialog()
+                                                           Notice.Show()
                                                        End If
                                                    Else
                                                        Chat.ColorType = Color.Black
@@ -1055,6 +1056,6 @@ Module ModuleLogin
                                End If
 
                            End Sub)
-        lenh2.Start()
+        xuly()
     End Sub
 End Module

@@ -1,9 +1,30 @@
 Public Class NoticeTests
     Inherits ProgramTest
 
-    Private Shared Function ChoPopup() As Notice
+    ''' <summary>
+    ''' Lists this machine in IP_Online and listens, as Login does, while the job runs; the notices
+    ''' come to this thread, as they come to the program's UI thread.
+    ''' </summary>
+    Private Shared Sub KhiDangNghe(viec As Action)
+        SQL.ExecQuery("DELETE FROM IP_Online;")
+        SQL.AddParam("@ip", GetIPAddress())
+        SQL.ExecQuery("INSERT INTO IP_Online (ip) VALUES (@ip);")
+        Assert.Equal("127.0.0.1", GetIPAddress())
+        Forms.Chat.Startlisten()
+        Try
+            viec()
+        Finally
+            Forms.Chat.Closesocket()
+            SQL.ExecQuery("DELETE FROM IP_Online;")
+            Application.OpenForms.OfType(Of Notice)().ToList().ForEach(Sub(p) p.Close())
+        End Try
+    End Sub
+
+    ''' <summary>Lets the program handle what came in until the pop-up shows the text.</summary>
+    Private Shared Function ChoPopup(noidung As String) As Notice
         For i = 1 To 100
-            Dim popup = Application.OpenForms.OfType(Of Notice)().FirstOrDefault(Function(f) f.Visible)
+            Application.DoEvents()
+            Dim popup = Application.OpenForms.OfType(Of Notice)().FirstOrDefault(Function(f) f.Visible AndAlso f.RichTextBox1.Text = noidung)
             If popup IsNot Nothing Then Return popup
             Threading.Thread.Sleep(100)
         Next
@@ -12,25 +33,40 @@ Public Class NoticeTests
 
     <Fact>
     Public Sub LogAddReachesThePopUpThroughTheListener()
-        SQL.ExecQuery("DELETE FROM IP_Online;")
-        SQL.AddParam("@ip", GetIPAddress())
-        SQL.ExecQuery("INSERT INTO IP_Online (ip) VALUES (@ip);")
-        Assert.Equal("127.0.0.1", GetIPAddress())
-        Forms.Chat.Startlisten()
-        Try
-            LogAdd("admin", " đã thêm mới NLĐ[99901]:Thử Thông Báo thành công!")
-            Dim popup = ChoPopup()
-            Assert.NotNull(popup)
-            popup.Invoke(Sub()
-                             Assert.Equal(".:THÔNG BÁO:.", popup.lb_title.Text)
-                             Assert.Equal("[admin] đã thêm mới NLĐ[99901]:Thử Thông Báo thành công!", popup.RichTextBox1.Text)
-                             popup.Close()
-                         End Sub)
-            Assert.Equal(1, SQL.truyvan("SELECT * FROM Log WHERE Username = 'admin' AND Info LIKE '%Thử Thông Báo%'", SQL.DBCon).Rows.Count)
-        Finally
-            Forms.Chat.Closesocket()
-            SQL.ExecQuery("DELETE FROM IP_Online;")
-        End Try
+        KhiDangNghe(Sub()
+                        LogAdd("admin", " đã thêm mới NLĐ[99901]:Thử Thông Báo thành công!")
+                        Dim popup = ChoPopup("[admin] đã thêm mới NLĐ[99901]:Thử Thông Báo thành công!")
+                        Assert.NotNull(popup)
+                        Assert.Equal(".:THÔNG BÁO:.", popup.lb_title.Text)
+                        Assert.Equal(1, SQL.truyvan("SELECT * FROM Log WHERE Username = 'admin' AND Info LIKE '%Thử Thông Báo%'", SQL.DBCon).Rows.Count)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SavesInARowRefillOnePopUp()
+        Xoa("93101", "93102", "93103")
+        KhiDangNghe(Sub()
+                        Using hop As New MsgBoxes
+                            Dim f = MoManHinh()
+                            Try
+                                For Each ma In {"93101", "93102", "93103"}
+                                    f.cb_infofake.Checked = True
+                                    f.txt_hovaten.Text = "Thử Liên Tiếp"
+                                    f.txt_masonv.Text = ma
+                                    f.btn_AddNew.PerformClick()
+                                    Assert.Equal("Đã thêm nhân viên thành công!", hop.LastText())
+                                Next
+                                Assert.NotNull(ChoPopup("[admin] đã thêm mới NLĐ[93103]:Thử Liên Tiếp thành công!"))
+                                Assert.Single(Application.OpenForms.OfType(Of Notice)())
+                                For Each ma In {"93101", "93102", "93103"}
+                                    Assert.Equal(1, Dem("DataWork", ma))
+                                Next
+                            Finally
+                                f.cb_infofake.Checked = False
+                                Dong()
+                            End Try
+                        End Using
+                    End Sub)
     End Sub
 End Class
 
