@@ -113,6 +113,7 @@ Partial Public Class Family
 
         ' The text is applied to a combo already bound to the Quanhe list. The relative rows
         ' follow the same pattern as the head row.
+        cb_quanhe_1.SelectedIndex = -1
         cb_quanhe_1.Text = R("Quanhe_1").ToString()
         txt_hovaten_1.Text = R("Hoten_1").ToString()
         txt_ngaysinh_1.Text = R("Ngaysinh_1").ToString()
@@ -125,6 +126,7 @@ Partial Public Class Family
         txt_quequan_1.Text = R("Quequan_1").ToString()
         txt_cmnd_1.Text = R("CMND_1").ToString()
 
+        cb_quanhe_2.SelectedIndex = -1
         cb_quanhe_2.Text = R("Quanhe_2").ToString()
         txt_hovaten_2.Text = R("Hoten_2").ToString()
         txt_ngaysinh_2.Text = R("Ngaysinh_2").ToString()
@@ -137,6 +139,7 @@ Partial Public Class Family
         txt_quequan_2.Text = R("Quequan_2").ToString()
         txt_cmnd_2.Text = R("CMND_2").ToString()
 
+        cb_quanhe_3.SelectedIndex = -1
         cb_quanhe_3.Text = R("Quanhe_3").ToString()
         txt_hovaten_3.Text = R("Hoten_3").ToString()
         txt_ngaysinh_3.Text = R("Ngaysinh_3").ToString()
@@ -149,6 +152,7 @@ Partial Public Class Family
         txt_quequan_3.Text = R("Quequan_3").ToString()
         txt_cmnd_3.Text = R("CMND_3").ToString()
 
+        cb_quanhe_4.SelectedIndex = -1
         cb_quanhe_4.Text = R("Quanhe_4").ToString()
         txt_hovaten_4.Text = R("Hoten_4").ToString()
         txt_ngaysinh_4.Text = R("Ngaysinh_4").ToString()
@@ -161,6 +165,7 @@ Partial Public Class Family
         txt_quequan_4.Text = R("Quequan_4").ToString()
         txt_cmnd_4.Text = R("CMND_4").ToString()
 
+        cb_quanhe_5.SelectedIndex = -1
         cb_quanhe_5.Text = R("Quanhe_5").ToString()
         txt_hovaten_5.Text = R("Hoten_5").ToString()
         txt_ngaysinh_5.Text = R("Ngaysinh_5").ToString()
@@ -173,6 +178,7 @@ Partial Public Class Family
         txt_quequan_5.Text = R("Quequan_5").ToString()
         txt_cmnd_5.Text = R("CMND_5").ToString()
 
+        cb_quanhe_6.SelectedIndex = -1
         cb_quanhe_6.Text = R("Quanhe_6").ToString()
         txt_hovaten_6.Text = R("Hoten_6").ToString()
         txt_ngaysinh_6.Text = R("Ngaysinh_6").ToString()
@@ -185,6 +191,7 @@ Partial Public Class Family
         txt_quequan_6.Text = R("Quequan_6").ToString()
         txt_cmnd_6.Text = R("CMND_6").ToString()
 
+        cb_quanhe_7.SelectedIndex = -1
         cb_quanhe_7.Text = R("Quanhe_7").ToString()
         txt_hovaten_7.Text = R("Hoten_7").ToString()
         txt_ngaysinh_7.Text = R("Ngaysinh_7").ToString()
@@ -197,6 +204,7 @@ Partial Public Class Family
         txt_quequan_7.Text = R("Quequan_7").ToString()
         txt_cmnd_7.Text = R("CMND_7").ToString()
 
+        cb_quanhe_8.SelectedIndex = -1
         cb_quanhe_8.Text = R("Quanhe_8").ToString()
         txt_hovaten_8.Text = R("Hoten_8").ToString()
         txt_ngaysinh_8.Text = R("Ngaysinh_8").ToString()
@@ -209,6 +217,7 @@ Partial Public Class Family
         txt_quequan_8.Text = R("Quequan_8").ToString()
         txt_cmnd_8.Text = R("CMND_8").ToString()
 
+        cb_quanhe_9.SelectedIndex = -1
         cb_quanhe_9.Text = R("Quanhe_9").ToString()
         txt_hovaten_9.Text = R("Hoten_9").ToString()
         txt_ngaysinh_9.Text = R("Ngaysinh_9").ToString()
@@ -221,6 +230,7 @@ Partial Public Class Family
         txt_quequan_9.Text = R("Quequan_9").ToString()
         txt_cmnd_9.Text = R("CMND_9").ToString()
 
+        cb_quanhe_10.SelectedIndex = -1
         cb_quanhe_10.Text = R("Quanhe_10").ToString()
         txt_hovaten_10.Text = R("Hoten_10").ToString()
         txt_ngaysinh_10.Text = R("Ngaysinh_10").ToString()

@@ -336,9 +336,12 @@ Partial Public Class NewUser
         If SQL.HasException(True) Then Exit Sub
         If SQL.RecordCount = 0 Then
             cb_TP_tt.Text = ""
+            cb_TP_tt.SelectedIndex = -1
             cb_QH_tt.Text = ""
+            cb_QH_tt.SelectedIndex = -1
             cb_QH_tt.Enabled = False
             cb_PX_tt.Text = ""
+            cb_PX_tt.SelectedIndex = -1
             cb_PX_tt.Enabled = False
             txt_code_TP_tt.Text = ""
         End If
@@ -351,7 +354,9 @@ Partial Public Class NewUser
         cb_QH_tt.DataSource = SQL.DBDT
         cb_QH_tt.DisplayMember = "Quan_Huyen"
         cb_QH_tt.Text = ""
+        cb_QH_tt.SelectedIndex = -1
         cb_PX_tt.Text = ""
+        cb_PX_tt.SelectedIndex = -1
         txt_code_QH_tt.Text = ""
         txt_code_PX_tt.Text = ""
         cb_QH_tt.Enabled = True
@@ -376,6 +381,7 @@ Partial Public Class NewUser
         cb_PX_tt.DisplayMember = "Phuong_Xa"
         cb_PX_tt.ValueMember = "Phuong_Xa"
         cb_PX_tt.Text = ""
+        cb_PX_tt.SelectedIndex = -1
         cb_PX_tt.Enabled = True
 
         SQL.ExecQuery("SELECT Distinct Code_QH FROM Address WHERE Tinh_TP=N'" & Replace(cb_TP_tt.Text, "'", "''") & "' And Quan_Huyen=N'" & Replace(cb_QH_tt.Text, "'", "''") & "';", False)
@@ -396,7 +402,9 @@ Partial Public Class NewUser
         If SQL.HasException(True) Then Exit Sub
         If SQL.RecordCount = 0 Then
             cb_QH_tt.Text = ""
+            cb_QH_tt.SelectedIndex = -1
             cb_PX_tt.Text = ""
+            cb_PX_tt.SelectedIndex = -1
             cb_PX_tt.Enabled = False
             txt_code_QH_tt.Text = ""
         End If
@@ -418,6 +426,7 @@ Partial Public Class NewUser
         If SQL.HasException(True) Then Exit Sub
         If SQL.RecordCount = 0 Then
             cb_PX_tt.Text = ""
+            cb_PX_tt.SelectedIndex = -1
             txt_code_PX_tt.Text = ""
         End If
     End Sub
@@ -430,9 +439,12 @@ Partial Public Class NewUser
         If SQL.HasException(True) Then Exit Sub
         If SQL.RecordCount = 0 Then
             cb_TP_nq.Text = ""
+            cb_TP_nq.SelectedIndex = -1
             cb_QH_nq.Text = ""
+            cb_QH_nq.SelectedIndex = -1
             cb_QH_nq.Enabled = False
             cb_PX_nq.Text = ""
+            cb_PX_nq.SelectedIndex = -1
             cb_PX_nq.Enabled = False
             txt_code_TP_nq.Text = ""
 
@@ -444,7 +456,9 @@ Partial Public Class NewUser
         cb_QH_nq.DataSource = SQL.DBDT
         cb_QH_nq.DisplayMember = "Quan_Huyen"
         cb_QH_nq.Text = ""
+        cb_QH_nq.SelectedIndex = -1
         cb_PX_nq.Text = ""
+        cb_PX_nq.SelectedIndex = -1
         txt_code_QH_nq.Text = ""
         txt_code_PX_nq.Text = ""
         cb_QH_nq.Enabled = True
@@ -465,6 +479,7 @@ Partial Public Class NewUser
         cb_PX_nq.DisplayMember = "Phuong_Xa"
         cb_PX_nq.ValueMember = "Phuong_Xa"
         cb_PX_nq.Text = ""
+        cb_PX_nq.SelectedIndex = -1
         txt_code_PX_nq.Text = ""
         cb_PX_nq.Enabled = True
 
@@ -482,7 +497,9 @@ Partial Public Class NewUser
         If SQL.HasException(True) Then Exit Sub
         If SQL.RecordCount = 0 Then
             cb_QH_nq.Text = ""
+            cb_QH_nq.SelectedIndex = -1
             cb_PX_nq.Text = ""
+            cb_PX_nq.SelectedIndex = -1
             cb_PX_nq.Enabled = False
             txt_code_QH_nq.Text = ""
         End If
@@ -493,6 +510,7 @@ Partial Public Class NewUser
         If SQL.HasException(True) Then Exit Sub
         If SQL.RecordCount = 0 Then
             cb_PX_nq.Text = ""
+            cb_PX_nq.SelectedIndex = -1
             txt_code_PX_nq.Text = ""
         End If
     End Sub
@@ -522,6 +540,7 @@ Partial Public Class NewUser
         cb_chucvu.DataSource = SQL.DBDT
         cb_chucvu.DisplayMember = "Chuc_vu"
         cb_chucvu.Text = ""
+        cb_chucvu.SelectedIndex = -1
         txt_posion.Text = ""
 
     End Sub
@@ -538,7 +557,9 @@ Partial Public Class NewUser
         If SQL.HasException(True) Then Exit Sub
         If SQL.RecordCount = 0 Then
             cb_phongban.Text = ""
+            cb_phongban.SelectedIndex = -1
             cb_chucvu.Text = ""
+            cb_chucvu.SelectedIndex = -1
         End If
     End Sub
 #End Region
@@ -569,6 +590,7 @@ Partial Public Class NewUser
         If SQL.HasException(True) Then Exit Sub
         If SQL.RecordCount = 0 Then
             cb_chucvu.Text = ""
+            cb_chucvu.SelectedIndex = -1
         End If
     End Sub
 #End Region

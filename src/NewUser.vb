@@ -187,6 +187,7 @@ Partial Public Class NewUser
         ' Binding selects the first row, so Text is cleared afterwards to start with no round
         ' chosen.
         cb_lanhdld.Text = ""
+        cb_lanhdld.SelectedIndex = -1
     End Sub
 
     Private Sub khoitao_sothangthuviec()
@@ -245,6 +246,7 @@ Partial Public Class NewUser
         cb_phongban.DisplayMember = "Bo_phan"
         ' No department is preselected; the user must pick one.
         cb_phongban.Text = ""
+        cb_phongban.SelectedIndex = -1
     End Sub
 
     Private Sub khoitao_quoctich()
@@ -271,6 +273,7 @@ Partial Public Class NewUser
         cb_TP_tt.Text = "Tỉnh Quảng Nam"
 
         cb_QH_tt.Text = "" 'Code quận huyện
+        cb_QH_tt.SelectedIndex = -1
         txt_code_QH_tt.Text = ""
 
         txt_code_PX_tt.Text = ""  'code phường xã
@@ -291,8 +294,10 @@ Partial Public Class NewUser
         cb_TP_nq.DisplayMember = "Tinh_TP"
 
         cb_TP_nq.Text = ""
+        cb_TP_nq.SelectedIndex = -1
 
         cb_QH_nq.Text = "" 'Code quận huyện
+        cb_QH_nq.SelectedIndex = -1
         txt_code_QH_nq.Text = ""
 
         txt_code_PX_nq.Text = ""  'code phường xã

@@ -47,7 +47,7 @@ Public Class FamilyTests
                 Assert.Equal("Trần Văn Hộ", f.txt_hovaten_ch.Text)
                 Assert.Equal("01/02/1990", f.txt_ngaysinh_ch.Text)
                 f.txt_mahokhau.Text = "HK-77"
-                f.cb_quanhe_1.Text = "Vợ"
+                f.cb_quanhe_1.SelectedIndex = 0 ' "Vợ", the first of the list, picked as a user picks it
                 f.txt_hovaten_1.Text = "Lê Thị Vợ"
                 f.txt_ngaysinh_1.Text = "05/03/1992"
                 f.Radio_nu_1.Checked = True

@@ -12,13 +12,8 @@ Public Class NewUserTests
         GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>
-    ''' Picks an entry of a list as the user does. Mono raises no change for the entry already
-    ''' selected (a list just bound stands on its first row with its text cleared), so the list is
-    ''' first left without a choice.
-    ''' </summary>
+    ''' <summary>Picks an entry of a list as the user does.</summary>
     Private Shared Sub Chon(cb As ComboBox, mục As String)
-        cb.SelectedIndex = -1
         cb.SelectedIndex = cb.FindStringExact(mục)
     End Sub
 
@@ -254,6 +249,29 @@ Public Class NewUserTests
                 Dong()
             End Try
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub FirstEntryOfAFreshListCanBePicked()
+        Dim f = MoManHinh()
+        Try
+            ' The screen opens on Tỉnh Quảng Nam with its districts loaded and none chosen; a
+            ' mistyped district is cleared on leaving, and the first one can then be picked again.
+            For lan = 1 To 2
+                f.cb_QH_tt.SelectedIndex = 0
+                Assert.NotEqual("", f.txt_code_QH_tt.Text)
+                Assert.True(f.cb_PX_tt.Enabled)
+                Assert.NotEmpty(CType(f.cb_PX_tt.DataSource, DataTable).Rows)
+                f.cb_QH_tt.Text = "Không có"
+                Roi(f.cb_QH_tt)
+                Assert.Equal("", f.txt_code_QH_tt.Text)
+            Next
+            Chon(f.cb_phongban, "Lễ tân")
+            f.cb_chucvu.SelectedIndex = 0
+            Assert.Equal("Front Office Manager", f.txt_posion.Text)
+        Finally
+            Dong()
+        End Try
     End Sub
 
     <Fact>
