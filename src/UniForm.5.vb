@@ -64,7 +64,10 @@ Partial Public Class UniForm
         SQL.AddParam("@donvi", Trim(txt_donvitinh.Text))
         SQL.AddParam("@ngay", CDate(txt_ngaykhaibao.Text))
         SQL.AddParam("@lock", cb_lock_kb.Checked)
-        SQL.ExecQuery("UPDATE UniForm_ID SET Name_Un = @ten, Size = @size, Giatien = @gia, Donvi = @donvi, Ngaynhap = @ngay, Lock = @lock WHERE ID_Un = @id ;")
+        ' The receipts and issues carry the type's name and size too, and the stock list matches
+        ' issues on them, so they follow the type.
+        SQL.ExecQuery("UPDATE UniForm_ID SET Name_Un = @ten, Size = @size, Giatien = @gia, Donvi = @donvi, Ngaynhap = @ngay, Lock = @lock WHERE ID_Un = @id ;" &
+                      "UPDATE UniForm_kho SET Name_Un = @ten, Size = @size WHERE ID_Un = @id ; UPDATE UniForm_xuat SET Name_Un = @ten, Size = @size WHERE ID_Un = @id ;")
         If SQL.HasException(True) Then Exit Sub
         LogAdd(Userlogin, "Sửa đồng phục [" & txt_madp.Text & "] " & Trim(txt_tendp.Text))
         MessageBox.Show("Đã lưu đồng phục thành công!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)

@@ -549,7 +549,6 @@ Partial Public Class UniForm
 
         gr_dphienco.Visible = False
         gr_dsdp.Visible = True
-        gr_xuatkho.Visible = False
 
         Panel_hoantra.Visible = False
         Panel_khaibao.Visible = False
@@ -571,6 +570,15 @@ Partial Public Class UniForm
         Call LoadLv_id()
         ' The issue code is recomputed from the codes saved so far each time the tab opens.
         Call Loadmaxuatkho()
+
+        ' The issues list lies under the tree, over the ticked-staff list, so that an issue can be
+        ' picked and saved with the tree and the stock list still in view.
+        gr_xuatkho.Location = New Point(3, 446)
+        gr_xuatkho.Size = New Size(330, 185)
+        gr_xuatkho.Parent = img_bg
+        gr_xuatkho.BackColor = Color.Transparent
+        gr_xuatkho.BringToFront()
+        Call Loaddsxk()
 
         Panel_xuatkho.Size = New System.Drawing.Size(518, 499)
         Panel_xuatkho.Location = New System.Drawing.Point(339, 115)

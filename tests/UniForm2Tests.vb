@@ -159,6 +159,26 @@ Public Class UniForm2Tests
     End Sub
 
     <Fact>
+    Public Sub AnIssuePickedOnTheIssueTabIsChangedAndSaved()
+        NhapSan(20)
+        Chay("INSERT INTO UniForm_xuat (ID_Xuat, ID_Un, Name_Un, User_ID, User_Name, Soluong, Size, Ngayxuat, Refurn, Soluongmat, Tienmat) VALUES " &
+             "('" & Thang & "X901', 'DP007', 'Áo kho', '91001', 'Đỗ Văn Giang', 3, 'M', CURRENT_DATE, false, 0, 0);")
+        Dim f = MoManHinh()
+        f.btn_xuatkho.PerformClick()
+        Assert.True(f.lv_xk.Visible)
+        BamVao(f.lv_xk, 7, Thang & "X901")
+        Assert.Equal({Thang & "X901", "DP007", "91001", "Đỗ Văn Giang", "3", "M"}, {f.txt_maxuat.Text, f.txt_madp_xk.Text, f.txt_manv_xk.Text, f.txt_tennv_xk.Text, f.txt_soluong_xk.Text, f.txt_size_xk.Text})
+        f.txt_soluong_xk.Text = "5"
+        Using hop As New MsgBoxes
+            f.btn_save_xk.PerformClick()
+            Assert.Equal("Đã lưu xuất kho thành công!", hop.LastText())
+        End Using
+        Assert.Equal("5", Mot("SELECT Soluong FROM UniForm_xuat WHERE ID_Xuat = '" & Thang & "X901'")(0).ToString())
+        Assert.Equal({"DP007", "Áo kho", "M", "20", "5", "15"}, Ton(f, "DP007"))
+        Assert.True(DaGhi("Sửa xuất kho [" & Thang & "X901]"))
+    End Sub
+
+    <Fact>
     Public Sub ReturnWithOneLostRecordsTheLossAndItsCompensation()
         NhapSan(20)
         Chay("INSERT INTO UniForm_xuat (ID_Xuat, ID_Un, Name_Un, User_ID, User_Name, Soluong, Size, Ngayxuat, Refurn, Soluongmat, Tienmat) VALUES " &
@@ -184,10 +204,15 @@ Public Class UniForm2Tests
     End Sub
 
     <Fact>
-    Public Sub ALockedTypeIsChangedOnlyWithPermisson()
-        Chay("UPDATE UniForm_ID SET Lock = true WHERE ID_Un = 'DP007';")
+    Public Sub ALockedTypeIsChangedOnlyWithPermissonAndKeepsItsStockFigures()
+        NhapSan(20)
+        Chay("UPDATE UniForm_ID SET Lock = true WHERE ID_Un = 'DP007';" &
+             "INSERT INTO UniForm_xuat (ID_Xuat, ID_Un, Name_Un, User_ID, User_Name, Soluong, Size, Ngayxuat, Refurn, Soluongmat, Tienmat) VALUES " &
+             "('" & Thang & "X901', 'DP007', 'Áo kho', '91001', 'Đỗ Văn Giang', 3, 'M', CURRENT_DATE, false, 0, 0)," &
+             "('" & Thang & "X902', 'DP007', 'Áo kho', '91002', 'Vũ Thị Hoa', 2, 'M', CURRENT_DATE, true, 1, 150000);")
         Permisson = False
         Dim f = MoManHinh()
+        Assert.Equal({"DP007", "Áo kho", "M", "20", "3", "16"}, Ton(f, "DP007"))
         BamVao(f.lv_id, 0, "DP007")
         Assert.True(f.cb_lock_kb.Checked)
         Assert.False(f.btn_Save.Visible)
@@ -202,11 +227,13 @@ Public Class UniForm2Tests
         BamVao(f.lv_id, 0, "DP007")
         Assert.True(f.btn_Save.Visible)
         f.txt_tendp.Text = "Áo đổi"
+        f.radio_l_kb.Checked = True
         Using hop As New MsgBoxes
             f.btn_Save.PerformClick()
             Assert.Equal("Đã lưu đồng phục thành công!", hop.LastText())
         End Using
         Assert.Equal("Áo đổi", Mot("SELECT Name_Un FROM UniForm_ID WHERE ID_Un = 'DP007'")(0).ToString())
-        Assert.Equal({"DP007", "Áo đổi", "M", "0", "0", "0"}, Ton(f, "DP007"))
+        Assert.Equal({"DP007", "Áo đổi", "L", "20", "3", "16"}, Ton(f, "DP007"))
+        Assert.Equal("Áo đổi L", Mot("SELECT Name_Un || ' ' || Size FROM UniForm_kho WHERE ID_Un = 'DP007'")(0).ToString())
     End Sub
 End Class

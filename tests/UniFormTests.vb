@@ -121,10 +121,10 @@ Public Class UniFormTests
     Public Sub EachTabShowsItsPanelTitleAndLists()
         Dim f = MoManHinh()
         Dim tabs = {
-            (f.btn_nhapkho, f.Panel_nhapkho, "NHẬP KHO ĐỒNG PHỤC", f.gr_dphienco),
-            (f.btn_xuatkho, f.Panel_xuatkho, "XUẤT KHO ĐỒNG PHỤC", f.gr_caythumuc),
-            (f.btn_hoantra, f.Panel_hoantra, "HOÀN TRẢ ĐỒNG PHỤC", f.gr_xuatkho),
-            (f.btn_khaibao, f.Panel_khaibao, "KHAI BÁO ĐỒNG PHỤC", f.gr_caythumuc)}
+            (f.btn_nhapkho, f.Panel_nhapkho, "NHẬP KHO ĐỒNG PHỤC", {f.gr_dphienco}),
+            (f.btn_xuatkho, f.Panel_xuatkho, "XUẤT KHO ĐỒNG PHỤC", {f.gr_caythumuc, f.gr_xuatkho}),
+            (f.btn_hoantra, f.Panel_hoantra, "HOÀN TRẢ ĐỒNG PHỤC", {f.gr_xuatkho}),
+            (f.btn_khaibao, f.Panel_khaibao, "KHAI BÁO ĐỒNG PHỤC", {f.gr_caythumuc})}
         For Each t In tabs
             t.Item1.PerformClick()
             Assert.Equal(t.Item3, f.lb_Title.Text)
@@ -132,8 +132,13 @@ Public Class UniFormTests
                 Assert.Equal(p Is t.Item2, p.Visible)
             Next
             For Each g In {f.gr_caythumuc, f.gr_dphienco, f.gr_xuatkho}
-                Assert.Equal(g Is t.Item4, g.Visible)
+                Assert.Equal(t.Item4.Contains(g), g.Visible)
             Next
+            If t.Item1 Is f.btn_xuatkho Then
+                ' The issues list covers neither the tree nor the stock list.
+                Assert.False(f.gr_xuatkho.Bounds.IntersectsWith(New Rectangle(f.gr_caythumuc.Location + f.tv_ds.Location, f.tv_ds.Size)))
+                Assert.False(f.gr_xuatkho.Bounds.IntersectsWith(f.gr_dsdp.Bounds))
+            End If
             Assert.True(f.gr_dsdp.Visible)
             Assert.Same(f.img_bg, t.Item2.Parent)
             Assert.Equal(Color.FromArgb(158, 155, 155), t.Item1.BackColor)
