@@ -51,6 +51,12 @@ Public Class UniForm2Tests
         Chay("INSERT INTO UniForm_kho (ID_Kho, ID_Un, Name_Un, Soluong, Size, Ngaynhap) VALUES ('" & Thang & "N901', 'DP007', 'Áo kho', " & soluong & ", 'M', CURRENT_DATE);")
     End Sub
 
+    ''' <summary>Issue X901: 3 of DP007 to 91001, not returned.</summary>
+    Private Sub XuatSan()
+        Chay("INSERT INTO UniForm_xuat (ID_Xuat, ID_Un, Name_Un, User_ID, User_Name, Soluong, Size, Ngayxuat, Refurn, Soluongmat, Tienmat) VALUES " &
+             "('" & Thang & "X901', 'DP007', 'Áo kho', '91001', 'Đỗ Văn Giang', 3, 'M', CURRENT_DATE, false, 0, 0);")
+    End Sub
+
     Private Shared Function MoManHinh() As UniForm
         Dim f = Forms.UniForm
         f.Show()
@@ -161,8 +167,7 @@ Public Class UniForm2Tests
     <Fact>
     Public Sub AnIssuePickedOnTheIssueTabIsChangedAndSaved()
         NhapSan(20)
-        Chay("INSERT INTO UniForm_xuat (ID_Xuat, ID_Un, Name_Un, User_ID, User_Name, Soluong, Size, Ngayxuat, Refurn, Soluongmat, Tienmat) VALUES " &
-             "('" & Thang & "X901', 'DP007', 'Áo kho', '91001', 'Đỗ Văn Giang', 3, 'M', CURRENT_DATE, false, 0, 0);")
+        XuatSan()
         Dim f = MoManHinh()
         f.btn_xuatkho.PerformClick()
         Assert.True(f.lv_xk.Visible)
@@ -181,8 +186,7 @@ Public Class UniForm2Tests
     <Fact>
     Public Sub ReturnWithOneLostRecordsTheLossAndItsCompensation()
         NhapSan(20)
-        Chay("INSERT INTO UniForm_xuat (ID_Xuat, ID_Un, Name_Un, User_ID, User_Name, Soluong, Size, Ngayxuat, Refurn, Soluongmat, Tienmat) VALUES " &
-             "('" & Thang & "X901', 'DP007', 'Áo kho', '91001', 'Đỗ Văn Giang', 3, 'M', CURRENT_DATE, false, 0, 0);")
+        XuatSan()
         Dim f = MoManHinh()
         f.btn_hoantra.PerformClick()
         Assert.Equal({"DP007", "Áo kho", "M", "20", "3", "17"}, Ton(f, "DP007"))
@@ -206,9 +210,9 @@ Public Class UniForm2Tests
     <Fact>
     Public Sub ALockedTypeIsChangedOnlyWithPermissonAndKeepsItsStockFigures()
         NhapSan(20)
+        XuatSan()
         Chay("UPDATE UniForm_ID SET Lock = true WHERE ID_Un = 'DP007';" &
              "INSERT INTO UniForm_xuat (ID_Xuat, ID_Un, Name_Un, User_ID, User_Name, Soluong, Size, Ngayxuat, Refurn, Soluongmat, Tienmat) VALUES " &
-             "('" & Thang & "X901', 'DP007', 'Áo kho', '91001', 'Đỗ Văn Giang', 3, 'M', CURRENT_DATE, false, 0, 0)," &
              "('" & Thang & "X902', 'DP007', 'Áo kho', '91002', 'Vũ Thị Hoa', 2, 'M', CURRENT_DATE, true, 1, 150000);")
         Permisson = False
         Dim f = MoManHinh()
