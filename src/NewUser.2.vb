@@ -337,10 +337,13 @@ Partial Public Class NewUser
         If SQL.RecordCount = 0 Then
             cb_TP_tt.Text = ""
             cb_TP_tt.SelectedIndex = -1
+            cb_TP_tt.SelectedIndex = -1 ' a second time: on Mono the first -1 moves a bound list to its first entry
             cb_QH_tt.Text = ""
+            cb_QH_tt.SelectedIndex = -1
             cb_QH_tt.SelectedIndex = -1
             cb_QH_tt.Enabled = False
             cb_PX_tt.Text = ""
+            cb_PX_tt.SelectedIndex = -1
             cb_PX_tt.SelectedIndex = -1
             cb_PX_tt.Enabled = False
             txt_code_TP_tt.Text = ""
@@ -403,7 +406,9 @@ Partial Public Class NewUser
         If SQL.RecordCount = 0 Then
             cb_QH_tt.Text = ""
             cb_QH_tt.SelectedIndex = -1
+            cb_QH_tt.SelectedIndex = -1
             cb_PX_tt.Text = ""
+            cb_PX_tt.SelectedIndex = -1
             cb_PX_tt.SelectedIndex = -1
             cb_PX_tt.Enabled = False
             txt_code_QH_tt.Text = ""
@@ -427,6 +432,7 @@ Partial Public Class NewUser
         If SQL.RecordCount = 0 Then
             cb_PX_tt.Text = ""
             cb_PX_tt.SelectedIndex = -1
+            cb_PX_tt.SelectedIndex = -1
             txt_code_PX_tt.Text = ""
         End If
     End Sub
@@ -440,10 +446,13 @@ Partial Public Class NewUser
         If SQL.RecordCount = 0 Then
             cb_TP_nq.Text = ""
             cb_TP_nq.SelectedIndex = -1
+            cb_TP_nq.SelectedIndex = -1
             cb_QH_nq.Text = ""
+            cb_QH_nq.SelectedIndex = -1
             cb_QH_nq.SelectedIndex = -1
             cb_QH_nq.Enabled = False
             cb_PX_nq.Text = ""
+            cb_PX_nq.SelectedIndex = -1
             cb_PX_nq.SelectedIndex = -1
             cb_PX_nq.Enabled = False
             txt_code_TP_nq.Text = ""
@@ -498,7 +507,9 @@ Partial Public Class NewUser
         If SQL.RecordCount = 0 Then
             cb_QH_nq.Text = ""
             cb_QH_nq.SelectedIndex = -1
+            cb_QH_nq.SelectedIndex = -1
             cb_PX_nq.Text = ""
+            cb_PX_nq.SelectedIndex = -1
             cb_PX_nq.SelectedIndex = -1
             cb_PX_nq.Enabled = False
             txt_code_QH_nq.Text = ""
@@ -510,6 +521,7 @@ Partial Public Class NewUser
         If SQL.HasException(True) Then Exit Sub
         If SQL.RecordCount = 0 Then
             cb_PX_nq.Text = ""
+            cb_PX_nq.SelectedIndex = -1
             cb_PX_nq.SelectedIndex = -1
             txt_code_PX_nq.Text = ""
         End If
@@ -558,7 +570,9 @@ Partial Public Class NewUser
         If SQL.RecordCount = 0 Then
             cb_phongban.Text = ""
             cb_phongban.SelectedIndex = -1
+            cb_phongban.SelectedIndex = -1
             cb_chucvu.Text = ""
+            cb_chucvu.SelectedIndex = -1
             cb_chucvu.SelectedIndex = -1
         End If
     End Sub
@@ -591,6 +605,8 @@ Partial Public Class NewUser
         If SQL.RecordCount = 0 Then
             cb_chucvu.Text = ""
             cb_chucvu.SelectedIndex = -1
+            cb_chucvu.SelectedIndex = -1
+            txt_posion.Text = "" ' the first -1 above showed the first position's code
         End If
     End Sub
 #End Region

@@ -17,6 +17,13 @@ Public Class NewUserTests
         cb.SelectedIndex = cb.FindStringExact(mục)
     End Sub
 
+    ''' <summary>Types into a list's box as the user does: on Mono a key press drops its selection.</summary>
+    Private Shared Sub Go(cb As ComboBox, chu As String)
+        cb.Text = chu
+        Dim o = GetType(ComboBox).GetField("textbox_ctrl", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(cb)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, {New KeyPressEventArgs(chu(0))})
+    End Sub
+
     Private Shared Sub DienDayDu(f As NewUser, ma As String)
         f.txt_masonv.Text = ma
         f.txt_hovaten.Text = "Nguyễn Văn An"
@@ -269,6 +276,55 @@ Public Class NewUserTests
             Chon(f.cb_phongban, "Lễ tân")
             f.cb_chucvu.SelectedIndex = 0
             Assert.Equal("Front Office Manager", f.txt_posion.Text)
+        Finally
+            Dong()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AMistypedEntryAfterAPickLeavesItsBoxEmptyAndThePickCanBeMadeAgain()
+        Dim f = MoManHinh()
+        Try
+            Chon(f.cb_TP_tt, "Thành phố Đà Nẵng")
+            Chon(f.cb_QH_tt, "Quận Sơn Trà")
+            Chon(f.cb_PX_tt, "Phường Phước Mỹ")
+            Dim ma = f.txt_code_QH_tt.Text
+            Go(f.cb_QH_tt, "Quận Không Có")
+            Roi(f.cb_QH_tt)
+            Assert.Equal(-1, f.cb_QH_tt.SelectedIndex)
+            Assert.Equal("", f.cb_QH_tt.Text & f.cb_PX_tt.Text)
+            Assert.Equal("", f.txt_code_QH_tt.Text)
+            Assert.False(f.cb_PX_tt.Enabled)
+            Chon(f.cb_QH_tt, "Quận Sơn Trà")
+            Assert.Equal(ma, f.txt_code_QH_tt.Text)
+            Assert.True(f.cb_PX_tt.Enabled)
+            Assert.NotEmpty(CType(f.cb_PX_tt.DataSource, DataTable).Rows)
+
+            Chon(f.cb_TP_nq, "Tỉnh Quảng Nam")
+            Chon(f.cb_QH_nq, "Thành phố Tam Kỳ")
+            Chon(f.cb_PX_nq, "Phường Tân Thạnh")
+            ma = f.txt_code_TP_nq.Text
+            Go(f.cb_TP_nq, "Tỉnh Không Có")
+            Roi(f.cb_TP_nq)
+            Assert.Equal(-1, f.cb_TP_nq.SelectedIndex)
+            Assert.Equal("", f.cb_TP_nq.Text & f.cb_QH_nq.Text & f.cb_PX_nq.Text)
+            Assert.Equal("", f.txt_code_TP_nq.Text)
+            Assert.False(f.cb_QH_nq.Enabled)
+            Chon(f.cb_TP_nq, "Tỉnh Quảng Nam")
+            Assert.Equal(ma, f.txt_code_TP_nq.Text)
+            Assert.True(f.cb_QH_nq.Enabled)
+
+            Chon(f.cb_phongban, "Lễ tân")
+            f.cb_chucvu.SelectedIndex = 1
+            Dim chucvu = f.cb_chucvu.Text
+            Dim posion = f.txt_posion.Text
+            Go(f.cb_chucvu, "Thủ kho")
+            Roi(f.cb_chucvu)
+            Assert.Equal(-1, f.cb_chucvu.SelectedIndex)
+            Assert.Equal("", f.cb_chucvu.Text)
+            Assert.Equal("", f.txt_posion.Text)
+            Chon(f.cb_chucvu, chucvu)
+            Assert.Equal(posion, f.txt_posion.Text)
         Finally
             Dong()
         End Try
