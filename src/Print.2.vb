@@ -11,6 +11,7 @@ Partial Public Class Print
     ''' month, then prints or previews it, logs the action and keeps only the chosen file types.
     ''' </summary>
     Private Sub btn_print_offer_Click(sender As Object, e As EventArgs) Handles btn_print_offer.Click
+        Dim WordApp As Word.Application
         ' The literal "  /  /" counts as an unfilled start date.
         If NewUser.txt_luongthuviec.Text = "" Or NewUser.txt_ngaythuviec.Text = "  /  /" Or NewUser.lb_luongthuviec.Text = "" Then
             MessageBox.Show("Thông tin về lương thử việc, ngày thử việc, lương thử việc chưa cập nhật!", "THÔNG BÁO",
@@ -18,7 +19,7 @@ Partial Public Class Print
                                         MessageBoxDefaultButton.Button1)
         Else
             threadlic(Loading)
-            Dim WordApp As New Word.Application With {
+            WordApp = New Word.Application With {
                             .Visible = False
                         }
             ' Any failure while opening the template, not only a locked file, is reported as the
@@ -28,8 +29,8 @@ Partial Public Class Print
 
             WordDoc = WordApp.ActiveDocument
 
-            ' From here until err_2 is set, any error goes to err_line4. That includes a start
-            ' date that CDate cannot parse and a failed CreateDirectory.
+            ' From here until the folder is looked for, any error while filling goes to
+            ' err_line4.
             On Error GoTo err_line4
 
             With WordDoc.Content.Find
@@ -82,6 +83,8 @@ Partial Public Class Print
             Loop
             ' The output folder is Export\year\month, with the month not zero-padded. A start date
             ' in March 2024 gives Export\2024\3. CDate parses the text with the current culture.
+            ' A start date that CDate cannot parse, or a failed CreateDirectory, shows its own error.
+            On Error GoTo err_3
             If IO.Directory.Exists(Application.StartupPath & "\Export\" & Year(CDate(NewUser.txt_ngaythuviec.Text)) & "\" & Month(CDate(NewUser.txt_ngaythuviec.Text))) Then
                 ' err_2 is set only just before saving, so any save failure shows the file-in-use
                 ' message for the .docx path.
@@ -101,6 +104,9 @@ Partial Public Class Print
             WordApp.Quit()
             WordApp = Nothing
             threadstop()
+            ' Word is closed: a later failure (loading, printing, logging, deleting) shows its own
+            ' error.
+            On Error GoTo err_3
             Spire.License.LicenseProvider.SetLicenseKey("YOUR_SPIRE_LICENSE_KEY")
             Dim document As Document = New Document()
             ' This reads the .docx saved above, so the .docx save must stay ahead of this line
@@ -162,20 +168,26 @@ Partial Public Class Print
         ' Keeps the success path from falling into the error handlers below.
         Exit Sub
 err_1:
+        dongword(WordApp)
         MessageBox.Show("File " & Application.StartupPath & "\Form\" & "Harbor View - Offer Letter 2022.docx" & " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO",
                                         MessageBoxButtons.OK, MessageBoxIcon.Error,
                                         MessageBoxDefaultButton.Button1)
         Exit Sub
 err_2:
+        dongword(WordApp)
         MessageBox.Show("File " & Application.StartupPath & "\Export\" & Year(CDate(NewUser.txt_ngaythuviec.Text)) & "\" & Month(CDate(NewUser.txt_ngaythuviec.Text)) & "\Harbor View - Offer Letter_" & NewUser.txt_hovaten.Text & ".docx" & " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO",
                                         MessageBoxButtons.OK, MessageBoxIcon.Error,
                                         MessageBoxDefaultButton.Button1)
         Exit Sub
 err_line4:
+        dongword(WordApp)
         MessageBox.Show("Phiên bản Excel bạn đang dùng không phù hợp hoặc chưa Active. Vui lòng thử lại", "THÔNG BÁO",
                                                        MessageBoxButtons.OK, MessageBoxIcon.Error,
                                                        MessageBoxDefaultButton.Button1)
         Exit Sub
+err_3:
+        dongword(WordApp)
+        MessageBox.Show(Err.Description, "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
     End Sub
 
 End Class

@@ -26,13 +26,15 @@ Partial Public Class Print
                 docbook = app.ActiveDocument
                 ' CDate parses with the current Windows culture, so the day/month order of the
                 ' masked text follows the machine's settings.
+                ' A start date that CDate cannot parse shows its own error.
+                On Error GoTo L5
                 Dim hdld1bd As Date = CDate(NewUser.txt_ngayhdld1.Text)
 
                 If NewUser.cb_loaihdld1.Text = "Không thời hạn" Then
                     TYPEHDLD = "Không thời hạn"
                     TYPEHDLDE = "Indefinite"
                 Else
-                    TYPEHDLD = "Có thời hạn" + NewUser.cb_loaihdld1.Text
+                    TYPEHDLD = "Có thời hạn " + NewUser.cb_loaihdld1.Text
                     ' Val reads only the leading number, so "2 năm" gives "Valid for 2 years".
                     ' Text that does not start with a digit gives 0.
                     TYPEHDLDE = "Valid for " & Val(NewUser.cb_loaihdld1.Text) & " years"
@@ -207,6 +209,9 @@ L1:             With docbook.Content.Find
             app.Quit()
             app = Nothing
             threadstop()
+            ' Word is closed: a later failure (loading, printing, logging, deleting) shows its own
+            ' error.
+            On Error GoTo L5
 
 
             ' Spire reopens the .docx just saved and prints it, so that file must still exist at
@@ -266,11 +271,17 @@ L1:             With docbook.Content.Find
             End If
             ' Exit Sub keeps the success path from running into the error labels below.
             Exit Sub
-L2:         MessageBox.Show("File " + Application.StartupPath + "\Form\Lotus Garden - Offer Letter 2022.docx" + " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+L2:         dongword(app)
+            MessageBox.Show("File " + Application.StartupPath + "\Form\Lotus Garden - Offer Letter 2022.docx" + " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
-L3:         MessageBox.Show("File " + Application.StartupPath & "\Export\" & Year(CDate(NewUser.txt_ngayhdld1.Text)) & "\" & Month(CDate(NewUser.txt_ngayhdld1.Text)) & "\Lotus Garden - Offer Letter_" & NewUser.txt_hovaten.Text + ".docx" + " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+L3:         dongword(app)
+            MessageBox.Show("File " + Application.StartupPath & "\Export\" & Year(CDate(NewUser.txt_ngayhdld1.Text)) & "\" & Month(CDate(NewUser.txt_ngayhdld1.Text)) & "\Lotus Garden - Offer Letter_" & NewUser.txt_hovaten.Text + ".docx" + " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
-L4:         MessageBox.Show("Phiên bản Excel bạn đang dùng không phù hợp hoặc chưa Active. Vui lòng thử lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+L4:         dongword(app)
+            MessageBox.Show("Phiên bản Excel bạn đang dùng không phù hợp hoặc chưa Active. Vui lòng thử lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+L5:         dongword(app)
+            MessageBox.Show(Err.Description, "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End If
     End Sub
 End Class

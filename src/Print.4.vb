@@ -27,6 +27,8 @@ Partial Public Class Print
             doc = wordApp.ActiveDocument
 
             Dim ngayky_hdld3 As Date
+            ' A signing date that CDate cannot parse shows its own error.
+            On Error GoTo L5
             ngayky_hdld3 = CDate(NewUser.txt_ngayhdld3.Text)
 
             Dim Director, Posiondirector, Posiondirector_E, SingBy, PosionBy, PosionBy_E As String
@@ -36,7 +38,7 @@ Partial Public Class Print
                 typehdld_store = "Không thời hạn"
                 typehdld3_e = "Indefinite"
             Else
-                typehdld_store = "Có thời hạn" & NewUser.cb_loaihdld3.Text
+                typehdld_store = "Có thời hạn " & NewUser.cb_loaihdld3.Text
                 typehdld3_e = "Valid for " & Val(NewUser.cb_loaihdld3.Text) & " years"
             End If
             If rd_bhxh.Checked = True Then
@@ -181,6 +183,9 @@ Partial Public Class Print
             wordApp = Nothing
 
             threadstop()
+            ' Word is closed: a later failure (loading, printing, logging, deleting) shows its own
+            ' error.
+            On Error GoTo L5
         End With
 
 
@@ -229,12 +234,19 @@ Partial Public Class Print
         End If
         Exit Sub
 L2:
+        dongword(wordApp)
         MessageBox.Show("File " & Application.StartupPath & "\Form\Sample Resort - Offer Letter 2022.docx đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Exit Sub
 L3:
+        dongword(wordApp)
         MessageBox.Show("File " & Application.StartupPath & "\Export\" & Year(NewUser.txt_ngayhdld3.Text) & "\" & Month(NewUser.txt_ngayhdld3.Text) & "\Sample Resort - Offer Letter_" & NewUser.txt_hovaten.Text & ".docx" & " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Exit Sub
 L4:
+        dongword(wordApp)
         MessageBox.Show("Phiên bản Excel bạn đang dùng không phù hợp hoặc chưa Active. Vui lòng thử lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Exit Sub
+L5:
+        dongword(wordApp)
+        MessageBox.Show(Err.Description, "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
     End Sub
 End Class

@@ -17,7 +17,8 @@ Partial Public Class Print
         doc = wApp.Documents.Open(Application.StartupPath & "\Form\Maple Court - Resignation 2022.docx")
         doc = wApp.ActiveDocument
         ' The text is converted to a date using the current culture. The same text is converted
-        ' again by every Year and Month call below.
+        ' again by every Year and Month call below. A text that is no date shows its own error.
+        On Error GoTo ex4
         Dim ngay As DateTime = NewUser.txt_ngaykethuc.Text
         Dim diachi As String
         Dim tendirector As String
@@ -140,6 +141,9 @@ Partial Public Class Print
         wApp.Quit()
         wApp = Nothing
         threadstop()
+        ' Word is closed: a later failure (loading, printing, logging, deleting) shows its own
+        ' error.
+        On Error GoTo ex4
         Spire.License.LicenseProvider.SetLicenseKey("YOUR-SPIRE-LICENSE-KEY")
         Dim saveDoc As New Spire.Doc.Document()
         saveDoc.LoadFromFile(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text) & "\Maple Court - Resignation_" & NewUser.txt_hovaten.Text & ".docx")
@@ -196,14 +200,19 @@ Partial Public Class Print
 
         Exit Sub
 ex:
+        dongword(wApp)
         MessageBox.Show("File " & Application.StartupPath & "\Form\Maple Court - Resignation 2022.docx" & " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Exit Sub
 ex2:
+        dongword(wApp)
         MessageBox.Show("File " & Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text) & "\Maple Court - Resignation_" & NewUser.txt_hovaten.Text & ".docx" & " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Exit Sub
 ex3:
+        dongword(wApp)
         MessageBox.Show("Phiên bản Excel bạn đang dùng không phù hợp hoặc chưa Active. Vui lòng thử lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-
-
+        Exit Sub
+ex4:
+        dongword(wApp)
+        MessageBox.Show(Err.Description, "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
     End Sub
 End Class

@@ -88,6 +88,9 @@ Partial Public Class Print
         wApp.Quit()
         wApp = Nothing
         threadstop()
+        ' Word is closed: a later failure (loading, printing, logging, deleting) shows its own
+        ' error.
+        On Error GoTo ex4
         Spire.License.LicenseProvider.SetLicenseKey("YOUR-SPIRE-LICENSE-KEY")
         Dim saveDoc As New Spire.Doc.Document()
         saveDoc.LoadFromFile(tenfile & ".docx")
@@ -128,12 +131,19 @@ Partial Public Class Print
         End If
         Exit Sub
 ex:
+        dongword(wApp)
         MessageBox.Show("File " & Application.StartupPath & "\Form\Harbor View - Salary 2022.docx" & " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Exit Sub
 ex2:
+        dongword(wApp)
         MessageBox.Show("File " & Application.StartupPath & "\Export\" & Year(Today) & "\" & Month(Today) & "\Harbor View - Salary_" & NewUser.txt_hovaten.Text & ".docx" & " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Exit Sub
 ex3:
+        dongword(wApp)
         MessageBox.Show("Phiên bản Excel bạn đang dùng không phù hợp hoặc chưa Active. Vui lòng thử lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Exit Sub
+ex4:
+        dongword(wApp)
+        MessageBox.Show(Err.Description, "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
     End Sub
 End Class

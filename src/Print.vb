@@ -38,5 +38,13 @@ Partial Public Class Print
     Private Sub Print_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         khoitaodulieu()
     End Sub
+    ''' <summary>
+    ''' On a print handler's error path: quits Word without saving while it is still open, which
+    ''' closes its document, and stops the loading screen.
+    ''' </summary>
+    Private Sub dongword(app As Microsoft.Office.Interop.Word.Application)
+        If app IsNot Nothing Then app.Quit(SaveChanges:=False)
+        threadstop()
+    End Sub
 
 End Class

@@ -28,7 +28,7 @@ Namespace Microsoft.Office.Interop.Word
             Documents = New Documents(Me)
         End Sub
 
-        Public Sub Quit()
+        Public Sub Quit(Optional SaveChanges As Object = Nothing)
             ActiveDocument = Nothing
         End Sub
     End Class

@@ -134,6 +134,25 @@ Public Class PrintTests
         Assert.True(DaGhiLog("XÁC NHẬN LƯƠNG"))
     End Sub
 
+    ''' <summary>
+    ''' The date checks let year 0000 through, but no date has it: the handler names that error,
+    ''' and the loading screen it started is gone.
+    ''' </summary>
+    <Theory>
+    <InlineData("btn_print_offer", "txt_ngaythuviec")>
+    <InlineData("btn_print_contact_1", "txt_ngayhdld1")>
+    <InlineData("btn_print_contact_3", "txt_ngayhdld3")>
+    <InlineData("btn_print_leave", "txt_ngaykethuc")>
+    Public Sub AnUnreadableDateShowsItsOwnErrorAndEndsTheLoadingScreen(nut As String, truong As String)
+        Dim f = MoPrint()
+        Forms.NewUser.Controls.Find(truong, True).Single().Text = "15/03/0000"
+        Using hop As New MsgBoxes
+            DirectCast(f.Controls.Find(nut, True).Single(), Button).PerformClick()
+            Assert.Contains("15/03/0000", hop.LastText())
+        End Using
+        Assert.False(lenh.IsAlive)
+    End Sub
+
     <Theory>
     <InlineData("btn_print_offer", "txt_ngaythuviec", "Thông tin về lương thử việc, ngày thử việc, lương thử việc chưa cập nhật!")>
     <InlineData("btn_print_leave", "txt_ngaykethuc", "Thông tin về Họ tên nhân viên, ngày nghỉ việc, số quyết định nghỉ việc chưa được cập nhật !")>
