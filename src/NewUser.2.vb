@@ -620,10 +620,11 @@ Partial Public Class NewUser
     ''' <summary>
     ''' Setting Text inside its own TextChanged raises the event once more. On that second pass the
     ''' formatted text parses to the same number, so it stops there. CDbl takes the group separators
-    ''' it has just inserted, so 12345 shows as "12,345" where the comma is the separator.
+    ''' it has just inserted, so 12345 shows as "12,345" where the comma is the separator. Text that
+    ''' is not a number yet, such as a lone ".", is left as typed.
     ''' </summary>
     Private Sub txt_luongthuviec_TextChanged(sender As Object, e As EventArgs) Handles txt_luongthuviec.TextChanged
-        If txt_luongthuviec.Text = "" Then
+        If Not IsNumeric(txt_luongthuviec.Text) Then
         Else
             Dim Getluong As Double = CDbl(txt_luongthuviec.Text)
             ' The "#" pattern prints nothing for zero and has no decimal places. Typing "0"
@@ -643,7 +644,7 @@ Partial Public Class NewUser
     End Sub
 
     Private Sub txt_luongchinhthuc_TextChanged(sender As Object, e As EventArgs) Handles txt_luongchinhthuc.TextChanged
-        If txt_luongchinhthuc.Text = "" Then
+        If Not IsNumeric(txt_luongchinhthuc.Text) Then
         Else
 
             Dim Getluong As Double = CDbl(txt_luongchinhthuc.Text)
@@ -659,7 +660,7 @@ Partial Public Class NewUser
     End Sub
 
     Private Sub txt_luongbhxh_TextChanged(sender As Object, e As EventArgs) Handles txt_luongbhxh.TextChanged
-        If txt_luongbhxh.Text = "" Then
+        If Not IsNumeric(txt_luongbhxh.Text) Then
         Else
             Dim Getluong As Double = CDbl(txt_luongbhxh.Text)
             txt_luongbhxh.Text = Getluong.ToString("###,###,###")

@@ -4,7 +4,7 @@ Partial Public Class UniForm
     Inherits System.Windows.Forms.Form
 
     Private Sub txt_tiendenbu_ht_TextChanged(sender As Object, e As EventArgs) Handles txt_tiendenbu_ht.TextChanged
-        If (Not txt_tiendenbu_ht.Text = "") Then
+        If IsNumeric(txt_tiendenbu_ht.Text) Then
             Dim str As Double = CDbl(txt_tiendenbu_ht.Text)
             ' Format "###,###,###" shows 1234567 as "1,234,567" with the culture's separator, and
             ' shows 0 as an empty box. Setting Text raises this handler again.
@@ -250,9 +250,10 @@ Partial Public Class UniForm
             TypeReport = 2
             Dim dt As New DataTable
             ' The subquery puts the grand total of Tienmat into a VND column on every returned
-            ' row, so row 0 alone supplies the total for the amount in words.
+            ' row, so row 0 alone supplies the total for the amount in words. With no returned row,
+            ' an empty row stands in and the words stay blank.
             dt = SQL.truyvan("Select (Select SUM(Tienmat) From UniForm_Xuat where Refurn = 'True') As VND, * From UniForm_xuat where Refurn = 'True'  ", SQL.DBCon)
-            Dim row As DataRow = dt.Rows(0)
+            Dim row As DataRow = If(dt.Rows.Count > 0, dt.Rows(0), dt.NewRow())
             Dim rpt As New Refurn_Report_crypto()
 
 

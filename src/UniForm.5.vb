@@ -546,7 +546,7 @@ Partial Public Class UniForm
     End Sub
 
     Private Sub txt_dongia_TextChanged(sender As Object, e As EventArgs) Handles txt_dongia.TextChanged
-        If (Not txt_dongia.Text = "") Then
+        If IsNumeric(txt_dongia.Text) Then
             Dim str As Double = CDbl(txt_dongia.Text)
             txt_dongia.Text = str.ToString("###,###,###")
             txt_dongia.SelectionStart = txt_dongia.Text.Length
@@ -554,7 +554,7 @@ Partial Public Class UniForm
     End Sub
 
     Private Sub txt_dongia_ht_TextChanged(sender As Object, e As EventArgs) Handles txt_dongia_ht.TextChanged
-        If (Not txt_dongia_ht.Text = "") Then
+        If IsNumeric(txt_dongia_ht.Text) Then
             Dim str As Double = CDbl(txt_dongia_ht.Text)
             txt_dongia_ht.Text = str.ToString("###,###,###")
             txt_dongia_ht.SelectionStart = txt_dongia_ht.Text.Length

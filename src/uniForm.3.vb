@@ -328,8 +328,8 @@ Partial Public Class UniForm
         For Each treenode1 As TreeNode In e.Node.Nodes
             ' Setting Checked on a child raises AfterCheck again for that child. Checking a
             ' department or division therefore reaches every employee under it and adds each one
-            ' to lv_ds.
-            treenode1.Checked = e.Node.Checked
+            ' to lv_ds; a child that already has the state is left alone, so it is not added twice.
+            If treenode1.Checked <> e.Node.Checked Then treenode1.Checked = e.Node.Checked
         Next treenode1
 
     End Sub

@@ -239,6 +239,8 @@ Public Class NewUserTests
                 Assert.Equal("Số điện không đúng. Vui lòng kiểm tra lại!", hop.LastText())
                 f.txt_luongthuviec.Text = "5000000"
                 Assert.Equal(5000000.ToString("###,###,###"), f.txt_luongthuviec.Text)
+                f.txt_luongthuviec.Text = "."
+                Assert.Equal(".", f.txt_luongthuviec.Text)
                 f.txt_masonv.Text = "12"
                 Roi(f.txt_masonv)
                 Assert.Equal("00012", f.txt_masonv.Text)

@@ -71,5 +71,12 @@ Public Class ReportTests
         Dim r = InBaoCao(Function(f) f.btn_hoantra)
         Assert.Equal({"RP003"}, Cot(r, "ID_Xuat"))
         Assert.Equal("", BangChu(r))
+        ' With nothing returned at all, the report still shows, empty.
+        r.Close()
+        SQL.ExecQuery("UPDATE UniForm_xuat SET Refurn = false WHERE ID_Xuat = 'RP003';")
+        r = InBaoCao(Function(f) f.btn_hoantra)
+        Assert.True(r.Visible)
+        Assert.Empty(Cot(r, "ID_Xuat"))
+        Assert.Equal("", BangChu(r))
     End Sub
 End Class

@@ -213,5 +213,7 @@ Public Class UniFormTests
         Assert.Equal("600.000", f.txt_tiendenbu_ht.Text)
         f.txt_soluongmat_ht.Text = "0"
         Assert.Equal("", f.txt_tiendenbu_ht.Text)
+        f.txt_tiendenbu_ht.Text = "."
+        Assert.Equal(".", f.txt_tiendenbu_ht.Text)
     End Sub
 End Class
