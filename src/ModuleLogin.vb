@@ -202,6 +202,7 @@ Module ModuleLogin
             Dim dateHeader As String = response.Headers("date")
             result = DateTime.ParseExact(dateHeader, "ddd, dd MMM yyyy HH:mm:ss 'GMT'", CultureInfo.InvariantCulture.DateTimeFormat, DateTimeStyles.AssumeUniversal)
         End If
+        response.Close()
 
         Return result
     End Function
@@ -613,7 +614,8 @@ Module ModuleLogin
             For i As Integer = 0 To ListIP.Rows.Count - 1
                 IP = ListIP.Rows(i)(0).ToString
                 Dim ar As IAsyncResult = client.BeginConnect(IP, 45533, Nothing, Nothing)
-                Dim success As Boolean = ar.AsyncWaitHandle.WaitOne(1000, True)
+                ' A refused connection completes at once too, so only a connected socket counts.
+                Dim success As Boolean = ar.AsyncWaitHandle.WaitOne(1000, True) AndAlso client.Connected
                 If (Not success) Then
                     client.Close()
                     'Kick IP
@@ -843,8 +845,9 @@ Module ModuleLogin
 
                                    If Chat.Visible = False Then
                                        ' The chat pop-up shows only while Chat is hidden and the
-                                       ' ini key NoticeChat under RalreMex equals 1.
-                                       If SQL.objIniFile.GetString("RalreMex", "NoticeChat", "") = 1 Then
+                                       ' ini key NoticeChat under RalreMex equals 1 (a missing
+                                       ' key reads as 0).
+                                       If Val(SQL.objIniFile.GetString("RalreMex", "NoticeChat", "")) = 1 Then
                                            Notice.Show()
                                        End If
 

@@ -193,7 +193,7 @@ Partial Public Class NewUser
     Private Sub khoitao_sothangthuviec()
 
         'Thu_viec
-        SQL.ExecQuery("SELECT * FROM HDLD Order by Thu_viec Asc ;", False)
+        SQL.ExecQuery("SELECT Distinct Thu_viec FROM HDLD WHERE Thu_viec <> '' Order by Thu_viec Asc ;", False)
         If SQL.HasException(True) Then Exit Sub
         cb_sothangthuviec.DataSource = SQL.DBDT
         cb_sothangthuviec.DisplayMember = "Thu_viec"

@@ -42,6 +42,25 @@ Public Class NoticeTests
                     End Sub)
     End Sub
 
+    ''' <summary>A chat message pops up while Chat is hidden, only where the settings say NoticeChat=1.</summary>
+    <Fact>
+    Public Sub AChatMessagePopsUpOnlyWithNoticeChatSet()
+        Notice_Run("admin", "Chào cả nhà", 0)
+        Assert.True(Forms.Notice.Visible)
+        Forms.Notice.Close()
+        Dim caidat = SQL.objIniFile
+        Dim tep = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(tep, "[RalreMex]" & vbLf)
+        SQL.objIniFile = New clsINI(tep)
+        Try
+            Notice_Run("admin", "Chào cả nhà", 0)
+            Assert.DoesNotContain(Application.OpenForms.OfType(Of Notice)(), Function(p) p.Visible)
+        Finally
+            SQL.objIniFile = caidat
+            IO.File.Delete(tep)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub SavesInARowRefillOnePopUp()
         Xoa("93101", "93102", "93103")
