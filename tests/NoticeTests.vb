@@ -61,6 +61,23 @@ Public Class NoticeTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' CheckIPOnline keeps a listed machine whose listener answers and drops one whose port is
+    ''' closed. "localhost" lists this machine under another name than its own address.
+    ''' </summary>
+    <Fact>
+    Public Sub CheckIPOnlineDropsAMachineThatDoesNotListen()
+        For Each nghe In {True, False}
+            SQL.AddParam("@ip", "localhost")
+            SQL.ExecQuery("DELETE FROM IP_Online; INSERT INTO IP_Online (ip) VALUES (@ip);")
+            If nghe Then Forms.Chat.Startlisten()
+            CheckIPOnline()
+            Forms.Chat.Closesocket()
+            Assert.Equal(If(nghe, 1, 0), SQL.truyvan("SELECT * FROM IP_Online", SQL.DBCon).Rows.Count)
+        Next
+        SQL.ExecQuery("DELETE FROM IP_Online;")
+    End Sub
+
     <Fact>
     Public Sub SavesInARowRefillOnePopUp()
         Xoa("93101", "93102", "93103")
