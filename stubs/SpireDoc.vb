@@ -1,4 +1,4 @@
-' Stand-in for Spire.Doc (and Spire.License): only what Print.2/3/4/6 call. Document.LoadFromFile
+' Stand-in for Spire.Doc (and Spire.License): only what Print's handlers call. Document.LoadFromFile
 ' reads a .docx's paragraphs and PrintDocument draws their text plainly, page after page.
 Imports System.Drawing.Printing
 Imports System.IO.Compression

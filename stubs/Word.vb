@@ -1,5 +1,5 @@
 ' Stand-in for Microsoft Word through Office interop (Microsoft.Office.Interop.Word).
-' Only what Print.2/3/4/6 call: open a .docx, replace text in its main story, save it as .docx,
+' Only what Print's handlers call: open a .docx, replace text in its main story, save it as .docx,
 ' or as PDF through LibreOffice (soffice --headless --convert-to pdf).
 Imports System.Diagnostics
 Imports System.IO.Compression

@@ -4,7 +4,7 @@
 ''' user with Permisson can change. Each test starts from type DP007 (shirt, M, 150,000) and staff
 ''' of a test company of its own, and removes its rows afterwards.
 ''' </summary>
-Public Class UniForm2Tests
+Public Class UniFormEntryTests
     Inherits ProgramTest
     Implements IDisposable
 

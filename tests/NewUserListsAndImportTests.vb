@@ -2,11 +2,11 @@ Imports System.IO.Compression
 Imports System.Reflection
 
 ''' <summary>
-''' The staff screen's jobs of issue 4, as cPanel opens it: the two staff lists and the name search
+''' The staff screen as cPanel opens it: the two staff lists and the name search
 ''' in List_Find, the return of a resigned employee, the next contract and decision numbers, and
 ''' the import of positions from an Excel file. Codes 94xxx belong to these tests.
 ''' </summary>
-Public Class NewUser2Tests
+Public Class NewUserListsAndImportTests
     Inherits ProgramTest
 
     ''' <summary>A row with what the form needs to load it and to pass the required-field check.</summary>
