@@ -240,7 +240,7 @@ Partial Public Class UniForm
             Report_Main.label_Title.Text = "IN REPORT XUẤT KHO ĐỒNG PHỤC"
             Dim dt As New DataTable
             dt = SQL.truyvan("Select * From UniForm_xuat where Refurn = 'False'  ", SQL.DBCon)
-            Dim rpt As New Report_crypto()
+            Dim rpt As New Report_Crystal()
             rpt.SetDataSource(dt)
             Report_Main.CrystalReportViewer1.ReportSource = rpt
         End If
@@ -254,7 +254,7 @@ Partial Public Class UniForm
             ' an empty row stands in and the words stay blank.
             dt = SQL.truyvan("Select (Select SUM(Tienmat) From UniForm_Xuat where Refurn = 'True') As VND, * From UniForm_xuat where Refurn = 'True'  ", SQL.DBCon)
             Dim row As DataRow = If(dt.Rows.Count > 0, dt.Rows(0), dt.NewRow())
-            Dim rpt As New Refurn_Report_crypto()
+            Dim rpt As New Refurn_Report_Crystal()
 
 
             Dim _table As TextObject

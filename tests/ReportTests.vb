@@ -49,7 +49,7 @@ Public Class ReportTests
         Dim r = InBaoCao(Function(f) f.btn_xuatkho)
         Assert.True(r.Visible)
         Assert.Equal("IN REPORT XUẤT KHO ĐỒNG PHỤC", r.label_Title.Text)
-        Assert.IsType(Of Report_crypto)(r.CrystalReportViewer1.ReportSource)
+        Assert.IsType(Of Report_Crystal)(r.CrystalReportViewer1.ReportSource)
         Assert.Equal({"RP001", "RP002"}, Cot(r, "ID_Xuat").Where(Function(x) x.StartsWith("RP")).ToArray())
         Assert.Contains("Trần Thị Bình", Cot(r, "User_Name"))
         Assert.Contains("03/02/2024", Cot(r, "Ngayxuat"))
