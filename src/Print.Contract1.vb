@@ -20,8 +20,8 @@ Partial Public Class Print
             On Error GoTo L2
             With app.Documents
                 Dim docbook As Word.Document
-                Dim Director, DIRECTOR_E, POSIONDIRECTOR, SIGNBY, POSIONBY, NOTE, NOTE_E, TYPEHDLD, TYPEHDLDE, LUNARDATES,
-                ADDRESS, POSIONSIGNBY As String
+                Dim POSIONDIRECTOR_E, POSIONBY_E, POSIONBY, SIGNBY, DIRECTOR, NOTE, NOTE_E, TYPEHDLD, TYPEHDLDE, LUONGCOBAN,
+                ADDRESS, POSIONDIRECTOR As String
                 docbook = .Open(String.Concat(Application.StartupPath, "\Form\Lotus Garden - Contact 2022.docx"))
                 docbook = app.ActiveDocument
                 ' CDate parses with the current Windows culture, so the day/month order of the
@@ -40,32 +40,32 @@ Partial Public Class Print
                     TYPEHDLDE = "Valid for " & Val(NewUser.cb_loaihdld1.Text) & " years"
                 End If
                 If rd_bhxh.Checked = True Then
-                    LUNARDATES = NewUser.txt_luongbhxh.Text
+                    LUONGCOBAN = NewUser.txt_luongbhxh.Text
                 Else
-                    LUNARDATES = NewUser.txt_luongchinhthuc.Text
+                    LUONGCOBAN = NewUser.txt_luongchinhthuc.Text
                 End If
                 ' Radio_28 picks which signing block goes into the contract. The other branch
                 ' leaves NOTE and NOTE_E empty, so those lines can leave doubled spaces that the
                 ' loop at L1 removes.
                 If NewUser.Radio_28.Checked = True Then
                     ADDRESS = "12 Đường Số 3, Phường Mẫu, Thành phố Mẫu"
-                    POSIONBY = "TRẦN VĂN BÌNH"
-                    POSIONSIGNBY = "Tổng Giám Đốc Công Ty"
-                    DIRECTOR = "Director General of the company"
+                    DIRECTOR = "TRẦN VĂN BÌNH"
+                    POSIONDIRECTOR = "Tổng Giám Đốc Công Ty"
+                    POSIONDIRECTOR_E = "Director General of the company"
                     SIGNBY = "PHẠM MINH KHOA"
-                    POSIONDIRECTOR = "Phó Tổng Giám Đốc"
-                    DIRECTOR_E = "Deputy Director"
+                    POSIONBY = "Phó Tổng Giám Đốc"
+                    POSIONBY_E = "Deputy Director"
                     NOTE = "Theo Giấy ủy quyền ngày 01 tháng 01 năm 2018 của Ông Trần Văn Bình – Tổng giám đốc Công ty TNHH Minh Phát cho Ông Phạm Minh Khoa – Phó Tổng giám đốc Công ty TNHH Minh Phát."
                     NOTE_E = "According to the Letter of Authorization dated 01st, January 2018, ref. Mr.Tran Van Binh – Director of Minh Phat Co., Ltd. to Mr. Pham Minh Khoa– Deputy Directer of Minh Phat Co., Ltd."
 
                 Else
                     ADDRESS = "45-47 Đường Số 5, Phường Mẫu, Thành phố Mẫu"
-                    POSIONBY = "HOÀNG ĐỨC BẢO"
-                    POSIONSIGNBY = "Giám Đốc Công Ty"
-                    DIRECTOR = "Director of the company"
-                    SIGNBY = "HOÀNG ĐỨC BẢO"
+                    DIRECTOR = "HOÀNG ĐỨC BẢO"
                     POSIONDIRECTOR = "Giám Đốc Công Ty"
-                    DIRECTOR_E = "Director of the company"
+                    POSIONDIRECTOR_E = "Director of the company"
+                    SIGNBY = "HOÀNG ĐỨC BẢO"
+                    POSIONBY = "Giám Đốc Công Ty"
+                    POSIONBY_E = "Director of the company"
                     NOTE = ""
                     NOTE_E = ""
                 End If
@@ -75,103 +75,99 @@ Partial Public Class Print
                     ' The closing bracket keeps a token such as [DIRECTOR] from matching inside
                     ' [DIRECTOR_E]. Because of that, the order of these calls does not matter, as
                     ' long as no inserted text contains a bracketed token.
-                    .Execute(FindText:="[COMPANY]", ReplaceWith:=UCase(NewUser.txt_cty.Text), Replace:=2)
+                    .Execute(FindText:="[COMPANY]", ReplaceWith:=UCase(NewUser.txt_cty.Text), Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    ' The token names and the variable names do not line up. [DIRECTOR] takes
-                    ' POSIONBY, [POSIONDIRECTOR] takes POSIONSIGNBY and [POSIONBY] takes
-                    ' POSIONDIRECTOR, so this pairing decides which name and title print together.
-                    ' Replace:=2 is wdReplaceAll.
-                    .Execute(FindText:="[DIRECTOR]", ReplaceWith:=POSIONBY, Replace:=2)
+                    .Execute(FindText:="[DIRECTOR]", ReplaceWith:=DIRECTOR, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[DIRECTOR_E]", ReplaceWith:=RemoveUnicode(POSIONBY), Replace:=2)
+                    .Execute(FindText:="[DIRECTOR_E]", ReplaceWith:=RemoveUnicode(DIRECTOR), Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[POSIONDIRECTOR]", ReplaceWith:=POSIONSIGNBY, Replace:=2)
+                    .Execute(FindText:="[POSIONDIRECTOR]", ReplaceWith:=POSIONDIRECTOR, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[POSIONDIRECTOR_E]", ReplaceWith:=DIRECTOR, Replace:=2)
+                    .Execute(FindText:="[POSIONDIRECTOR_E]", ReplaceWith:=POSIONDIRECTOR_E, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[SIGNBY]", ReplaceWith:=SIGNBY, Replace:=2)
+                    .Execute(FindText:="[SIGNBY]", ReplaceWith:=SIGNBY, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[SIGNBY_E]", ReplaceWith:=RemoveUnicode(SIGNBY), Replace:=2)
+                    .Execute(FindText:="[SIGNBY_E]", ReplaceWith:=RemoveUnicode(SIGNBY), Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[POSIONBY]", ReplaceWith:=POSIONDIRECTOR, Replace:=2)
+                    .Execute(FindText:="[POSIONBY]", ReplaceWith:=POSIONBY, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[POSIONBY_E]", ReplaceWith:=DIRECTOR_E, Replace:=2)
+                    .Execute(FindText:="[POSIONBY_E]", ReplaceWith:=POSIONBY_E, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[NOTE]", ReplaceWith:=NOTE, Replace:=2)
+                    .Execute(FindText:="[NOTE]", ReplaceWith:=NOTE, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[NOTE_E]", ReplaceWith:=NOTE_E, Replace:=2)
+                    .Execute(FindText:="[NOTE_E]", ReplaceWith:=NOTE_E, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[ADDRESS]", ReplaceWith:=ADDRESS, Replace:=2)
+                    .Execute(FindText:="[ADDRESS]", ReplaceWith:=ADDRESS, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[ADDRESS_E]", ReplaceWith:=RemoveUnicode(ADDRESS), Replace:=2)
+                    .Execute(FindText:="[ADDRESS_E]", ReplaceWith:=RemoveUnicode(ADDRESS), Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[SOHDLD]", ReplaceWith:=NewUser.txt_sohdld1.Text, Replace:=2)
+                    .Execute(FindText:="[SOHDLD]", ReplaceWith:=NewUser.txt_sohdld1.Text, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[FULLNAME]", ReplaceWith:=UCase(NewUser.txt_hovaten.Text), Replace:=2)
+                    .Execute(FindText:="[FULLNAME]", ReplaceWith:=UCase(NewUser.txt_hovaten.Text), Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[FULLNAME_E]", ReplaceWith:=RemoveUnicode(UCase(NewUser.txt_hovaten.Text)), Replace:=2)
+                    .Execute(FindText:="[FULLNAME_E]", ReplaceWith:=RemoveUnicode(UCase(NewUser.txt_hovaten.Text)), Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[QUOCTICH]", ReplaceWith:=NewUser.cb_quoctich.Text, Replace:=2)
+                    .Execute(FindText:="[QUOCTICH]", ReplaceWith:=NewUser.cb_quoctich.Text, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[NGAYSINH]", ReplaceWith:=NewUser.txt_ngaysinh.Text, Replace:=2)
+                    .Execute(FindText:="[NGAYSINH]", ReplaceWith:=NewUser.txt_ngaysinh.Text, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[CMND]", ReplaceWith:=NewUser.txt_cmnd.Text, Replace:=2)
+                    .Execute(FindText:="[CMND]", ReplaceWith:=NewUser.txt_cmnd.Text, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[NGAYCAP]", ReplaceWith:=NewUser.txt_ngaycap.Text, Replace:=2)
+                    .Execute(FindText:="[NGAYCAP]", ReplaceWith:=NewUser.txt_ngaycap.Text, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[NOICAP]", ReplaceWith:=NewUser.txt_noicap.Text, Replace:=2)
+                    .Execute(FindText:="[NOICAP]", ReplaceWith:=NewUser.txt_noicap.Text, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[NOICAP_E]", ReplaceWith:=RemoveUnicode(NewUser.txt_noicap.Text), Replace:=2)
+                    .Execute(FindText:="[NOICAP_E]", ReplaceWith:=RemoveUnicode(NewUser.txt_noicap.Text), Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[DIACHI]", ReplaceWith:=NewUser.txt_diachi_tt.Text + ", " + NewUser.cb_PX_tt.Text + ", " + NewUser.cb_QH_tt.Text + ", " + NewUser.cb_TP_tt.Text, Replace:=2)
+                    .Execute(FindText:="[DIACHI]", ReplaceWith:=NewUser.txt_diachi_tt.Text + ", " + NewUser.cb_PX_tt.Text + ", " + NewUser.cb_QH_tt.Text + ", " + NewUser.cb_TP_tt.Text, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[DIACHI_E]", ReplaceWith:=RemoveUnicode(NewUser.txt_diachi_tt.Text + ", " + NewUser.cb_PX_tt.Text + ", " + NewUser.cb_QH_tt.Text + ", " + NewUser.cb_TP_tt.Text), Replace:=2)
+                    .Execute(FindText:="[DIACHI_E]", ReplaceWith:=RemoveUnicode(NewUser.txt_diachi_tt.Text + ", " + NewUser.cb_PX_tt.Text + ", " + NewUser.cb_QH_tt.Text + ", " + NewUser.cb_TP_tt.Text), Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[VITRI]", ReplaceWith:=NewUser.cb_chucvu.Text, Replace:=2)
+                    .Execute(FindText:="[VITRI]", ReplaceWith:=NewUser.cb_chucvu.Text, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[POSION]", ReplaceWith:=NewUser.txt_posion.Text, Replace:=2)
+                    .Execute(FindText:="[POSION]", ReplaceWith:=NewUser.txt_posion.Text, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[STARTIN]", ReplaceWith:=NewUser.txt_ngayhdld1.Text, Replace:=2)
+                    .Execute(FindText:="[STARTIN]", ReplaceWith:=NewUser.txt_ngayhdld1.Text, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[TYPEHDLD]", ReplaceWith:=TYPEHDLD, Replace:=2)
+                    .Execute(FindText:="[TYPEHDLD]", ReplaceWith:=TYPEHDLD, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[TYPEHDLD_E]", ReplaceWith:=TYPEHDLDE, Replace:=2)
+                    .Execute(FindText:="[TYPEHDLD_E]", ReplaceWith:=TYPEHDLDE, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
-                    .Execute(FindText:="[LUONGCOBAN]", ReplaceWith:=LUNARDATES, Replace:=2)
+                    .Execute(FindText:="[LUONGCOBAN]", ReplaceWith:=LUONGCOBAN, Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 With docbook.Content.Find
                     ' The signing date is ten days before the contract start. For example, a start
                     ' of 15/03/2022 gives 05/03/2022.
-                    .Execute(FindText:="[DAYSIGN]", ReplaceWith:=hdld1bd.AddDays(-10), Replace:=2)
+                    .Execute(FindText:="[DAYSIGN]", ReplaceWith:=hdld1bd.AddDays(-10), Replace:=Word.WdReplace.wdReplaceAll)
                 End With
                 GoTo L1
 L0:             With docbook.Content.Find
@@ -187,8 +183,7 @@ L1:             With docbook.Content.Find
 
                 ' The output folder is Export\year\month, with the month not zero-padded. For
                 ' example, a start of 05/03/2022 gives Export\2022\3.
-                Dim strDirectoryExists As Boolean = System.IO.Directory.Exists(Application.StartupPath & "\Export\" & Year(CDate(NewUser.txt_ngayhdld1.Text)) & "\" & Month(CDate(NewUser.txt_ngayhdld1.Text)))
-                If strDirectoryExists Then
+                If System.IO.Directory.Exists(Application.StartupPath & "\Export\" & Year(CDate(NewUser.txt_ngayhdld1.Text)) & "\" & Month(CDate(NewUser.txt_ngayhdld1.Text))) Then
                     ' Save errors go to L3, which reports the exported .docx as open.
                     On Error GoTo L3
                     ' Both files share one base name built from the employee name, so two
@@ -219,10 +214,9 @@ L1:             With docbook.Content.Find
             Spire.License.LicenseProvider.SetLicenseKey("YOUR_SPIRE_LICENSE_KEY")
             Dim doc2 As Document = New Document()
             doc2.LoadFromFile(Application.StartupPath & "\Export\" & Year(CDate(NewUser.txt_ngayhdld1.Text)) & "\" & Month(CDate(NewUser.txt_ngayhdld1.Text)) & "\Lotus Garden - Offer Letter_" & NewUser.txt_hovaten.Text & ".docx")
-            ' RawKind 9 is A4 in PaperKind. FirstOrDefault gives Nothing when the printer lists no
-            ' A4 size.
-            doc2.PrintDocument.DefaultPageSettings.PaperSize = doc2.PrintDocument.PrinterSettings.PaperSizes.Cast(Of PaperSize).Where(Function(s) s.RawKind = 9).FirstOrDefault()
-            If cb_slide.Checked = True Then
+            ' FirstOrDefault gives Nothing when the printer lists no A4 size.
+            doc2.PrintDocument.DefaultPageSettings.PaperSize = doc2.PrintDocument.PrinterSettings.PaperSizes.Cast(Of PaperSize).Where(Function(s) s.RawKind = PaperKind.A4).FirstOrDefault()
+            If cb_inhaimat.Checked = True Then
                 ' Vertical duplex flips on the long edge, which suits portrait pages printed
                 ' two-sided.
                 doc2.PrintDocument.PrinterSettings.Duplex = Duplex.Vertical
@@ -243,7 +237,7 @@ L1:             With docbook.Content.Find
                 ppdShapes.ShowDialog()
             Else
                 'mỗi máy đang in có kích thước giấy A4 khác ở đây máy mặc định A4 dẹp dẹp nên khi in nó cứ bắt mỏ lên 1 tí. nên tui set kích thước cứng như này để nó in suông chuẩn flip giấy đúng mép
-                doc2.PrintDocument.DefaultPageSettings.PaperSize = doc2.PrintDocument.PrinterSettings.PaperSizes.Cast(Of PaperSize).Where(Function(s) s.RawKind = 9).FirstOrDefault()
+                doc2.PrintDocument.DefaultPageSettings.PaperSize = doc2.PrintDocument.PrinterSettings.PaperSizes.Cast(Of PaperSize).Where(Function(s) s.RawKind = PaperKind.A4).FirstOrDefault()
                 doc2.PrintDocument.Print()
             End If
 
@@ -269,7 +263,6 @@ L1:             With docbook.Content.Find
                 MessageBox.Show("Đã in HĐLĐ Lần 1 cho nhân viên " + NewUser.txt_hovaten.Text + " thành công!.File xuất ra lưu tại " + Application.StartupPath & "\Export\" & Year(CDate(NewUser.txt_ngayhdld1.Text)) & "\" & Month(CDate(NewUser.txt_ngayhdld1.Text)), "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
             End If
-            ' Exit Sub keeps the success path from running into the error labels below.
             Exit Sub
 L2:         dongword(app)
             MessageBox.Show("File " + Application.StartupPath + "\Form\Lotus Garden - Offer Letter 2022.docx" + " đang mở. Vui lòng tắt file và thử in lại", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

@@ -31,14 +31,14 @@ Partial Public Class Print
             On Error GoTo L5
             ngayky_hdld3 = CDate(NewUser.txt_ngayhdld3.Text)
 
-            Dim Director, Posiondirector, Posiondirector_E, SingBy, PosionBy, PosionBy_E As String
+            Dim Director, Posiondirector, Posiondirector_E, SignBy, PosionBy, PosionBy_E As String
             Dim Address, Note, Note_E As String
-            Dim typehdld_store, typehdld3_e, luongbh As String
+            Dim typehdld3, typehdld3_e, luongbh As String
             If NewUser.cb_loaihdld3.Text = "Không thời hạn" Then
-                typehdld_store = "Không thời hạn"
+                typehdld3 = "Không thời hạn"
                 typehdld3_e = "Indefinite"
             Else
-                typehdld_store = "Có thời hạn " & NewUser.cb_loaihdld3.Text
+                typehdld3 = "Có thời hạn " & NewUser.cb_loaihdld3.Text
                 typehdld3_e = "Valid for " & Val(NewUser.cb_loaihdld3.Text) & " years"
             End If
             If rd_bhxh.Checked = True Then
@@ -52,7 +52,7 @@ Partial Public Class Print
                 Director = "TRẦN VĂN AN"
                 Posiondirector = "Tổng Giám Đốc Công Ty"
                 Posiondirector_E = "Director General of the company"
-                SingBy = "PHẠM VĂN BÌNH"
+                SignBy = "PHẠM VĂN BÌNH"
                 PosionBy = "Phó Tổng Giám Đốc"
                 PosionBy_E = "Deputy Director"
                 Note = "Theo Giấy ủy quyền ngày 01 tháng 01 năm 2018 của Ông Trần Văn An – Tổng giám đốc Công ty Cổ phần Ví Dụ cho Ông Phạm Văn Bình – Phó Tổng giám đốc Công ty Cổ phần Ví Dụ."
@@ -62,7 +62,7 @@ Partial Public Class Print
                 Director = "HOÀNG MINH CHÂU"
                 Posiondirector = "Giám Đốc Công Ty"
                 Posiondirector_E = "Director of the company"
-                SingBy = "HOÀNG MINH CHÂU"
+                SignBy = "HOÀNG MINH CHÂU"
                 PosionBy = "Giám Đốc Công Ty"
                 PosionBy_E = "Director of the company"
                 Note = ""
@@ -86,10 +86,10 @@ Partial Public Class Print
                 .Execute(FindText:="[POSIONDIRECTOR_E]", ReplaceWith:=Posiondirector_E, Replace:=Word.WdReplace.wdReplaceAll)
             End With
             With doc.Content.Find
-                .Execute(FindText:="[SIGNBY]", ReplaceWith:=SingBy, Replace:=Word.WdReplace.wdReplaceAll)
+                .Execute(FindText:="[SIGNBY]", ReplaceWith:=SignBy, Replace:=Word.WdReplace.wdReplaceAll)
             End With
             With doc.Content.Find
-                .Execute(FindText:="[SIGNBY_E]", ReplaceWith:=RemoveUnicode(SingBy), Replace:=Word.WdReplace.wdReplaceAll)
+                .Execute(FindText:="[SIGNBY_E]", ReplaceWith:=RemoveUnicode(SignBy), Replace:=Word.WdReplace.wdReplaceAll)
             End With
             With doc.Content.Find
                 .Execute(FindText:="[POSIONBY]", ReplaceWith:=PosionBy, Replace:=Word.WdReplace.wdReplaceAll)
@@ -152,7 +152,7 @@ Partial Public Class Print
                 .Execute(FindText:="[STARTIN]", ReplaceWith:=NewUser.txt_ngayhdld3.Text, Replace:=Word.WdReplace.wdReplaceAll)
             End With
             With doc.Content.Find
-                .Execute(FindText:="[TYPEHDLD]", ReplaceWith:=typehdld_store, Replace:=Word.WdReplace.wdReplaceAll)
+                .Execute(FindText:="[TYPEHDLD]", ReplaceWith:=typehdld3, Replace:=Word.WdReplace.wdReplaceAll)
             End With
             With doc.Content.Find
                 .Execute(FindText:="[TYPEHDLD_E]", ReplaceWith:=typehdld3_e, Replace:=Word.WdReplace.wdReplaceAll)
@@ -194,7 +194,7 @@ Partial Public Class Print
         doc_new.LoadFromFile(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngayhdld3.Text) & "\" & Month(NewUser.txt_ngayhdld3.Text) & "\Sample Resort - Offer Letter_" & NewUser.txt_hovaten.Text & ".docx")
         doc_new.PrintDocument.DefaultPageSettings.PaperSize = doc_new.PrintDocument.PrinterSettings.PaperSizes.Cast(Of PaperSize).Where(Function(s) s.RawKind = PaperKind.A4).FirstOrDefault()
 
-        If cb_slide.Checked = True Then
+        If cb_inhaimat.Checked = True Then
             doc_new.PrintDocument.PrinterSettings.Duplex = Drawing.Printing.Duplex.Vertical
         Else
             doc_new.PrintDocument.PrinterSettings.Duplex = Drawing.Printing.Duplex.Simplex

@@ -27,7 +27,7 @@ Partial Class Print
         Me.cb_docx = New System.Windows.Forms.CheckBox()
         Me.cb_pdf = New System.Windows.Forms.CheckBox()
         Me.GR_Tuychon = New System.Windows.Forms.GroupBox()
-        Me.cb_slide = New System.Windows.Forms.CheckBox()
+        Me.cb_inhaimat = New System.Windows.Forms.CheckBox()
         Me.cb_preview = New System.Windows.Forms.CheckBox()
         Me.gr_inhdld = New System.Windows.Forms.GroupBox()
         Me.rd_bhxh = New System.Windows.Forms.RadioButton()
@@ -79,7 +79,7 @@ Partial Class Print
         '
         'GR_Tuychon
         '
-        Me.GR_Tuychon.Controls.Add(Me.cb_slide)
+        Me.GR_Tuychon.Controls.Add(Me.cb_inhaimat)
         Me.GR_Tuychon.Controls.Add(Me.cb_preview)
         Me.GR_Tuychon.Location = New System.Drawing.Point(200, 12)
         Me.GR_Tuychon.Name = "GR_Tuychon"
@@ -88,14 +88,14 @@ Partial Class Print
         Me.GR_Tuychon.TabStop = False
         Me.GR_Tuychon.Text = "Tùy chọn in"
         '
-        'cb_slide
+        'cb_inhaimat
         '
-        Me.cb_slide.Location = New System.Drawing.Point(12, 22)
-        Me.cb_slide.Name = "cb_slide"
-        Me.cb_slide.Size = New System.Drawing.Size(160, 22)
-        Me.cb_slide.TabIndex = 0
-        Me.cb_slide.Text = "In 2 mặt"
-        Me.cb_slide.UseVisualStyleBackColor = True
+        Me.cb_inhaimat.Location = New System.Drawing.Point(12, 22)
+        Me.cb_inhaimat.Name = "cb_inhaimat"
+        Me.cb_inhaimat.Size = New System.Drawing.Size(160, 22)
+        Me.cb_inhaimat.TabIndex = 0
+        Me.cb_inhaimat.Text = "In 2 mặt"
+        Me.cb_inhaimat.UseVisualStyleBackColor = True
         '
         'cb_preview
         '

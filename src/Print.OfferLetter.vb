@@ -114,7 +114,7 @@ Partial Public Class Print
             document.LoadFromFile(Application.StartupPath & "\Export\" & Year(CDate(NewUser.txt_ngaythuviec.Text)) & "\" & Month(CDate(NewUser.txt_ngaythuviec.Text)) & "\Harbor View - Offer Letter_" & NewUser.txt_hovaten.Text & ".docx")
             ' FirstOrDefault yields Nothing when the printer lists no A4 size.
             document.PrintDocument.DefaultPageSettings.PaperSize = document.PrintDocument.PrinterSettings.PaperSizes.Cast(Of PaperSize)().Where(Function(s) s.RawKind = PaperKind.A4).FirstOrDefault()
-            If cb_slide.Checked Then
+            If cb_inhaimat.Checked Then
                 document.PrintDocument.PrinterSettings.Duplex = Duplex.Vertical
             Else
                 document.PrintDocument.PrinterSettings.Duplex = Duplex.Simplex
@@ -165,7 +165,6 @@ Partial Public Class Print
                                             MessageBoxDefaultButton.Button1)
             End If
         End If
-        ' Keeps the success path from falling into the error handlers below.
         Exit Sub
 err_1:
         dongword(WordApp)

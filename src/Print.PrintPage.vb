@@ -6,10 +6,10 @@ Partial Public Class Print
 
     Private Sub pdocShapes_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdocShapes.PrintPage
 
-        Using krawat As Pen = New Pen(Color.Red, 5)
+        Using dashPen As Pen = New Pen(Color.Red, 5)
             ' Dash lengths scale by pen width, so 10 at width 5 gives 50-unit dashes and gaps.
-            krawat.DashPattern = New Single() {10, 10}
-            e.Graphics.DrawRectangle(krawat, e.MarginBounds)
+            dashPen.DashPattern = New Single() {10, 10}
+            e.Graphics.DrawRectangle(dashPen, e.MarginBounds)
         End Using
 
         'drawing ellipse

@@ -25,8 +25,8 @@ Partial Public Class Print
         Dim posiondirector As String
         Dim posiondirectorna As String
         Dim director As String
-        Dim tiendocu As String
-        Dim tiendona As String
+        Dim posionsignby As String
+        Dim posionsignbyna As String
         Dim note As String
         Dim notena As String
         ' Radio_28 decides which signer, address, title and note fill the template. In the other
@@ -37,8 +37,8 @@ Partial Public Class Print
             posiondirector = "Tổng Giám Đốc Công Ty"
             posiondirectorna = "Director General of the company"
             director = "ĐỖ HỮU PHÚC"
-            tiendocu = "Phó Tổng Giám Đốc"
-            tiendona = "Deputy Director"
+            posionsignby = "Phó Tổng Giám Đốc"
+            posionsignbyna = "Deputy Director"
             note = " Theo Giấy ủy quyền ngày 01 tháng 01 năm 2018 của Ông Trương Minh Khoa – Tổng giám đốc Công ty Cổ phần Mẫu cho Ông Đỗ Hữu Phúc – Phó Tổng giám đốc Công ty Cổ phần Mẫu."
             notena = "According to the Letter of Authorization dated 01st, January 2018, ref. Mr.Truong Minh Khoa – Director of Sample Joint Stock Company to Mr. Do Huu Phuc– Deputy Directer of Sample Joint Stock Company."
         Else
@@ -47,8 +47,8 @@ Partial Public Class Print
             posiondirector = "Giám Đốc Công Ty"
             posiondirectorna = "Director of the company"
             director = "HOÀNG QUỐC BẢO"
-            tiendocu = "Giám Đốc Công Ty"
-            tiendona = "Director of the company"
+            posionsignby = "Giám Đốc Công Ty"
+            posionsignbyna = "Director of the company"
             note = ""
             notena = ""
         End If
@@ -77,7 +77,7 @@ Partial Public Class Print
             .Execute(FindText:="[NGAYNGHI]", ReplaceWith:=NewUser.txt_ngaykethuc.Text, Replace:=Word.WdReplace.wdReplaceAll)
         End With
         With doc.Content.Find
-            .Execute(FindText:="[POSIONDIRECTOR]", ReplaceWith:=tiendocu, Replace:=Word.WdReplace.wdReplaceAll)
+            .Execute(FindText:="[POSIONDIRECTOR]", ReplaceWith:=posionsignby, Replace:=Word.WdReplace.wdReplaceAll)
         End With
         With doc.Content.Find
             .Execute(FindText:="[DIRECTOR]", ReplaceWith:=director, Replace:=Word.WdReplace.wdReplaceAll)
@@ -114,24 +114,16 @@ Partial Public Class Print
             IO.Directory.CreateDirectory(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text))
             ' Save errors go to ex2, which reports the .docx as open.
             On Error GoTo ex2
-            Dim myDoc As Word.Document
-            myDoc = doc
             ' Both files are always written. The .docx is needed below to print, and unwanted
             ' copies are deleted afterwards.
-            myDoc.SaveAs(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text) & "\Maple Court - Resignation_" & NewUser.txt_hovaten.Text & ".docx")
-            Dim psaveDocument As Word.Document
-            psaveDocument = doc
-            psaveDocument.SaveAs(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text) & "\Maple Court - Resignation_" & NewUser.txt_hovaten.Text & ".pdf", Word.WdSaveFormat.wdFormatPDF)
+            doc.SaveAs(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text) & "\Maple Court - Resignation_" & NewUser.txt_hovaten.Text & ".docx")
+            doc.SaveAs(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text) & "\Maple Court - Resignation_" & NewUser.txt_hovaten.Text & ".pdf", Word.WdSaveFormat.wdFormatPDF)
 
         Else
             On Error GoTo ex2
 
-            Dim myDoc As Word.Document
-            myDoc = doc
-            myDoc.SaveAs(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text) & "\Maple Court - Resignation_" & NewUser.txt_hovaten.Text & ".docx")
-            Dim psaveDocument As Word.Document
-            psaveDocument = doc
-            psaveDocument.SaveAs(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text) & "\Maple Court - Resignation_" & NewUser.txt_hovaten.Text & ".pdf", Word.WdSaveFormat.wdFormatPDF)
+            doc.SaveAs(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text) & "\Maple Court - Resignation_" & NewUser.txt_hovaten.Text & ".docx")
+            doc.SaveAs(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text) & "\Maple Court - Resignation_" & NewUser.txt_hovaten.Text & ".pdf", Word.WdSaveFormat.wdFormatPDF)
 
         End If
         ' Word is closed before the export is loaded, so Word no longer holds the .docx when it is
@@ -149,8 +141,8 @@ Partial Public Class Print
         saveDoc.LoadFromFile(Application.StartupPath & "\Export\" & Year(NewUser.txt_ngaykethuc.Text) & "\" & Month(NewUser.txt_ngaykethuc.Text) & "\Maple Court - Resignation_" & NewUser.txt_hovaten.Text & ".docx")
         ' If the printer offers no A4 size, FirstOrDefault returns Nothing.
         saveDoc.PrintDocument.DefaultPageSettings.PaperSize = saveDoc.PrintDocument.PrinterSettings.PaperSizes.Cast(Of System.Drawing.Printing.PaperSize).Where(Function(s) s.RawKind = Printing.PaperKind.A4).FirstOrDefault()
-        ' When cb_slide is checked the job prints two-sided; otherwise it prints single-sided.
-        If cb_slide.Checked = True Then
+        ' When cb_inhaimat is checked the job prints two-sided; otherwise it prints single-sided.
+        If cb_inhaimat.Checked = True Then
             saveDoc.PrintDocument.PrinterSettings.Duplex = Printing.Duplex.Vertical
 
         Else

@@ -95,7 +95,7 @@ Partial Public Class Print
         Dim saveDoc As New Spire.Doc.Document()
         saveDoc.LoadFromFile(tenfile & ".docx")
         saveDoc.PrintDocument.DefaultPageSettings.PaperSize = saveDoc.PrintDocument.PrinterSettings.PaperSizes.Cast(Of System.Drawing.Printing.PaperSize).Where(Function(s) s.RawKind = Printing.PaperKind.A4).FirstOrDefault()
-        If cb_slide.Checked = True Then
+        If cb_inhaimat.Checked = True Then
             saveDoc.PrintDocument.PrinterSettings.Duplex = Printing.Duplex.Vertical
         Else
             saveDoc.PrintDocument.PrinterSettings.Duplex = Printing.Duplex.Simplex

@@ -19,7 +19,7 @@ Partial Public Class Print
     Private WithEvents pdocShapes As Drawing.Printing.PrintDocument
     Private WithEvents ppdShapes As PrintPreviewDialog
     Friend WithEvents GR_Tuychon As GroupBox
-    Friend WithEvents cb_slide As CheckBox
+    Friend WithEvents cb_inhaimat As CheckBox
     Friend WithEvents cb_preview As CheckBox
 
     ''' <summary>
@@ -27,7 +27,7 @@ Partial Public Class Print
     ''' </summary>
     Private Sub khoitaodulieu()
         My.Forms.Start.UpdateTheme()
-        cb_slide.Checked = True
+        cb_inhaimat.Checked = True
         ' Contract printouts default to the social-insurance amount rather than net pay.
         rd_bhxh.Checked = True
     End Sub
