@@ -209,10 +209,7 @@ Partial Public Class Family
     ''' </summary>
     Private Sub lich_DateSelected(sender As Object, e As DateRangeEventArgs) Handles lich.DateSelected
         Dim t1 As Date
-        ' Round-tripping through an "yyyy-MM-dd" string drops the time part and parses without
-        ' day/month ambiguity, whatever the current culture. For example, picking 5 March 2000
-        ' gives t1 = 2000-03-05 and writes "05/03/2000" to the box.
-        t1 = CDate(e.Start.Date.ToString("yyyy-MM-dd"))
+        t1 = e.Start.Date
         Select Case Typelich
             Case 0
                 ' Format(…, "00") pads single digits, so day 7 becomes "07", which fills the

@@ -72,12 +72,11 @@ Partial Public Class Family
     Private Sub Select_nhanthan()
         ' The value is bound as a parameter, not spliced into the SQL text. It is the same value
         ' copied into txt_masonv.
-        SQL.AddParam("@masonv", Convert.ToString(NewUser.txt_masonv.Text))
+        SQL.AddParam("@masonv", NewUser.txt_masonv.Text)
         SQL.ExecQuery("SELECT * FROM Family WHERE Maso_NV=@masonv;", False)
         ' On a query error the form stays open with the defaults set above.
         If SQL.HasException(True) Then Return
-        ' With no row, Rows(0) below would throw. Exit Sub is still needed because Close does not
-        ' stop this method.
+        ' With no row, Rows(0) below would throw.
         If SQL.RecordCount < 1 Then
             MessageBox.Show("Thông tin nhân viên này không tồn tại trong hệ thống thân nhân!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Me.Close()
@@ -355,8 +354,8 @@ Partial Public Class Family
                 Group_quanhe_9.Visible = True
                 Group_quanhe_10.Visible = True
                 ' Groups 6 to 10 take the slots of groups 1 to 5, so both pages use the same
-                ' screen area. Location is a Point value, so groups 1 to 5 keep their own
-                ' positions. Page 1 does not move them back because they are hidden there.
+                ' screen area. Page 1 does not move groups 1 to 5 back because they are
+                ' hidden there.
                 Group_quanhe_6.Location = Group_quanhe_1.Location
                 Group_quanhe_7.Location = Group_quanhe_2.Location
                 Group_quanhe_8.Location = Group_quanhe_3.Location

@@ -21,15 +21,13 @@ Partial Public Class Family
     Friend WithEvents cb_editfamily As CheckBox
 
     ''' <summary>
-    ''' A Dim at class level makes this field private to the class. As an Integer it reads 0 until
-    ''' something assigns it, so any branch on its value must treat 0 as the starting case.
+    ''' Which birth-date box the calendar lich writes into: 0 for the head of household, 1 to 10
+    ''' for the relatives.
     ''' </summary>
     Dim Typelich As Integer
 
     ''' <summary>
-    ''' VB applies the trailing As Object to every name in this list, so all eleven fields are
-    ''' Object, not only ngaysinh_10. Each holds Nothing until assigned, and code that reads one
-    ''' must allow for that. The suffixes match txt_ngaysinh_ch and txt_ngaysinh_1 to
+    ''' The suffixes match txt_ngaysinh_ch and txt_ngaysinh_1 to
     ''' txt_ngaysinh_10, which gives one field for the head of household and one for each of the ten
     ''' relatives.
     ''' </summary>

@@ -21,9 +21,9 @@ Partial Public Class NewUser
             If txt_hovaten.Text = "" Or txt_masonv.Text = "" Then
                 MessageBox.Show("Vui lòng nhập đầy đủ các mục (*)!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Else
-                ' kiemtramasonv returns 0 when the employee number is already taken. Nothing is
+                ' kiemtramasonv returns False when the employee number is already taken. Nothing is
                 ' queued for the insert before this check.
-                If kiemtramasonv(txt_masonv.Text) = 0 Then
+                If kiemtramasonv(txt_masonv.Text) = False Then
                     MessageBox.Show("Mã số nhân viên đã tồn tại!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                     Return
                 End If
@@ -33,69 +33,69 @@ Partial Public Class NewUser
                 ' Parameters build up until ExecQuery runs. Every placeholder in the INSERT below
                 ' needs exactly one AddParam, so add or remove a column and its parameter
                 ' together.
-                SQL.AddParam("@masonv", Convert.ToString(txt_masonv.Text))
-                SQL.AddParam("@hovaten", Convert.ToString(txt_hovaten.Text))
-                SQL.AddParam("@name", Convert.ToString(RemoveUnicode(txt_hovaten.Text)))
+                SQL.AddParam("@masonv", txt_masonv.Text)
+                SQL.AddParam("@hovaten", txt_hovaten.Text)
+                SQL.AddParam("@name", RemoveUnicode(txt_hovaten.Text))
                 SQL.AddParam("@ngaysinh", ngaysinh)
-                SQL.AddParam("@gioitinh", Convert.ToString(txt_gioitinh.Text))
-                SQL.AddParam("@sdt", Convert.ToString(txt_sdt.Text))
-                SQL.AddParam("@email", Convert.ToString(txt_email.Text))
-                SQL.AddParam("@socmnd", Convert.ToString(txt_cmnd.Text))
+                SQL.AddParam("@gioitinh", txt_gioitinh.Text)
+                SQL.AddParam("@sdt", txt_sdt.Text)
+                SQL.AddParam("@email", txt_email.Text)
+                SQL.AddParam("@socmnd", txt_cmnd.Text)
                 SQL.AddParam("@ngaycap", ngaycap)
-                SQL.AddParam("@noicap", Convert.ToString(txt_noicap.Text))
-                SQL.AddParam("@quoctich", Convert.ToString(cb_quoctich.Text))
-                SQL.AddParam("@tinhtrang", Convert.ToString(txt_tinhtrang.Text))
-                SQL.AddParam("@trinhdo", Convert.ToString(txt_trinhdo.Text))
-                SQL.AddParam("@chuyenmon", Convert.ToString(txt_chuyenmon.Text))
-                SQL.AddParam("@truong", Convert.ToString(txt_truong.Text))
-                SQL.AddParam("@trinhdotienganh", Convert.ToString(txt_trinhdotienganh.Text))
-                SQL.AddParam("@vanbangbosung", Convert.ToString(txt_vanbangbosung.Text))
+                SQL.AddParam("@noicap", txt_noicap.Text)
+                SQL.AddParam("@quoctich", cb_quoctich.Text)
+                SQL.AddParam("@tinhtrang", txt_tinhtrang.Text)
+                SQL.AddParam("@trinhdo", txt_trinhdo.Text)
+                SQL.AddParam("@chuyenmon", txt_chuyenmon.Text)
+                SQL.AddParam("@truong", txt_truong.Text)
+                SQL.AddParam("@trinhdotienganh", txt_trinhdotienganh.Text)
+                SQL.AddParam("@vanbangbosung", txt_vanbangbosung.Text)
 
 
                 ' Checked becomes 1 or 0 for the Nop_CMND and Nop_Vanbang columns.
                 SQL.AddParam("@nopcmnd", Convert.ToByte(cb_nop_cmnd.Checked))
                 SQL.AddParam("@nopvanbang", Convert.ToByte(cb_nop_vanbang.Checked))
-                SQL.AddParam("@tinhtt", Convert.ToString(cb_TP_tt.Text))
-                SQL.AddParam("@quanhuyentt", Convert.ToString(cb_QH_tt.Text))
-                SQL.AddParam("@phuongxatt", Convert.ToString(cb_PX_tt.Text))
-                SQL.AddParam("@diachitt", Convert.ToString(txt_diachi_tt.Text))
-                SQL.AddParam("@tinhnq", Convert.ToString(cb_TP_nq.Text))
-                SQL.AddParam("@quanhuyennq", Convert.ToString(cb_QH_nq.Text))
-                SQL.AddParam("@phuongxanq", Convert.ToString(cb_PX_nq.Text))
-                SQL.AddParam("@diachinq", Convert.ToString(txt_diachi_nq.Text))
-                SQL.AddParam("@thuockhoi", Convert.ToString(txt_thuockhoi.Text))
-                SQL.AddParam("@bophan", Convert.ToString(cb_phongban.Text))
-                SQL.AddParam("@chucvu", Convert.ToString(cb_chucvu.Text))
-                SQL.AddParam("@posion", Convert.ToString(txt_posion.Text))
+                SQL.AddParam("@tinhtt", cb_TP_tt.Text)
+                SQL.AddParam("@quanhuyentt", cb_QH_tt.Text)
+                SQL.AddParam("@phuongxatt", cb_PX_tt.Text)
+                SQL.AddParam("@diachitt", txt_diachi_tt.Text)
+                SQL.AddParam("@tinhnq", cb_TP_nq.Text)
+                SQL.AddParam("@quanhuyennq", cb_QH_nq.Text)
+                SQL.AddParam("@phuongxanq", cb_PX_nq.Text)
+                SQL.AddParam("@diachinq", txt_diachi_nq.Text)
+                SQL.AddParam("@thuockhoi", txt_thuockhoi.Text)
+                SQL.AddParam("@bophan", cb_phongban.Text)
+                SQL.AddParam("@chucvu", cb_chucvu.Text)
+                SQL.AddParam("@posion", txt_posion.Text)
 
                 ' Salary boxes go through loclayso rather than being stored as typed text. The
                 ' same applies to Luong_chinhthuc and Luong_BHXH.
                 SQL.AddParam("@luongthuviec", loclayso(txt_luongthuviec.Text))
                 SQL.AddParam("@ngaythuviec", ngaythuviec)
-                SQL.AddParam("@sothangthuviec", Convert.ToString(cb_sothangthuviec.Text))
+                SQL.AddParam("@sothangthuviec", cb_sothangthuviec.Text)
                 SQL.AddParam("@luongchinhthuc", loclayso(txt_luongchinhthuc.Text))
 
                 SQL.AddParam("@ngayhdld1", ngayhdld1)
-                SQL.AddParam("@sohdld1", Convert.ToString(txt_sohdld1.Text))
-                SQL.AddParam("@loaihdld1", Convert.ToString(cb_loaihdld1.Text))
+                SQL.AddParam("@sohdld1", txt_sohdld1.Text)
+                SQL.AddParam("@loaihdld1", cb_loaihdld1.Text)
                 SQL.AddParam("@ngayhdld2", ngayhdld2)
-                SQL.AddParam("@sohdld2", Convert.ToString(txt_sohdld2.Text))
-                SQL.AddParam("@loaihdld2", Convert.ToString(cb_loaihdld2.Text))
+                SQL.AddParam("@sohdld2", txt_sohdld2.Text)
+                SQL.AddParam("@loaihdld2", cb_loaihdld2.Text)
                 SQL.AddParam("@ngayhdld3", ngayhdld3)
-                SQL.AddParam("@sohdld3", Convert.ToString(txt_sohdld3.Text))
-                SQL.AddParam("@loaihdld3", Convert.ToString(cb_loaihdld3.Text))
+                SQL.AddParam("@sohdld3", txt_sohdld3.Text)
+                SQL.AddParam("@loaihdld3", cb_loaihdld3.Text)
 
                 SQL.AddParam("@luongbhxh", loclayso(txt_luongbhxh.Text))
-                SQL.AddParam("@masobhxh", Convert.ToString(txt_mabhxh.Text))
-                SQL.AddParam("@sobank", Convert.ToString(txt_sobank.Text))
-                SQL.AddParam("@tenbank", Convert.ToString(txt_tenbank.Text))
-                SQL.AddParam("@urlavatar", Convert.ToString(txt_url_avatar.Text))
-                SQL.AddParam("@urlfilescan", Convert.ToString(txt_url_filescan.Text))
-                SQL.AddParam("@thuoccongty", Convert.ToString(txt_cty.Text))
+                SQL.AddParam("@masobhxh", txt_mabhxh.Text)
+                SQL.AddParam("@sobank", txt_sobank.Text)
+                SQL.AddParam("@tenbank", txt_tenbank.Text)
+                SQL.AddParam("@urlavatar", txt_url_avatar.Text)
+                SQL.AddParam("@urlfilescan", txt_url_filescan.Text)
+                SQL.AddParam("@thuoccongty", txt_cty.Text)
 
                 SQL.AddParam("@ngayketthuc", ngayketthuc)
-                SQL.AddParam("@soqdnv", Convert.ToString(txt_soqdnv.Text))
-                SQL.AddParam("@editby", Convert.ToString(txt_Userlogin.Text))
+                SQL.AddParam("@soqdnv", txt_soqdnv.Text)
+                SQL.AddParam("@editby", txt_Userlogin.Text)
 
                 ' This column list and value list match the one in the full-validation branch. A
                 ' change here must be made in both branches.
@@ -106,11 +106,11 @@ Partial Public Class NewUser
                 MessageBox.Show("Đã thêm nhân viên thành công!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 LogAdd(Userlogin, " đã thêm mới NLĐ[" + txt_masonv.Text + "]:" + txt_hovaten.Text + " thành công!")
                 'Tạo nhân khẩu- Gia đình
-                SQL.AddParam("@Manv", Convert.ToString(txt_masonv.Text))
-                SQL.AddParam("@hoten", Convert.ToString(txt_hovaten.Text))
+                SQL.AddParam("@Manv", txt_masonv.Text)
+                SQL.AddParam("@hoten", txt_hovaten.Text)
                 ' Is_chuho is sent as the text "False". The new employee is not recorded as head
                 ' of household.
-                SQL.AddParam("@ischuho", Convert.ToString("False"))
+                SQL.AddParam("@ischuho", "False")
 
                 ' The Family row is inserted only after the DataWork insert succeeded. If this
                 ' insert fails, the DataWork row stays and the form is not reset.
@@ -128,82 +128,82 @@ Partial Public Class NewUser
             If txt_hovaten.Text = "" Or txt_ngaysinh.Text = "  /  /" Or Trim(txt_sdt.Text) = "" Or txt_masonv.Text = "" Or cb_phongban.Text = "" Or cb_chucvu.Text = "" Then
                 MessageBox.Show("Vui lòng nhập đầy đủ các mục (*)!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Else
-                If kiemtramasonv(txt_masonv.Text) = 0 Then
+                If kiemtramasonv(txt_masonv.Text) = False Then
                     MessageBox.Show("Mã số nhân viên đã tồn tại!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                     Return
                 End If
                 ' Email and phone uniqueness are enforced only in this branch. Like kiemtramasonv,
-                ' these checks return 0 when the value already exists.
-                If kiemtraemail(txt_email.Text) = 0 Then
+                ' these checks return False when the value already exists.
+                If kiemtraemail(txt_email.Text) = False Then
                     MessageBox.Show("Email nhân viên đã tồn tại!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                     Return
                 End If
-                If kiemtrasdt(txt_sdt.Text) = 0 Then
+                If kiemtrasdt(txt_sdt.Text) = False Then
                     MessageBox.Show("Số điện thoại nhân viên đã tồn tại!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                     Return
                 End If
                 ' Same order as the other branch: Fixngay first, then the parameters that read its
                 ' date fields.
                 Fixngay()
-                SQL.AddParam("@masonv", Convert.ToString(txt_masonv.Text))
-                SQL.AddParam("@hovaten", Convert.ToString(txt_hovaten.Text))
-                SQL.AddParam("@name", Convert.ToString(RemoveUnicode(txt_hovaten.Text)))
+                SQL.AddParam("@masonv", txt_masonv.Text)
+                SQL.AddParam("@hovaten", txt_hovaten.Text)
+                SQL.AddParam("@name", RemoveUnicode(txt_hovaten.Text))
                 SQL.AddParam("@ngaysinh", ngaysinh)
-                SQL.AddParam("@gioitinh", Convert.ToString(txt_gioitinh.Text))
-                SQL.AddParam("@sdt", Convert.ToString(txt_sdt.Text))
-                SQL.AddParam("@email", Convert.ToString(txt_email.Text))
-                SQL.AddParam("@socmnd", Convert.ToString(txt_cmnd.Text))
+                SQL.AddParam("@gioitinh", txt_gioitinh.Text)
+                SQL.AddParam("@sdt", txt_sdt.Text)
+                SQL.AddParam("@email", txt_email.Text)
+                SQL.AddParam("@socmnd", txt_cmnd.Text)
                 SQL.AddParam("@ngaycap", ngaycap)
-                SQL.AddParam("@noicap", Convert.ToString(txt_noicap.Text))
-                SQL.AddParam("@quoctich", Convert.ToString(cb_quoctich.Text))
-                SQL.AddParam("@tinhtrang", Convert.ToString(txt_tinhtrang.Text))
-                SQL.AddParam("@trinhdo", Convert.ToString(txt_trinhdo.Text))
-                SQL.AddParam("@chuyenmon", Convert.ToString(txt_chuyenmon.Text))
-                SQL.AddParam("@truong", Convert.ToString(txt_truong.Text))
-                SQL.AddParam("@trinhdotienganh", Convert.ToString(txt_trinhdotienganh.Text))
-                SQL.AddParam("@vanbangbosung", Convert.ToString(txt_vanbangbosung.Text))
+                SQL.AddParam("@noicap", txt_noicap.Text)
+                SQL.AddParam("@quoctich", cb_quoctich.Text)
+                SQL.AddParam("@tinhtrang", txt_tinhtrang.Text)
+                SQL.AddParam("@trinhdo", txt_trinhdo.Text)
+                SQL.AddParam("@chuyenmon", txt_chuyenmon.Text)
+                SQL.AddParam("@truong", txt_truong.Text)
+                SQL.AddParam("@trinhdotienganh", txt_trinhdotienganh.Text)
+                SQL.AddParam("@vanbangbosung", txt_vanbangbosung.Text)
 
 
                 SQL.AddParam("@nopcmnd", Convert.ToByte(cb_nop_cmnd.Checked))
                 SQL.AddParam("@nopvanbang", Convert.ToByte(cb_nop_vanbang.Checked))
-                SQL.AddParam("@tinhtt", Convert.ToString(cb_TP_tt.Text))
-                SQL.AddParam("@quanhuyentt", Convert.ToString(cb_QH_tt.Text))
-                SQL.AddParam("@phuongxatt", Convert.ToString(cb_PX_tt.Text))
-                SQL.AddParam("@diachitt", Convert.ToString(txt_diachi_tt.Text))
-                SQL.AddParam("@tinhnq", Convert.ToString(cb_TP_nq.Text))
-                SQL.AddParam("@quanhuyennq", Convert.ToString(cb_QH_nq.Text))
-                SQL.AddParam("@phuongxanq", Convert.ToString(cb_PX_nq.Text))
-                SQL.AddParam("@diachinq", Convert.ToString(txt_diachi_nq.Text))
-                SQL.AddParam("@thuockhoi", Convert.ToString(txt_thuockhoi.Text))
-                SQL.AddParam("@bophan", Convert.ToString(cb_phongban.Text))
-                SQL.AddParam("@chucvu", Convert.ToString(cb_chucvu.Text))
-                SQL.AddParam("@posion", Convert.ToString(txt_posion.Text))
+                SQL.AddParam("@tinhtt", cb_TP_tt.Text)
+                SQL.AddParam("@quanhuyentt", cb_QH_tt.Text)
+                SQL.AddParam("@phuongxatt", cb_PX_tt.Text)
+                SQL.AddParam("@diachitt", txt_diachi_tt.Text)
+                SQL.AddParam("@tinhnq", cb_TP_nq.Text)
+                SQL.AddParam("@quanhuyennq", cb_QH_nq.Text)
+                SQL.AddParam("@phuongxanq", cb_PX_nq.Text)
+                SQL.AddParam("@diachinq", txt_diachi_nq.Text)
+                SQL.AddParam("@thuockhoi", txt_thuockhoi.Text)
+                SQL.AddParam("@bophan", cb_phongban.Text)
+                SQL.AddParam("@chucvu", cb_chucvu.Text)
+                SQL.AddParam("@posion", txt_posion.Text)
 
                 SQL.AddParam("@luongthuviec", loclayso(txt_luongthuviec.Text))
                 SQL.AddParam("@ngaythuviec", ngaythuviec)
-                SQL.AddParam("@sothangthuviec", Convert.ToString(cb_sothangthuviec.Text))
+                SQL.AddParam("@sothangthuviec", cb_sothangthuviec.Text)
                 SQL.AddParam("@luongchinhthuc", loclayso(txt_luongchinhthuc.Text))
 
                 SQL.AddParam("@ngayhdld1", ngayhdld1)
-                SQL.AddParam("@sohdld1", Convert.ToString(txt_sohdld1.Text))
-                SQL.AddParam("@loaihdld1", Convert.ToString(cb_loaihdld1.Text))
+                SQL.AddParam("@sohdld1", txt_sohdld1.Text)
+                SQL.AddParam("@loaihdld1", cb_loaihdld1.Text)
                 SQL.AddParam("@ngayhdld2", ngayhdld2)
-                SQL.AddParam("@sohdld2", Convert.ToString(txt_sohdld2.Text))
-                SQL.AddParam("@loaihdld2", Convert.ToString(cb_loaihdld2.Text))
+                SQL.AddParam("@sohdld2", txt_sohdld2.Text)
+                SQL.AddParam("@loaihdld2", cb_loaihdld2.Text)
                 SQL.AddParam("@ngayhdld3", ngayhdld3)
-                SQL.AddParam("@sohdld3", Convert.ToString(txt_sohdld3.Text))
-                SQL.AddParam("@loaihdld3", Convert.ToString(cb_loaihdld3.Text))
+                SQL.AddParam("@sohdld3", txt_sohdld3.Text)
+                SQL.AddParam("@loaihdld3", cb_loaihdld3.Text)
 
                 SQL.AddParam("@luongbhxh", loclayso(txt_luongbhxh.Text))
-                SQL.AddParam("@masobhxh", Convert.ToString(txt_mabhxh.Text))
-                SQL.AddParam("@sobank", Convert.ToString(txt_sobank.Text))
-                SQL.AddParam("@tenbank", Convert.ToString(txt_tenbank.Text))
-                SQL.AddParam("@urlavatar", Convert.ToString(txt_url_avatar.Text))
-                SQL.AddParam("@urlfilescan", Convert.ToString(txt_url_filescan.Text))
-                SQL.AddParam("@thuoccongty", Convert.ToString(txt_cty.Text))
+                SQL.AddParam("@masobhxh", txt_mabhxh.Text)
+                SQL.AddParam("@sobank", txt_sobank.Text)
+                SQL.AddParam("@tenbank", txt_tenbank.Text)
+                SQL.AddParam("@urlavatar", txt_url_avatar.Text)
+                SQL.AddParam("@urlfilescan", txt_url_filescan.Text)
+                SQL.AddParam("@thuoccongty", txt_cty.Text)
                 SQL.AddParam("@ngayketthuc", ngayketthuc)
-                SQL.AddParam("@soqdnv", Convert.ToString(txt_soqdnv.Text))
-                SQL.AddParam("@editby", Convert.ToString(txt_Userlogin.Text))
+                SQL.AddParam("@soqdnv", txt_soqdnv.Text)
+                SQL.AddParam("@editby", txt_Userlogin.Text)
 
                 ' Identical INSERT to the cb_infofake branch. Keep the two in step.
                 SQL.ExecQuery("INSERT INTO DataWork (Maso_NV, Hoten, Name, Ngaysinh, Gioitinh, So_dien_thoai, Email, So_CMND, Ngaycap, Noicap,Quoctich, Tinhtrang, Trinhdo, Chuyenmon, Truong_daotao, Trinhdo_TA, Vanbang_bosung, Nop_CMND, Nop_Vanbang, Tinh_TT, QuanHuyen_TT, PhuongXa_TT, Diachi_TT, Tinh_NQ, QuanHuyen_NQ, PhuongXa_NQ, Diachi_NQ, Thuockhoi, Bophan, Chucvu, Posion ,Luong_thuviec, Ngaythuviec, Sothang_thuviec, Luong_chinhthuc, Ngay_HDLD1, So_HDLD1, Loai_HDLD1, Ngay_HDLD2, So_HDLD2, Loai_HDLD2, Ngay_HDLD3, So_HDLD3, Loai_HDLD3, Luong_BHXH, Maso_BHXH, So_Bank, Ten_Bank, Url_Avatar, Url_FileScan, Thuoc_congty, Ngayketthuc, So_QDNV, Edit_by) VALUES (@masonv,@hovaten,@name,@ngaysinh,@gioitinh,@sdt,@email,@socmnd, @ngaycap,@noicap,@quoctich, @tinhtrang,@trinhdo,@chuyenmon,@truong,@trinhdotienganh,@vanbangbosung,@nopcmnd,@nopvanbang,@tinhtt,@quanhuyentt,@phuongxatt,@diachitt,@tinhnq,@quanhuyennq,@phuongxanq,@diachinq,@thuockhoi,@bophan,@chucvu,@posion,@luongthuviec,@ngaythuviec,@sothangthuviec,@luongchinhthuc, @ngayhdld1,@sohdld1,@loaihdld1, @ngayhdld2,@sohdld2,@loaihdld2, @ngayhdld3,@sohdld3,@loaihdld3,@luongbhxh,@masobhxh,@sobank,@tenbank,@urlavatar,@urlfilescan,@thuoccongty, @ngayketthuc,@soqdnv,@editby);")
@@ -212,9 +212,9 @@ Partial Public Class NewUser
                 MessageBox.Show("Đã thêm nhân viên thành công!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 LogAdd(Userlogin, " đã thêm mới NLĐ[" + txt_masonv.Text + "]:" + txt_hovaten.Text + " thành công!")
                 'Tạo nhân khẩu- Gia đình
-                SQL.AddParam("@Manv", Convert.ToString(txt_masonv.Text))
-                SQL.AddParam("@hoten", Convert.ToString(txt_hovaten.Text))
-                SQL.AddParam("@ischuho", Convert.ToString("False"))
+                SQL.AddParam("@Manv", txt_masonv.Text)
+                SQL.AddParam("@hoten", txt_hovaten.Text)
+                SQL.AddParam("@ischuho", "False")
 
                 SQL.ExecQuery("INSERT INTO Family (Maso_NV, Hoten, Is_chuho) VALUES (@manv,@hoten,@ischuho);")
                 If SQL.HasException(True) Then Exit Sub
@@ -242,8 +242,6 @@ Partial Public Class NewUser
         With OpenFileScan
             .Title = "Chọn file Scan hồ sơ nhân viên"
             .Filter = "File Scan PDF|*.pdf"
-            ' The dialog opens in the application folder. RestoreDirectory puts the process's
-            ' current directory back after the dialog closes.
             .InitialDirectory = Application.StartupPath
             .RestoreDirectory = True
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -254,12 +252,10 @@ Partial Public Class NewUser
     End Sub
 
     Private Sub btn_openpdf_Click(sender As Object, e As EventArgs) Handles btn_openpdf.Click
-        ' FileExists returning 0 means the path does not point to an existing file.
-        If txt_url_filescan.Text = "" Or FileExists(txt_url_filescan.Text) = 0 Then
+        ' FileExists returning False means the path does not point to an existing file.
+        If txt_url_filescan.Text = "" Or FileExists(txt_url_filescan.Text) = False Then
             MessageBox.Show("Tập tin hồ sơ scan chưa được thiết lập hoặc không tồn tại. Vui lòng thiết lập lại!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Else
-            ' Process.Start with a file path opens it in whatever program Windows has associated
-            ' with .pdf.
             Process.Start(txt_url_filescan.Text)
         End If
 
@@ -411,7 +407,7 @@ Partial Public Class NewUser
                     img_avatar_show.Visible = True
                     img_avatar_no.Visible = False
                     img_avatar_error.Visible = False
-                    ' Load runs only after FileExists returned 1, so a stored path whose file is
+                    ' Load runs only after FileExists returned True, so a stored path whose file is
                     ' missing shows the error image instead.
                     img_avatar_show.Load(txt_url_avatar.Text)
                 Else

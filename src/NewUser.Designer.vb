@@ -190,7 +190,7 @@ Partial Class NewUser
         Me.btn_dshienco = New System.Windows.Forms.Button()
         Me.btn_dsnghiviec = New System.Windows.Forms.Button()
         Me.cb_infofake = New System.Windows.Forms.CheckBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lb_ghichu = New System.Windows.Forms.Label()
         Me.txt_ghichu = New System.Windows.Forms.Label()
         Me.btn_Dataload = New System.Windows.Forms.Button()
         Me.txt_Datalink = New System.Windows.Forms.Label()
@@ -425,7 +425,7 @@ Partial Class NewUser
         Me.Panel_NewUser.Controls.Add(Me.txt_thuockhoi)
         Me.Panel_NewUser.Controls.Add(Me.txt_cty)
         Me.Panel_NewUser.Controls.Add(Me.Panel1)
-        Me.Panel_NewUser.Controls.Add(Me.Label1)
+        Me.Panel_NewUser.Controls.Add(Me.lb_ghichu)
         Me.Panel_NewUser.Controls.Add(Me.txt_ghichu)
         Me.Panel_NewUser.Controls.Add(Me.btn_Dataload)
         Me.Panel_NewUser.Controls.Add(Me.txt_Datalink)
@@ -1649,12 +1649,12 @@ Partial Class NewUser
         Me.cb_infofake.TabIndex = 88
         Me.cb_infofake.Text = "Nhập nhanh (họ tên và mã số)"
         '
-        'Label1
+        'lb_ghichu
         '
-        Me.Label1.Location = New System.Drawing.Point(10, 628)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(60, 18)
-        Me.Label1.Text = "Ghi chú:"
+        Me.lb_ghichu.Location = New System.Drawing.Point(10, 628)
+        Me.lb_ghichu.Name = "lb_ghichu"
+        Me.lb_ghichu.Size = New System.Drawing.Size(60, 18)
+        Me.lb_ghichu.Text = "Ghi chú:"
         '
         'txt_ghichu
         '

@@ -34,7 +34,7 @@ Partial Public Class NewUser
         ' With no saved record there is nothing to compare against, so every highlight goes back
         ' to black instead of marking the whole form as changed.
         If (SQL.RecordCount < 1) Then
-            hienthidulieu()
+            xoamau()
             Exit Sub
         End If
         ' Only the first returned row is used. If several rows share the code, the others are
@@ -378,7 +378,7 @@ Partial Public Class NewUser
     ''' Resets every control that checkedit can color. A control missing from this list would keep a
     ''' blue or red highlight after switching to a code with no saved record.
     ''' </summary>
-    Private Sub hienthidulieu()
+    Private Sub xoamau()
         'clear màu sau khi load xong
         txt_hovaten.ForeColor = Color.Black
         txt_ngaysinh.ForeColor = Color.Black
@@ -481,9 +481,6 @@ Partial Public Class NewUser
         Call checkedit()
     End Sub
 
-    ''' <summary>
-    ''' A checkbox reports its edits through CheckedChanged, not TextChanged.
-    ''' </summary>
     Private Sub cb_nop_cmnd_CheckedChanged(sender As Object, e As EventArgs) Handles cb_nop_cmnd.CheckedChanged
         Call checkedit()
     End Sub

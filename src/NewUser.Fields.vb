@@ -125,9 +125,7 @@ Partial Public Class NewUser
     ''' MouseLeave, so it keeps pointing at the last field the calendar was opened for.
     ''' </summary>
     Private Sub zlich_DateSelected(sender As Object, e As DateRangeEventArgs) Handles zlich.DateSelected
-        Dim Thoigian = e.Start.Date.ToString("yyyy-MM-dd")
-
-        Dim dateValue = CDate(Thoigian)
+        Dim dateValue = e.Start.Date
         Select Case Typelich
             Case 1
                 ' Writes the date day first with two-digit day and month. Day 5 of month 3 gives
@@ -676,8 +674,6 @@ Partial Public Class NewUser
         ' Only .jpg files are offered.
         OpenFileAvatar.Filter = "JPEG|*.jpg"
         OpenFileAvatar.InitialDirectory = Application.StartupPath
-        ' Puts the working directory back after the dialog, so relative paths elsewhere still
-        ' resolve from the same folder.
         OpenFileAvatar.RestoreDirectory = True
 
         ' The three picture boxes show one state at a time. A chosen file hides the error and

@@ -26,7 +26,7 @@ Partial Public Class NewUser
     Friend WithEvents lb_soqdnv As Label
     Friend WithEvents List_Find As DataGridView
     Friend WithEvents zlich As MonthCalendar
-    Friend WithEvents Label1 As Label
+    Friend WithEvents lb_ghichu As Label
     Friend WithEvents btn_Dataload As Button
     Friend WithEvents txt_Datalink As Label
     Friend WithEvents OpenFileData As OpenFileDialog
