@@ -1,5 +1,5 @@
 ''' <summary>
-''' The small window that threadlic shows on its own thread while a long job runs; threadstop ends it.
+''' The small window that threadshow shows on its own thread while a long job runs; threadstop ends it.
 ''' </summary>
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Public Class Loading

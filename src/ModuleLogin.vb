@@ -19,8 +19,7 @@ Module ModuleLogin
     Public ImportType As Integer
     Public ExportType As Integer
     ''' <summary>
-    ''' These are declared without a type, so each is an Object that can hold either a Date or
-    ''' DBNull.Value, as set by Fixngay.
+    ''' Each holds a Date or DBNull.Value, as set by Fixngay.
     ''' </summary>
     Public ngaysinh
     Public ngaycap
@@ -59,45 +58,45 @@ Module ModuleLogin
     ''' after the prefix, still pass.
     ''' </summary>
     Public Function checksdt(ByVal sodienthoai As String) As Boolean
-        Dim vanpho As Double
-        vanpho = Val(Microsoft.VisualBasic.Left(sodienthoai, 3))
-        If vanpho = 86 Or
-            vanpho = 96 Or
-            vanpho = 97 Or
-            vanpho = 98 Or
-            vanpho = 32 Or
-            vanpho = 33 Or
-            vanpho = 34 Or
-            vanpho = 35 Or
-            vanpho = 36 Or
-            vanpho = 37 Or
-            vanpho = 38 Or
-            vanpho = 39 Or
-            vanpho = 88 Or
-            vanpho = 91 Or
-            vanpho = 94 Or
-            vanpho = 82 Or
-            vanpho = 84 Or
-            vanpho = 85 Or
-            vanpho = 81 Or
-            vanpho = 82 Or
-            vanpho = 89 Or
-            vanpho = 90 Or
-            vanpho = 93 Or
-            vanpho = 70 Or
-            vanpho = 79 Or
-            vanpho = 77 Or
-            vanpho = 76 Or
-            vanpho = 78 Or
-            vanpho = 92 Or
-            vanpho = 56 Or
-            vanpho = 58 Or
-            vanpho = 99 Then '099
+        Dim dauso As Double
+        dauso = Val(Microsoft.VisualBasic.Left(sodienthoai, 3))
+        If dauso = 86 Or
+            dauso = 96 Or
+            dauso = 97 Or
+            dauso = 98 Or
+            dauso = 32 Or
+            dauso = 33 Or
+            dauso = 34 Or
+            dauso = 35 Or
+            dauso = 36 Or
+            dauso = 37 Or
+            dauso = 38 Or
+            dauso = 39 Or
+            dauso = 88 Or
+            dauso = 91 Or
+            dauso = 94 Or
+            dauso = 82 Or
+            dauso = 84 Or
+            dauso = 85 Or
+            dauso = 81 Or
+            dauso = 82 Or
+            dauso = 89 Or
+            dauso = 90 Or
+            dauso = 93 Or
+            dauso = 70 Or
+            dauso = 79 Or
+            dauso = 77 Or
+            dauso = 76 Or
+            dauso = 78 Or
+            dauso = 92 Or
+            dauso = 56 Or
+            dauso = 58 Or
+            dauso = 99 Then '099
             checksdt = True
         Else
             checksdt = False
         End If
-        If vanpho = 59 Then
+        If dauso = 59 Then
             checksdt = True
         End If
         ' Runs after both prefix tests, so a number shorter than 10 characters fails even with a
@@ -113,8 +112,7 @@ Module ModuleLogin
     Public Sub checkclose()
         If Application.OpenForms.Count - 2 = 1 Then
             'dong login
-            Dim kcheck As New DataTable
-            kcheck = SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
+            SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
             Application.ExitThread()
         Else
 
@@ -125,22 +123,19 @@ Module ModuleLogin
         ' the message loop ends.
         If Application.OpenForms.Count - 2 = 1 Or Application.OpenForms.Count - 2 = 0 Then
             'dong login
-            Dim kcheck As New DataTable
-            kcheck = SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
+            SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
             Application.ExitThread()
         Else
             If Application.OpenForms.Count - 2 = 2 Then
                 ' Reading a default form instance such as Family creates one if none exists. A new
                 ' instance has no handle, so only forms that were actually shown make this True.
                 If Family.IsHandleCreated And NewUser.IsHandleCreated Then
-                    Dim kcheck As New DataTable
-                    kcheck = SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
+                    SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
                     Application.ExitThread()
                     Exit Sub
                 End If
                 If Print.IsHandleCreated And NewUser.IsHandleCreated Then
-                    Dim kcheck As New DataTable
-                    kcheck = SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
+                    SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
                     Application.ExitThread()
                     Exit Sub
                 End If
@@ -149,14 +144,12 @@ Module ModuleLogin
                 If Application.OpenForms.Count - 2 = 3 Then
                     If Chat.IsHandleCreated Then
                         If Family.IsHandleCreated And NewUser.IsHandleCreated Then
-                            Dim kcheck As New DataTable
-                            kcheck = SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
+                            SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
                             Application.ExitThread()
                             Exit Sub
                         End If
                         If Print.IsHandleCreated And NewUser.IsHandleCreated Then
-                            Dim kcheck As New DataTable
-                            kcheck = SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
+                            SQL.truyvan("Delete  From IP_Online where ip = '" & GetIPAddress() & "';", SQL.DBCon)
                             Application.ExitThread()
                             Exit Sub
                         End If
@@ -329,8 +322,7 @@ Module ModuleLogin
     ''' <summary>
     ''' FormD splits each accented letter into a base letter plus NonSpacingMark characters, and
     ''' those marks are dropped. đ and Đ are single letters that FormD does not split, so they are
-    ''' mapped by hand. Example: "Đà Nẵng" becomes "Da Nang". The return type is Object holding a
-    ''' String.
+    ''' mapped by hand. Example: "Đà Nẵng" becomes "Da Nang".
     ''' </summary>
     Public Function RemoveUnicode(ByVal s As String)
         'Chuyển thành chuẩn FormD
@@ -338,8 +330,8 @@ Module ModuleLogin
         Dim result As New Text.StringBuilder()
         Dim sub_st As String = ""
         For i As Integer = 0 To st.Length - 1
-            Dim the_char = Globalization.CharUnicodeInfo.GetUnicodeCategory(st(i))
-            If the_char = Globalization.UnicodeCategory.NonSpacingMark Then
+            Dim category = Globalization.CharUnicodeInfo.GetUnicodeCategory(st(i))
+            If category = Globalization.UnicodeCategory.NonSpacingMark Then
                 'Bỏ đi dấu khi nó là NonSpacingMark
                 Continue For
             Else
@@ -423,10 +415,10 @@ Module ModuleLogin
     ''' </summary>
     Public Function loclayso(chuoi As String) As Integer
         Dim result As Integer
-        Dim vetchuoi As Integer
+        Dim dodaichuoi As Integer
         result = 0
-        vetchuoi = chuoi.Length
-        For i As Integer = 1 To vetchuoi
+        dodaichuoi = chuoi.Length
+        For i As Integer = 1 To dodaichuoi
             If IsNumeric(Mid(chuoi, i, 1)) = True Then
                 result = result & Mid(chuoi, i, 1)
             End If
@@ -581,9 +573,7 @@ Module ModuleLogin
         Return cnt
     End Function
     Public Function GetFileName(ByVal path As String) As String
-        Dim result As String
-        result = System.IO.Path.GetFileName(path)
-        Return result
+        Return System.IO.Path.GetFileName(path)
     End Function
     ''' <summary>
     ''' Returns the first address the resolver lists for this host, and this string is the key of
@@ -593,12 +583,12 @@ Module ModuleLogin
     Function GetIPAddress() As String
         Dim myHost As System.Net.IPHostEntry
         Dim myIP As System.Net.IPAddress
-        Dim leeFullMyIP As String
+        Dim myIPText As String
         myHost = System.Net.Dns.GetHostByName(Net.Dns.GetHostName())
         myIP = New System.Net.IPAddress(myHost.AddressList(0).Address)
-        leeFullMyIP = myIP.ToString
+        myIPText = myIP.ToString
         myHost = Nothing
-        Return leeFullMyIP
+        Return myIPText
     End Function
     ''' <summary>
     ''' Probes every other IP in IP_Online on TCP port 45533 and deletes the row when no connection
@@ -619,8 +609,7 @@ Module ModuleLogin
                 If (Not success) Then
                     client.Close()
                     'Kick IP
-                    Dim kick As New DataTable
-                    kick = SQL.truyvan("Delete From IP_Online where ip = '" & Replace(ListIP.Rows(i)(0).ToString, "'", "''") & "'", SQL.DBCon)
+                    SQL.truyvan("Delete From IP_Online where ip = '" & Replace(ListIP.Rows(i)(0).ToString, "'", "''") & "'", SQL.DBCon)
                 End If
                 client.Close()
                 ' A closed Socket cannot connect again, so a new one is made for each address.
@@ -634,9 +623,8 @@ Module ModuleLogin
     ''' shows under the THÔNG BÁO title.
     ''' </summary>
     Public Sub LogAdd(ByVal user As String, ByVal Message As String)
-        Dim data As New DataTable
         SQL.AddParam("@info", Message)
-        SQL.AddParam("@time", Convert.ToDateTime(Date.Now))
+        SQL.AddParam("@time", Date.Now)
         SQL.AddParam("@username", user)
         SQL.ExecQuery("INSERT INTO Log (Info, Time, Username) VALUES (@info,@time,@username);")
         Chat.SendNoticeAll(user, Message, 3)
@@ -662,7 +650,7 @@ Module ModuleLogin
                 sTemp = getNum(sSoTien)
 
                 sSoTien = Microsoft.VisualBasic.Left(sSoTien, sSoTien.Length - sTemp.Length)
-                sPart = setNum(sTemp)
+                sPart = readNum(sTemp)
                 sTemp = sPart
 
                 If Not sTemp.Equals("") Then
@@ -692,7 +680,7 @@ Module ModuleLogin
     ''' linh năm", "015" gives "không trăm mười lăm", "021" gives "không trăm hai mươi mốt", and a
     ''' lone "5" gives "năm". Every word ends with a space.
     ''' </summary>
-    Public Function setNum(ByVal sSoTien As String) As String
+    Public Function readNum(ByVal sSoTien As String) As String
         Dim bDu As Boolean, bChuc As Boolean, sTemp As String = "", sHold As String
         Dim sSoDoc As String() = {"không ", "một ", "hai ", "ba ", "bốn ", "năm ", "sáu ", "bảy ", "tám ", "chín "}
 
@@ -728,7 +716,7 @@ Module ModuleLogin
                 If Microsoft.VisualBasic.Left(sSoTien, 1) = 1 And bChuc And Not bDu And sTemp <> "" Then
                     sTemp += "mốt "
                 Else
-                    sTemp += sSoDoc(Microsoft.VisualBasic.Left(sSoTien, 1)) & ""
+                    sTemp += sSoDoc(Microsoft.VisualBasic.Left(sSoTien, 1))
                 End If
             End If
         Else
@@ -740,7 +728,7 @@ Module ModuleLogin
     ''' busy. Nothing happens when tenform is already visible. lenh is replaced on each call, so
     ''' threadstop reaches only the latest loading thread.
     ''' </summary>
-    Sub threadlic(ByVal tenform As Form)
+    Sub threadshow(ByVal tenform As Form)
         On Error Resume Next
         If tenform.Visible = False Then
             lenh = New Thread(Sub()

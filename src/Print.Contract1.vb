@@ -14,7 +14,7 @@ Partial Public Class Print
         If NewUser.txt_luongchinhthuc.Text = "" Or NewUser.txt_ngayhdld1.Text = "  /  /" Or NewUser.lb_luongbhxh.Text = "" Then
             MessageBox.Show("Thông tin về lương chính thức, ngày ký HĐLĐ lần 1, lương BHXH chưa cập nhật!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Else
-            threadlic(Loading)
+            threadshow(Loading)
             Dim app As New Word.Application
             app.Visible = False
             On Error GoTo L2

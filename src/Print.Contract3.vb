@@ -17,7 +17,7 @@ Partial Public Class Print
             Exit Sub
         End If
 
-        threadlic(Loading)
+        threadshow(Loading)
 
         Dim wordApp As New Word.Application
         wordApp.Visible = False

@@ -18,7 +18,7 @@ Partial Public Class Print
                                         MessageBoxButtons.OK, MessageBoxIcon.Error,
                                         MessageBoxDefaultButton.Button1)
         Else
-            threadlic(Loading)
+            threadshow(Loading)
             WordApp = New Word.Application With {
                             .Visible = False
                         }

@@ -9,7 +9,7 @@ Partial Public Class Print
             MessageBox.Show("Thông tin về Họ tên nhân viên, ngày nghỉ việc, số quyết định nghỉ việc chưa được cập nhật !", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If
-        threadlic(Loading)
+        threadshow(Loading)
         Dim wApp As New Word.Application
         wApp.Visible = False
         On Error GoTo ex

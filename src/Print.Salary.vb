@@ -18,7 +18,7 @@ Partial Public Class Print
             MessageBox.Show("Thông tin về Họ tên nhân viên, lương chính thức, lương BHXH chưa được cập nhật !", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If
-        threadlic(Loading)
+        threadshow(Loading)
         Dim wApp As New Word.Application
         wApp.Visible = False
         On Error GoTo ex

@@ -94,8 +94,7 @@ Public Class clsINI
     ''' <returns>The Function returns a Boolean False if the call fails.</returns>
     Public Shared Function FlashWindow(ByRef handle As IntPtr, ByVal FlashTitleBar As Boolean, ByVal FlashTray As Boolean, ByVal FlashCount As Integer) As Boolean
         Dim ret As Boolean = False
-        ' Comparing with Nothing tests for IntPtr.Zero, so no window handle means no call and a
-        ' False result.
+        ' No window handle: no call, and the result is False.
         If handle = Nothing Then
             Return ret
         End If
