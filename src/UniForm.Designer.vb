@@ -7,7 +7,7 @@ Partial Class UniForm
     Friend WithEvents img_bg As PictureBox
     Friend WithEvents lb_soluongnhanvien As Label
     Friend WithEvents btn_show_hide As Button
-    Friend WithEvents Button1 As Button
+    Friend WithEvents btn_dschon As Button
     Friend WithEvents tv_ds As TreeView
     Friend WithEvents Panel_Title As Panel
     Friend WithEvents lb_Title As Label
@@ -31,7 +31,7 @@ Partial Class UniForm
     Friend WithEvents lb_giatien As Label
     Friend WithEvents lb_ngaykhaibao As Label
     Friend WithEvents txt_dongia As TextBox
-    Friend WithEvents btn_lich_tv As Button
+    Friend WithEvents btn_lich_kb As Button
     Friend WithEvents txt_ngaykhaibao As MaskedTextBox
     Friend WithEvents btn_get As FontAwesome.Sharp.IconButton
     Friend WithEvents zlich As MonthCalendar
@@ -55,7 +55,7 @@ Partial Class UniForm
     Friend WithEvents txt_madp_nk As TextBox
     Friend WithEvents lb_madp_nk As Label
     Friend WithEvents txt_donvitinh As TextBox
-    Friend WithEvents _lb_donvi As Label
+    Friend WithEvents lb_donvi_nk As Label
     Friend WithEvents lb_donvitinh As Label
     Friend WithEvents lb_donvitinh_nk As Label
     Friend WithEvents gr_size As System.Windows.Forms.GroupBox
@@ -86,8 +86,8 @@ Partial Class UniForm
         Me.btn_find = New FontAwesome.Sharp.IconButton()
         Me.lb_tennv_ht = New System.Windows.Forms.Label()
         Me.txt_tennv_ht = New System.Windows.Forms.TextBox()
-        Me.lb_makho_ht = New System.Windows.Forms.Label()
-        Me.txt_makho_ht = New System.Windows.Forms.TextBox()
+        Me.lb_maxuat_ht = New System.Windows.Forms.Label()
+        Me.txt_maxuat_ht = New System.Windows.Forms.TextBox()
         Me.txt_madp_ht = New System.Windows.Forms.TextBox()
         Me.lb_tendp_ht = New System.Windows.Forms.Label()
         Me.txt_tendp_ht = New System.Windows.Forms.TextBox()
@@ -115,23 +115,23 @@ Partial Class UniForm
         Me.radio_xl_ht = New System.Windows.Forms.RadioButton()
         Me.radio_xxl_ht = New System.Windows.Forms.RadioButton()
         Me.radio_xxxl_ht = New System.Windows.Forms.RadioButton()
-        Me.txt_size_ht = New System.Windows.Forms.Label()
+        Me.lb_size_ht = New System.Windows.Forms.Label()
         Me.cb_lock_ht = New System.Windows.Forms.CheckBox()
         Me.btn_add_ht = New FontAwesome.Sharp.IconButton()
         Me.btn_reset_ht = New FontAwesome.Sharp.IconButton()
         Me.Panel_xuatkho = New System.Windows.Forms.Panel()
-        Me.lb_makho_xk = New System.Windows.Forms.Label()
+        Me.lb_maxuat = New System.Windows.Forms.Label()
         Me.txt_maxuat = New System.Windows.Forms.TextBox()
         Me.txt_madp_xk = New System.Windows.Forms.TextBox()
         Me.lb_tendp_xk = New System.Windows.Forms.Label()
         Me.txt_tendp_xk = New System.Windows.Forms.TextBox()
-        Me.lb_manv_User = New System.Windows.Forms.Label()
+        Me.lb_manv_xk = New System.Windows.Forms.Label()
         Me.txt_manv_xk = New System.Windows.Forms.TextBox()
-        Me.lb_ten_User = New System.Windows.Forms.Label()
+        Me.lb_tennv_xk = New System.Windows.Forms.Label()
         Me.txt_tennv_xk = New System.Windows.Forms.TextBox()
         Me.lb_soluong_xk = New System.Windows.Forms.Label()
         Me.txt_soluong_xk = New System.Windows.Forms.TextBox()
-        Me.txt_donvi_xk = New System.Windows.Forms.Label()
+        Me.lb_donvi_xk = New System.Windows.Forms.Label()
         Me.lb_ngayxuat = New System.Windows.Forms.Label()
         Me.txt_ngayxuat = New System.Windows.Forms.MaskedTextBox()
         Me.btn_lich_xk = New System.Windows.Forms.Button()
@@ -143,7 +143,7 @@ Partial Class UniForm
         Me.radio_xl_xk = New System.Windows.Forms.RadioButton()
         Me.radio_xxl_xk = New System.Windows.Forms.RadioButton()
         Me.radio_xxxl_xk = New System.Windows.Forms.RadioButton()
-        Me.txt_size_xk = New System.Windows.Forms.Label()
+        Me.lb_size_xk = New System.Windows.Forms.Label()
         Me.cb_lock_xk = New System.Windows.Forms.CheckBox()
         Me.btn_add_xk = New FontAwesome.Sharp.IconButton()
         Me.btn_save_xk = New FontAwesome.Sharp.IconButton()
@@ -157,7 +157,7 @@ Partial Class UniForm
         Me.txt_tendp_nk = New System.Windows.Forms.TextBox()
         Me.lb_soluong_nk = New System.Windows.Forms.Label()
         Me.txt_soluong_nk = New System.Windows.Forms.TextBox()
-        Me._lb_donvi = New System.Windows.Forms.Label()
+        Me.lb_donvi_nk = New System.Windows.Forms.Label()
         Me.lb_donvitinh_nk = New System.Windows.Forms.Label()
         Me.lb_ngaynhap = New System.Windows.Forms.Label()
         Me.txt_ngaynhapkho = New System.Windows.Forms.MaskedTextBox()
@@ -170,7 +170,7 @@ Partial Class UniForm
         Me.radio_xl = New System.Windows.Forms.RadioButton()
         Me.radio_xxl = New System.Windows.Forms.RadioButton()
         Me.radio_xxxl = New System.Windows.Forms.RadioButton()
-        Me.txt_size_nk = New System.Windows.Forms.Label()
+        Me.lb_size_nk = New System.Windows.Forms.Label()
         Me.cb_khoa_nk = New System.Windows.Forms.CheckBox()
         Me.btn_add_nk = New FontAwesome.Sharp.IconButton()
         Me.btn_save_nk = New FontAwesome.Sharp.IconButton()
@@ -188,7 +188,7 @@ Partial Class UniForm
         Me.txt_donvitinh = New System.Windows.Forms.TextBox()
         Me.lb_ngaykhaibao = New System.Windows.Forms.Label()
         Me.txt_ngaykhaibao = New System.Windows.Forms.MaskedTextBox()
-        Me.btn_lich_tv = New System.Windows.Forms.Button()
+        Me.btn_lich_kb = New System.Windows.Forms.Button()
         Me.gr_size_kb = New System.Windows.Forms.GroupBox()
         Me.radio_free_kb = New System.Windows.Forms.RadioButton()
         Me.radio_s_kb = New System.Windows.Forms.RadioButton()
@@ -197,7 +197,7 @@ Partial Class UniForm
         Me.radio_xl_kb = New System.Windows.Forms.RadioButton()
         Me.radio_xxl_kb = New System.Windows.Forms.RadioButton()
         Me.radio_xxxl_kb = New System.Windows.Forms.RadioButton()
-        Me.txt_size_kb = New System.Windows.Forms.Label()
+        Me.lb_size_kb = New System.Windows.Forms.Label()
         Me.cb_lock_kb = New System.Windows.Forms.CheckBox()
         Me.btn_add = New FontAwesome.Sharp.IconButton()
         Me.btn_Save = New FontAwesome.Sharp.IconButton()
@@ -219,7 +219,7 @@ Partial Class UniForm
         Me.gr_caythumuc = New System.Windows.Forms.GroupBox()
         Me.tv_ds = New System.Windows.Forms.TreeView()
         Me.btn_show_hide = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btn_dschon = New System.Windows.Forms.Button()
         Me.lb_soluongnhanvien = New System.Windows.Forms.Label()
         Me.lv_ds = New System.Windows.Forms.ListView()
         Me.btn_report = New FontAwesome.Sharp.IconButton()
@@ -299,8 +299,8 @@ Partial Class UniForm
         Me.Panel_hoantra.Controls.Add(Me.btn_find)
         Me.Panel_hoantra.Controls.Add(Me.lb_tennv_ht)
         Me.Panel_hoantra.Controls.Add(Me.txt_tennv_ht)
-        Me.Panel_hoantra.Controls.Add(Me.lb_makho_ht)
-        Me.Panel_hoantra.Controls.Add(Me.txt_makho_ht)
+        Me.Panel_hoantra.Controls.Add(Me.lb_maxuat_ht)
+        Me.Panel_hoantra.Controls.Add(Me.txt_maxuat_ht)
         Me.Panel_hoantra.Controls.Add(Me.txt_madp_ht)
         Me.Panel_hoantra.Controls.Add(Me.lb_tendp_ht)
         Me.Panel_hoantra.Controls.Add(Me.txt_tendp_ht)
@@ -366,19 +366,19 @@ Partial Class UniForm
         Me.txt_tennv_ht.Size = New System.Drawing.Size(265, 22)
         Me.txt_tennv_ht.TabIndex = 4
         '
-        'lb_makho_ht
+        'lb_maxuat_ht
         '
-        Me.lb_makho_ht.Location = New System.Drawing.Point(20, 81)
-        Me.lb_makho_ht.Name = "lb_makho_ht"
-        Me.lb_makho_ht.Size = New System.Drawing.Size(120, 20)
-        Me.lb_makho_ht.Text = "Mã xuất / Mã ĐP:"
+        Me.lb_maxuat_ht.Location = New System.Drawing.Point(20, 81)
+        Me.lb_maxuat_ht.Name = "lb_maxuat_ht"
+        Me.lb_maxuat_ht.Size = New System.Drawing.Size(120, 20)
+        Me.lb_maxuat_ht.Text = "Mã xuất / Mã ĐP:"
         '
-        'txt_makho_ht
+        'txt_maxuat_ht
         '
-        Me.txt_makho_ht.Location = New System.Drawing.Point(145, 78)
-        Me.txt_makho_ht.Name = "txt_makho_ht"
-        Me.txt_makho_ht.Size = New System.Drawing.Size(130, 22)
-        Me.txt_makho_ht.TabIndex = 6
+        Me.txt_maxuat_ht.Location = New System.Drawing.Point(145, 78)
+        Me.txt_maxuat_ht.Name = "txt_maxuat_ht"
+        Me.txt_maxuat_ht.Size = New System.Drawing.Size(130, 22)
+        Me.txt_maxuat_ht.TabIndex = 6
         '
         'txt_madp_ht
         '
@@ -525,7 +525,7 @@ Partial Class UniForm
         Me.gr_size_ht.Controls.Add(Me.radio_xl_ht)
         Me.gr_size_ht.Controls.Add(Me.radio_xxl_ht)
         Me.gr_size_ht.Controls.Add(Me.radio_xxxl_ht)
-        Me.gr_size_ht.Controls.Add(Me.txt_size_ht)
+        Me.gr_size_ht.Controls.Add(Me.lb_size_ht)
         Me.gr_size_ht.Location = New System.Drawing.Point(20, 312)
         Me.gr_size_ht.Name = "gr_size_ht"
         Me.gr_size_ht.Size = New System.Drawing.Size(470, 90)
@@ -596,12 +596,12 @@ Partial Class UniForm
         Me.radio_xxxl_ht.TabIndex = 6
         Me.radio_xxxl_ht.Text = "XXXL"
         '
-        'txt_size_ht
+        'lb_size_ht
         '
-        Me.txt_size_ht.Location = New System.Drawing.Point(10, 55)
-        Me.txt_size_ht.Name = "txt_size_ht"
-        Me.txt_size_ht.Size = New System.Drawing.Size(200, 20)
-        Me.txt_size_ht.Text = ""
+        Me.lb_size_ht.Location = New System.Drawing.Point(10, 55)
+        Me.lb_size_ht.Name = "lb_size_ht"
+        Me.lb_size_ht.Size = New System.Drawing.Size(200, 20)
+        Me.lb_size_ht.Text = ""
         '
         'cb_lock_ht
         '
@@ -629,18 +629,18 @@ Partial Class UniForm
         '
         'Panel_xuatkho
         '
-        Me.Panel_xuatkho.Controls.Add(Me.lb_makho_xk)
+        Me.Panel_xuatkho.Controls.Add(Me.lb_maxuat)
         Me.Panel_xuatkho.Controls.Add(Me.txt_maxuat)
         Me.Panel_xuatkho.Controls.Add(Me.txt_madp_xk)
         Me.Panel_xuatkho.Controls.Add(Me.lb_tendp_xk)
         Me.Panel_xuatkho.Controls.Add(Me.txt_tendp_xk)
-        Me.Panel_xuatkho.Controls.Add(Me.lb_manv_User)
+        Me.Panel_xuatkho.Controls.Add(Me.lb_manv_xk)
         Me.Panel_xuatkho.Controls.Add(Me.txt_manv_xk)
-        Me.Panel_xuatkho.Controls.Add(Me.lb_ten_User)
+        Me.Panel_xuatkho.Controls.Add(Me.lb_tennv_xk)
         Me.Panel_xuatkho.Controls.Add(Me.txt_tennv_xk)
         Me.Panel_xuatkho.Controls.Add(Me.lb_soluong_xk)
         Me.Panel_xuatkho.Controls.Add(Me.txt_soluong_xk)
-        Me.Panel_xuatkho.Controls.Add(Me.txt_donvi_xk)
+        Me.Panel_xuatkho.Controls.Add(Me.lb_donvi_xk)
         Me.Panel_xuatkho.Controls.Add(Me.lb_ngayxuat)
         Me.Panel_xuatkho.Controls.Add(Me.txt_ngayxuat)
         Me.Panel_xuatkho.Controls.Add(Me.btn_lich_xk)
@@ -655,12 +655,12 @@ Partial Class UniForm
         Me.Panel_xuatkho.TabIndex = 4
         Me.Panel_xuatkho.Visible = False
         '
-        'lb_makho_xk
+        'lb_maxuat
         '
-        Me.lb_makho_xk.Location = New System.Drawing.Point(20, 20)
-        Me.lb_makho_xk.Name = "lb_makho_xk"
-        Me.lb_makho_xk.Size = New System.Drawing.Size(120, 20)
-        Me.lb_makho_xk.Text = "Mã xuất / Mã ĐP:"
+        Me.lb_maxuat.Location = New System.Drawing.Point(20, 20)
+        Me.lb_maxuat.Name = "lb_maxuat"
+        Me.lb_maxuat.Size = New System.Drawing.Size(120, 20)
+        Me.lb_maxuat.Text = "Mã xuất / Mã ĐP:"
         '
         'txt_maxuat
         '
@@ -690,12 +690,12 @@ Partial Class UniForm
         Me.txt_tendp_xk.Size = New System.Drawing.Size(265, 22)
         Me.txt_tendp_xk.TabIndex = 4
         '
-        'lb_manv_User
+        'lb_manv_xk
         '
-        Me.lb_manv_User.Location = New System.Drawing.Point(20, 90)
-        Me.lb_manv_User.Name = "lb_manv_User"
-        Me.lb_manv_User.Size = New System.Drawing.Size(120, 20)
-        Me.lb_manv_User.Text = "Mã nhân viên:"
+        Me.lb_manv_xk.Location = New System.Drawing.Point(20, 90)
+        Me.lb_manv_xk.Name = "lb_manv_xk"
+        Me.lb_manv_xk.Size = New System.Drawing.Size(120, 20)
+        Me.lb_manv_xk.Text = "Mã nhân viên:"
         '
         'txt_manv_xk
         '
@@ -704,12 +704,12 @@ Partial Class UniForm
         Me.txt_manv_xk.Size = New System.Drawing.Size(100, 22)
         Me.txt_manv_xk.TabIndex = 6
         '
-        'lb_ten_User
+        'lb_tennv_xk
         '
-        Me.lb_ten_User.Location = New System.Drawing.Point(20, 125)
-        Me.lb_ten_User.Name = "lb_ten_User"
-        Me.lb_ten_User.Size = New System.Drawing.Size(120, 20)
-        Me.lb_ten_User.Text = "Tên nhân viên:"
+        Me.lb_tennv_xk.Location = New System.Drawing.Point(20, 125)
+        Me.lb_tennv_xk.Name = "lb_tennv_xk"
+        Me.lb_tennv_xk.Size = New System.Drawing.Size(120, 20)
+        Me.lb_tennv_xk.Text = "Tên nhân viên:"
         '
         'txt_tennv_xk
         '
@@ -732,12 +732,12 @@ Partial Class UniForm
         Me.txt_soluong_xk.Size = New System.Drawing.Size(100, 22)
         Me.txt_soluong_xk.TabIndex = 10
         '
-        'txt_donvi_xk
+        'lb_donvi_xk
         '
-        Me.txt_donvi_xk.Location = New System.Drawing.Point(250, 160)
-        Me.txt_donvi_xk.Name = "txt_donvi_xk"
-        Me.txt_donvi_xk.Size = New System.Drawing.Size(100, 20)
-        Me.txt_donvi_xk.Text = ""
+        Me.lb_donvi_xk.Location = New System.Drawing.Point(250, 160)
+        Me.lb_donvi_xk.Name = "lb_donvi_xk"
+        Me.lb_donvi_xk.Size = New System.Drawing.Size(100, 20)
+        Me.lb_donvi_xk.Text = ""
         '
         'lb_ngayxuat
         '
@@ -771,7 +771,7 @@ Partial Class UniForm
         Me.gr_size_xk.Controls.Add(Me.radio_xl_xk)
         Me.gr_size_xk.Controls.Add(Me.radio_xxl_xk)
         Me.gr_size_xk.Controls.Add(Me.radio_xxxl_xk)
-        Me.gr_size_xk.Controls.Add(Me.txt_size_xk)
+        Me.gr_size_xk.Controls.Add(Me.lb_size_xk)
         Me.gr_size_xk.Location = New System.Drawing.Point(20, 230)
         Me.gr_size_xk.Name = "gr_size_xk"
         Me.gr_size_xk.Size = New System.Drawing.Size(470, 90)
@@ -842,12 +842,12 @@ Partial Class UniForm
         Me.radio_xxxl_xk.TabIndex = 6
         Me.radio_xxxl_xk.Text = "XXXL"
         '
-        'txt_size_xk
+        'lb_size_xk
         '
-        Me.txt_size_xk.Location = New System.Drawing.Point(10, 55)
-        Me.txt_size_xk.Name = "txt_size_xk"
-        Me.txt_size_xk.Size = New System.Drawing.Size(200, 20)
-        Me.txt_size_xk.Text = ""
+        Me.lb_size_xk.Location = New System.Drawing.Point(10, 55)
+        Me.lb_size_xk.Name = "lb_size_xk"
+        Me.lb_size_xk.Size = New System.Drawing.Size(200, 20)
+        Me.lb_size_xk.Text = ""
         '
         'cb_lock_xk
         '
@@ -891,7 +891,7 @@ Partial Class UniForm
         Me.Panel_nhapkho.Controls.Add(Me.txt_tendp_nk)
         Me.Panel_nhapkho.Controls.Add(Me.lb_soluong_nk)
         Me.Panel_nhapkho.Controls.Add(Me.txt_soluong_nk)
-        Me.Panel_nhapkho.Controls.Add(Me._lb_donvi)
+        Me.Panel_nhapkho.Controls.Add(Me.lb_donvi_nk)
         Me.Panel_nhapkho.Controls.Add(Me.lb_donvitinh_nk)
         Me.Panel_nhapkho.Controls.Add(Me.lb_ngaynhap)
         Me.Panel_nhapkho.Controls.Add(Me.txt_ngaynhapkho)
@@ -963,12 +963,12 @@ Partial Class UniForm
         Me.txt_soluong_nk.Size = New System.Drawing.Size(100, 22)
         Me.txt_soluong_nk.TabIndex = 7
         '
-        '_lb_donvi
+        'lb_donvi_nk
         '
-        Me._lb_donvi.Location = New System.Drawing.Point(250, 125)
-        Me._lb_donvi.Name = "_lb_donvi"
-        Me._lb_donvi.Size = New System.Drawing.Size(55, 20)
-        Me._lb_donvi.Text = "Đơn vị:"
+        Me.lb_donvi_nk.Location = New System.Drawing.Point(250, 125)
+        Me.lb_donvi_nk.Name = "lb_donvi_nk"
+        Me.lb_donvi_nk.Size = New System.Drawing.Size(55, 20)
+        Me.lb_donvi_nk.Text = "Đơn vị:"
         '
         'lb_donvitinh_nk
         '
@@ -1009,7 +1009,7 @@ Partial Class UniForm
         Me.gr_size.Controls.Add(Me.radio_xl)
         Me.gr_size.Controls.Add(Me.radio_xxl)
         Me.gr_size.Controls.Add(Me.radio_xxxl)
-        Me.gr_size.Controls.Add(Me.txt_size_nk)
+        Me.gr_size.Controls.Add(Me.lb_size_nk)
         Me.gr_size.Location = New System.Drawing.Point(20, 195)
         Me.gr_size.Name = "gr_size"
         Me.gr_size.Size = New System.Drawing.Size(470, 90)
@@ -1080,12 +1080,12 @@ Partial Class UniForm
         Me.radio_xxxl.TabIndex = 6
         Me.radio_xxxl.Text = "XXXL"
         '
-        'txt_size_nk
+        'lb_size_nk
         '
-        Me.txt_size_nk.Location = New System.Drawing.Point(10, 55)
-        Me.txt_size_nk.Name = "txt_size_nk"
-        Me.txt_size_nk.Size = New System.Drawing.Size(200, 20)
-        Me.txt_size_nk.Text = ""
+        Me.lb_size_nk.Location = New System.Drawing.Point(10, 55)
+        Me.lb_size_nk.Name = "lb_size_nk"
+        Me.lb_size_nk.Size = New System.Drawing.Size(200, 20)
+        Me.lb_size_nk.Text = ""
         '
         'cb_khoa_nk
         '
@@ -1133,7 +1133,7 @@ Partial Class UniForm
         Me.Panel_khaibao.Controls.Add(Me.txt_donvitinh)
         Me.Panel_khaibao.Controls.Add(Me.lb_ngaykhaibao)
         Me.Panel_khaibao.Controls.Add(Me.txt_ngaykhaibao)
-        Me.Panel_khaibao.Controls.Add(Me.btn_lich_tv)
+        Me.Panel_khaibao.Controls.Add(Me.btn_lich_kb)
         Me.Panel_khaibao.Controls.Add(Me.gr_size_kb)
         Me.Panel_khaibao.Controls.Add(Me.cb_lock_kb)
         Me.Panel_khaibao.Controls.Add(Me.btn_add)
@@ -1232,13 +1232,13 @@ Partial Class UniForm
         Me.txt_ngaykhaibao.Size = New System.Drawing.Size(100, 22)
         Me.txt_ngaykhaibao.TabIndex = 11
         '
-        'btn_lich_tv
+        'btn_lich_kb
         '
-        Me.btn_lich_tv.Location = New System.Drawing.Point(250, 156)
-        Me.btn_lich_tv.Name = "btn_lich_tv"
-        Me.btn_lich_tv.Size = New System.Drawing.Size(30, 24)
-        Me.btn_lich_tv.TabIndex = 12
-        Me.btn_lich_tv.Text = "..."
+        Me.btn_lich_kb.Location = New System.Drawing.Point(250, 156)
+        Me.btn_lich_kb.Name = "btn_lich_kb"
+        Me.btn_lich_kb.Size = New System.Drawing.Size(30, 24)
+        Me.btn_lich_kb.TabIndex = 12
+        Me.btn_lich_kb.Text = "..."
         '
         'gr_size_kb
         '
@@ -1249,7 +1249,7 @@ Partial Class UniForm
         Me.gr_size_kb.Controls.Add(Me.radio_xl_kb)
         Me.gr_size_kb.Controls.Add(Me.radio_xxl_kb)
         Me.gr_size_kb.Controls.Add(Me.radio_xxxl_kb)
-        Me.gr_size_kb.Controls.Add(Me.txt_size_kb)
+        Me.gr_size_kb.Controls.Add(Me.lb_size_kb)
         Me.gr_size_kb.Location = New System.Drawing.Point(20, 195)
         Me.gr_size_kb.Name = "gr_size_kb"
         Me.gr_size_kb.Size = New System.Drawing.Size(470, 90)
@@ -1320,12 +1320,12 @@ Partial Class UniForm
         Me.radio_xxxl_kb.TabIndex = 6
         Me.radio_xxxl_kb.Text = "XXXL"
         '
-        'txt_size_kb
+        'lb_size_kb
         '
-        Me.txt_size_kb.Location = New System.Drawing.Point(10, 55)
-        Me.txt_size_kb.Name = "txt_size_kb"
-        Me.txt_size_kb.Size = New System.Drawing.Size(200, 20)
-        Me.txt_size_kb.Text = ""
+        Me.lb_size_kb.Location = New System.Drawing.Point(10, 55)
+        Me.lb_size_kb.Name = "lb_size_kb"
+        Me.lb_size_kb.Size = New System.Drawing.Size(200, 20)
+        Me.lb_size_kb.Text = ""
         '
         'cb_lock_kb
         '
@@ -1501,7 +1501,7 @@ Partial Class UniForm
         '
         Me.gr_caythumuc.Controls.Add(Me.tv_ds)
         Me.gr_caythumuc.Controls.Add(Me.btn_show_hide)
-        Me.gr_caythumuc.Controls.Add(Me.Button1)
+        Me.gr_caythumuc.Controls.Add(Me.btn_dschon)
         Me.gr_caythumuc.Controls.Add(Me.lb_soluongnhanvien)
         Me.gr_caythumuc.Controls.Add(Me.lv_ds)
         Me.gr_caythumuc.Location = New System.Drawing.Point(3, 12)
@@ -1526,13 +1526,13 @@ Partial Class UniForm
         Me.btn_show_hide.TabIndex = 1
         Me.btn_show_hide.Text = "±"
         '
-        'Button1
+        'btn_dschon
         '
-        Me.Button1.Location = New System.Drawing.Point(42, 404)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(120, 26)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Danh sách chọn"
+        Me.btn_dschon.Location = New System.Drawing.Point(42, 404)
+        Me.btn_dschon.Name = "btn_dschon"
+        Me.btn_dschon.Size = New System.Drawing.Size(120, 26)
+        Me.btn_dschon.TabIndex = 2
+        Me.btn_dschon.Text = "Danh sách chọn"
         '
         'lb_soluongnhanvien
         '

@@ -45,42 +45,42 @@ Partial Public Class UniForm
                 arr(0) = .Item("ID_Un").ToString
                 arr(1) = .Item("Name_Un").ToString
                 arr(2) = .Item("Size").ToString
-                Dim dtb2 As New DataTable
+                Dim dtbnhap As New DataTable
                 ' The received total matches on ID_Un only. The issued and lost sums below match
                 ' on ID_Un, Name_Un and Size together.
-                dtb2 = SQL.Truyvan("Select SUM(Soluong) FROM UniForm_kho where ID_Un = '" & EscapeSql(.Item("ID_Un").ToString) & "' ;", SQL.DBCon)
-                If dtb2.Rows.Count >= 1 Then
+                dtbnhap = SQL.Truyvan("Select SUM(Soluong) FROM UniForm_kho where ID_Un = '" & EscapeSql(.Item("ID_Un").ToString) & "' ;", SQL.DBCon)
+                If dtbnhap.Rows.Count >= 1 Then
                     ' SUM with no GROUP BY returns one row even when nothing matches, and its
                     ' value is NULL. That NULL prints as "" and is shown as 0.
-                    If dtb2.Rows(0)(0).ToString = "" Then
+                    If dtbnhap.Rows(0)(0).ToString = "" Then
                         arr(3) = "0"
                     Else
-                        arr(3) = dtb2.Rows(0)(0).ToString
+                        arr(3) = dtbnhap.Rows(0)(0).ToString
                     End If
                 End If
-                Dim dtb4 As New DataTable
+                Dim dtbxuat As New DataTable
                 ' Refurn = '0' keeps only issues that have not been returned. Returned rows are
                 ' counted in the lost sum instead.
-                dtb4 = SQL.Truyvan("Select SUM(Soluong) FROM UniForm_xuat where ID_Un = '" & EscapeSql(.Item("ID_Un").ToString) & "' and Name_Un = N'" & EscapeSql(.Item("Name_Un").ToString) & "' and Size = N'" & EscapeSql(.Item("Size").ToString) & "' and Refurn = '0' ;", SQL.DBCon)
-                If dtb4.Rows.Count >= 1 Then
-                    If dtb4.Rows(0)(0).ToString = "" Then
+                dtbxuat = SQL.Truyvan("Select SUM(Soluong) FROM UniForm_xuat where ID_Un = '" & EscapeSql(.Item("ID_Un").ToString) & "' and Name_Un = N'" & EscapeSql(.Item("Name_Un").ToString) & "' and Size = N'" & EscapeSql(.Item("Size").ToString) & "' and Refurn = '0' ;", SQL.DBCon)
+                If dtbxuat.Rows.Count >= 1 Then
+                    If dtbxuat.Rows(0)(0).ToString = "" Then
                         arr(4) = "0"
                     Else
-                        arr(4) = dtb4.Rows(0)(0).ToString
+                        arr(4) = dtbxuat.Rows(0)(0).ToString
                     End If
                 End If
-                Dim dt4 As New DataTable
+                Dim dtbmat As New DataTable
                 ' Soluongmat is summed only over returned rows (Refurn = '1'), so only the lost
                 ' part of a return lowers the stock. For example, 50 received, 12 still out and 2
                 ' lost give 36 remaining.
-                dt4 = SQL.Truyvan("Select SUM(Soluongmat) From UniForm_xuat where ID_Un = '" & EscapeSql(.Item("ID_Un").ToString) & "' and Name_Un = N'" & EscapeSql(.Item("Name_Un").ToString) & "' and Size = N'" & EscapeSql(.Item("Size").ToString) & "' and Refurn = '1'", SQL.DBCon)
-                If dt4.Rows.Count >= 1 Then
-                    If dt4.Rows(0)(0).ToString = "" Then
+                dtbmat = SQL.Truyvan("Select SUM(Soluongmat) From UniForm_xuat where ID_Un = '" & EscapeSql(.Item("ID_Un").ToString) & "' and Name_Un = N'" & EscapeSql(.Item("Name_Un").ToString) & "' and Size = N'" & EscapeSql(.Item("Size").ToString) & "' and Refurn = '1'", SQL.DBCon)
+                If dtbmat.Rows.Count >= 1 Then
+                    If dtbmat.Rows(0)(0).ToString = "" Then
                         ' arr(3) and arr(4) are always "0" or a number at this point, so CDbl does
                         ' not see an empty string.
                         arr(5) = CStr(CDbl(arr(3)) - CDbl(arr(4)))
                     Else
-                        arr(5) = CStr(CDbl(arr(3)) - CDbl(arr(4)) - CDbl(dt4.Rows(0)(0).ToString))
+                        arr(5) = CStr(CDbl(arr(3)) - CDbl(arr(4)) - CDbl(dtbmat.Rows(0)(0).ToString))
                     End If
                 End If
                 Dim dbl As Double = CDbl(.Item("Giatien").ToString)
@@ -91,7 +91,6 @@ Partial Public Class UniForm
                 lv_id.Items.Add(itm)
             End With
         Next
-        dtb1 = New DataTable
         dtb1 = SQL.Truyvan("SELECT * FROM UniForm_ID", SQL.DBCon)
         lb_totalid_dp.Text = "Tổng mã đồng phục: [" & dtb1.Rows.Count & "]"
     End Sub
@@ -129,7 +128,6 @@ Partial Public Class UniForm
                 lv_khodp.Items.Add(itm)
             End With
         Next
-        dtb1 = New DataTable
         dtb1 = SQL.Truyvan("SELECT * FROM UniForm_kho", SQL.DBCon)
         lb_dskhohienco.Text = "Hiện có: [" & dtb1.Rows.Count & "] đợt đã nhập kho"
     End Sub
@@ -173,7 +171,6 @@ Partial Public Class UniForm
                 lv_xk.Items.Add(itm)
             End With
         Next
-        dtb1 = New DataTable
         ' Uses the same filter as the list above, so the label count matches the rows shown.
         dtb1 = SQL.Truyvan("SELECT * FROM UniForm_xuat where Refurn = 'False' Order by Ngayxuat ASC ", SQL.DBCon)
         lb_total_xk.Text = "Hiện có: [" & dtb1.Rows.Count & "] đợt đã xuất kho"
@@ -231,8 +228,8 @@ Partial Public Class UniForm
         Dim dtbK As New DataTable
         Dim dtbNVCT As New DataTable
         Dim dtbbp As New DataTable
-        Dim dtbnhomcongviec As New DataTable
-        Dim dtbNVbophan As New DataTable
+        Dim dtbNVbp As New DataTable
+        Dim dtbNVK As New DataTable
         'Mỗi lần chạy lại trạng thái chưa nhấn vào nút thay đổi hiện tat
         tv_ds.ExpandAll()
         'Load cây thư mục
@@ -242,7 +239,6 @@ Partial Public Class UniForm
 
             dtbK = SQL.Truyvan("SELECT Distinct  Thuockhoi FROM Datawork where Thuoc_congty = N'" & EscapeSql(dtbCT.Rows(i).Item(0).ToString) & "';", SQL.DBCon)
             dtbNVCT = SQL.Truyvan("SELECT * FROM Datawork where Thuoc_congty = N'" & EscapeSql(dtbCT.Rows(i).Item(0).ToString) & "';", SQL.DBCon)
-            Dim node As TreeNode() = tv_ds.Nodes.Find(tv_ds.Nodes.ToString, True)
             tv_ds.Nodes.Add("[Nv:" & dtbNVCT.Rows.Count & "][Khối:" & dtbK.Rows.Count & "] " & dtbCT.Rows(i).Item(0).ToString)
             ' Nodes(i) is the node just added, because the tree was cleared above and nodes are
             ' added in loop order. The same holds for Nodes(j), Nodes(k) and Nodes(l) further
@@ -254,8 +250,8 @@ Partial Public Class UniForm
 
 
                 dtbbp = SQL.Truyvan("SELECT Distinct  Bophan  FROM Datawork where Thuoc_congty = N'" & EscapeSql(dtbCT.Rows(i).Item(0).ToString) & "' and Thuockhoi = N'" & EscapeSql(dtbK.Rows(j).Item(0).ToString) & "';", SQL.DBCon)
-                dtbNVbophan = SQL.Truyvan("SELECT * FROM Datawork where Thuoc_congty = N'" & EscapeSql(dtbCT.Rows(i).Item(0).ToString) & "' and Thuockhoi = N'" & EscapeSql(dtbK.Rows(j).Item(0).ToString) & "';", SQL.DBCon)
-                tv_ds.Nodes(i).Nodes.Add(dtbK.Rows(j).Item(0).ToString & " [Bp:" & dtbbp.Rows.Count & "][Nv:" & dtbNVbophan.Rows.Count & "]")
+                dtbNVK = SQL.Truyvan("SELECT * FROM Datawork where Thuoc_congty = N'" & EscapeSql(dtbCT.Rows(i).Item(0).ToString) & "' and Thuockhoi = N'" & EscapeSql(dtbK.Rows(j).Item(0).ToString) & "';", SQL.DBCon)
+                tv_ds.Nodes(i).Nodes.Add(dtbK.Rows(j).Item(0).ToString & " [Bp:" & dtbbp.Rows.Count & "][Nv:" & dtbNVK.Rows.Count & "]")
                 tv_ds.Nodes(i).Nodes(j).Tag = "2"
                 For k As Integer = 0 To dtbbp.Rows.Count - 1
 
@@ -263,13 +259,13 @@ Partial Public Class UniForm
 
                     ' Employee node text is "Maso_NV - Hoten". tv_ds_AfterSelect and lv_ds
                     ' matching depend on this exact layout.
-                    dtbnhomcongviec = SQL.Truyvan("SELECT CONCAT(Maso_NV,' - ', Hoten)  As Nhanvien  FROM Datawork where Thuoc_congty = N'" & EscapeSql(dtbCT.Rows(i).Item(0).ToString) & "' and Thuockhoi = N'" & EscapeSql(dtbK.Rows(j).Item(0).ToString) & "' and Bophan = N'" & EscapeSql(dtbbp.Rows(k).Item(0).ToString) & "' ;", SQL.DBCon)
-                    tv_ds.Nodes(i).Nodes(j).Nodes.Add(dtbbp.Rows(k).Item(0).ToString & " [" & dtbnhomcongviec.Rows.Count & "]")
+                    dtbNVbp = SQL.Truyvan("SELECT CONCAT(Maso_NV,' - ', Hoten)  As Nhanvien  FROM Datawork where Thuoc_congty = N'" & EscapeSql(dtbCT.Rows(i).Item(0).ToString) & "' and Thuockhoi = N'" & EscapeSql(dtbK.Rows(j).Item(0).ToString) & "' and Bophan = N'" & EscapeSql(dtbbp.Rows(k).Item(0).ToString) & "' ;", SQL.DBCon)
+                    tv_ds.Nodes(i).Nodes(j).Nodes.Add(dtbbp.Rows(k).Item(0).ToString & " [" & dtbNVbp.Rows.Count & "]")
                     tv_ds.Nodes(i).Nodes(j).Nodes(k).Tag = "3"
-                    For l As Integer = 0 To dtbnhomcongviec.Rows.Count - 1
+                    For l As Integer = 0 To dtbNVbp.Rows.Count - 1
                         ' Checkboxes are switched on only once at least one employee node exists.
                         tv_ds.CheckBoxes = True
-                        tv_ds.Nodes(i).Nodes(j).Nodes(k).Nodes.Add(dtbnhomcongviec.Rows(l).Item(0).ToString)
+                        tv_ds.Nodes(i).Nodes(j).Nodes(k).Nodes.Add(dtbNVbp.Rows(l).Item(0).ToString)
                         tv_ds.Nodes(i).Nodes(j).Nodes(k).Nodes(l).Tag = "4"
                     Next
                 Next
@@ -287,7 +283,6 @@ Partial Public Class UniForm
         khoitaodulieu()
     End Sub
     Private Sub tv_ds_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles tv_ds.AfterSelect
-        Dim Node = e.Node 'Tạo biến node để nhận giá trị các node
         If e.Node.Tag = "4" Then
 
             ' Selecting an employee fills the issue form only while the issue panel is open.
@@ -334,22 +329,22 @@ Partial Public Class UniForm
 
     End Sub
 
-    Private Sub Button1_Click_2(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btn_dschon_Click(sender As Object, e As EventArgs) Handles btn_dschon.Click
         For count As Integer = 0 To lv_ds.Items.Count - 1
 
             MsgBox(lv_ds.Items(count).Text)
         Next
     End Sub
     Private Sub btn_show_hide_Click(sender As Object, e As EventArgs) Handles btn_show_hide.Click
-        ' stt 0 means the tree is collapsed. Each click flips between expanding and collapsing and
+        ' trangthaicay 0 means the tree is collapsed. Each click flips between expanding and collapsing and
         ' swaps the button icon.
-        If stt = 0 Then
+        If trangthaicay = 0 Then
             tv_ds.ExpandAll()
-            stt = 1
+            trangthaicay = 1
             btn_show_hide.Image = My.Resources.Hide
         Else
             tv_ds.CollapseAll()
-            stt = 0
+            trangthaicay = 0
             btn_show_hide.Image = My.Resources.show
         End If
     End Sub
@@ -557,7 +552,7 @@ Partial Public Class UniForm
 
         txt_madp_xk.Text = ""
         txt_tendp_xk.Text = ""
-        txt_donvi_xk.Text = ""
+        lb_donvi_xk.Text = ""
         txt_manv_xk.Text = ""
         txt_tennv_xk.Text = ""
         txt_ngayxuat.Text = Format(Today.Day, "00") & "/" & Format(Today.Month, "00") & "/" & Today.Year
@@ -605,7 +600,7 @@ Partial Public Class UniForm
         Panel_nhapkho.Visible = False
         Panel_xuatkho.Visible = False
 
-        txt_makho_ht.Text = ""
+        txt_maxuat_ht.Text = ""
         txt_manv_ht.Text = ""
         txt_tennv_ht.Text = ""
         txt_madp_ht.Text = ""
@@ -647,27 +642,27 @@ Partial Public Class UniForm
 
     End Sub
     ''' <summary>
-    ''' Puts the size picked on the receipt tab into txt_size_nk.
+    ''' Puts the size picked on the receipt tab into lb_size_nk.
     ''' </summary>
     Private Sub Sizedp()
-        If radio_free.Checked = True Then txt_size_nk.Text = "Free Size"
-        If radio_s.Checked = True Then txt_size_nk.Text = "S"
-        If radio_m.Checked = True Then txt_size_nk.Text = "M"
-        If radio_l.Checked = True Then txt_size_nk.Text = "L"
-        If radio_xl.Checked = True Then txt_size_nk.Text = "XL"
-        If radio_xxl.Checked = True Then txt_size_nk.Text = "XXL"
-        If radio_xxxl.Checked = True Then txt_size_nk.Text = "XXXL"
+        If radio_free.Checked = True Then lb_size_nk.Text = "Free Size"
+        If radio_s.Checked = True Then lb_size_nk.Text = "S"
+        If radio_m.Checked = True Then lb_size_nk.Text = "M"
+        If radio_l.Checked = True Then lb_size_nk.Text = "L"
+        If radio_xl.Checked = True Then lb_size_nk.Text = "XL"
+        If radio_xxl.Checked = True Then lb_size_nk.Text = "XXL"
+        If radio_xxxl.Checked = True Then lb_size_nk.Text = "XXXL"
     End Sub
     ''' <summary>
-    ''' Puts the size picked on the declaration tab into txt_size_kb.
+    ''' Puts the size picked on the declaration tab into lb_size_kb.
     ''' </summary>
     Private Sub Sizedp_kb()
-        If radio_free_kb.Checked = True Then txt_size_kb.Text = "Free Size"
-        If radio_s_kb.Checked = True Then txt_size_kb.Text = "S"
-        If radio_m_kb.Checked = True Then txt_size_kb.Text = "M"
-        If radio_l_kb.Checked = True Then txt_size_kb.Text = "L"
-        If radio_xl_kb.Checked = True Then txt_size_kb.Text = "XL"
-        If radio_xxl_kb.Checked = True Then txt_size_kb.Text = "XXL"
-        If radio_xxxl_kb.Checked = True Then txt_size_kb.Text = "XXXL"
+        If radio_free_kb.Checked = True Then lb_size_kb.Text = "Free Size"
+        If radio_s_kb.Checked = True Then lb_size_kb.Text = "S"
+        If radio_m_kb.Checked = True Then lb_size_kb.Text = "M"
+        If radio_l_kb.Checked = True Then lb_size_kb.Text = "L"
+        If radio_xl_kb.Checked = True Then lb_size_kb.Text = "XL"
+        If radio_xxl_kb.Checked = True Then lb_size_kb.Text = "XXL"
+        If radio_xxxl_kb.Checked = True Then lb_size_kb.Text = "XXXL"
     End Sub
 End Class

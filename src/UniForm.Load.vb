@@ -3,8 +3,6 @@ Partial Public Class UniForm
 
     '#######################################################################################################  
     Private Sub UniForm_Closed(sender As Object, e As EventArgs) Handles Me.Closed
-        ' This sub has no Handles clause, so checkclose runs on closing only where the sub is
-        ' attached to the Closed event.
         checkclose()
     End Sub
     '#######################################################################################################  

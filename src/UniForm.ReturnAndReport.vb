@@ -5,10 +5,10 @@ Partial Public Class UniForm
 
     Private Sub txt_tiendenbu_ht_TextChanged(sender As Object, e As EventArgs) Handles txt_tiendenbu_ht.TextChanged
         If IsNumeric(txt_tiendenbu_ht.Text) Then
-            Dim str As Double = CDbl(txt_tiendenbu_ht.Text)
+            Dim giatri As Double = CDbl(txt_tiendenbu_ht.Text)
             ' Format "###,###,###" shows 1234567 as "1,234,567" with the culture's separator, and
             ' shows 0 as an empty box. Setting Text raises this handler again.
-            txt_tiendenbu_ht.Text = str.ToString("###,###,###")
+            txt_tiendenbu_ht.Text = giatri.ToString("###,###,###")
             ' Moves the caret to the end because reformatting would otherwise leave it at the
             ' start.
             txt_tiendenbu_ht.SelectionStart = txt_tiendenbu_ht.Text.Length
@@ -16,14 +16,14 @@ Partial Public Class UniForm
     End Sub
 
     Private Sub txt_dongia_ht_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_dongia_ht.KeyPress
-        Dim str As Integer = Asc(e.KeyChar)
-        ' VB And binds tighter than Or, so this lets through digits 0-9 (48-57), backspace (8) and
-        ' '.' (46). Every other key is swallowed.
-        e.Handled = NOT (str >= 48 And str <= 57 Or str = 8 Or str = 46)
+        Dim maphim As Integer = Asc(e.KeyChar)
+        ' Lets through digits 0-9 (48-57), backspace (8) and '.' (46). Every other key is
+        ' swallowed.
+        e.Handled = NOT (maphim >= 48 And maphim <= 57 Or maphim = 8 Or maphim = 46)
     End Sub
     Private Sub txt_tiendenbu_ht_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_tiendenbu_ht.KeyPress
-        Dim str As Integer = Asc(e.KeyChar)
-        e.Handled = NOT (str >= 48 And str <= 57 Or str = 8 Or str = 46)
+        Dim maphim As Integer = Asc(e.KeyChar)
+        e.Handled = NOT (maphim >= 48 And maphim <= 57 Or maphim = 8 Or maphim = 46)
     End Sub
 
 
@@ -67,16 +67,16 @@ Partial Public Class UniForm
     End Sub
 
     ''' <summary>
-    ''' Puts the size picked on the return tab into txt_size_ht.
+    ''' Puts the size picked on the return tab into lb_size_ht.
     ''' </summary>
     Private Sub Sizedp_ht()
-        If radio_free_ht.Checked = True Then txt_size_ht.Text = "Free Size"
-        If radio_s_ht.Checked = True Then txt_size_ht.Text = "S"
-        If radio_m_ht.Checked = True Then txt_size_ht.Text = "M"
-        If radio_l_ht.Checked = True Then txt_size_ht.Text = "L"
-        If radio_xl_ht.Checked = True Then txt_size_ht.Text = "XL"
-        If radio_xxl_ht.Checked = True Then txt_size_ht.Text = "XXL"
-        If radio_xxxl_ht.Checked = True Then txt_size_ht.Text = "XXXL"
+        If radio_free_ht.Checked = True Then lb_size_ht.Text = "Free Size"
+        If radio_s_ht.Checked = True Then lb_size_ht.Text = "S"
+        If radio_m_ht.Checked = True Then lb_size_ht.Text = "M"
+        If radio_l_ht.Checked = True Then lb_size_ht.Text = "L"
+        If radio_xl_ht.Checked = True Then lb_size_ht.Text = "XL"
+        If radio_xxl_ht.Checked = True Then lb_size_ht.Text = "XXL"
+        If radio_xxxl_ht.Checked = True Then lb_size_ht.Text = "XXXL"
     End Sub
 
 
@@ -93,8 +93,8 @@ Partial Public Class UniForm
 
     Private Sub txt_manv_ht_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_manv_ht.KeyPress
 
-        Dim str As Integer = Asc(e.KeyChar)
-        e.Handled = NOT (str >= 48 And str <= 57 Or str = 8 Or str = 46)
+        Dim maphim As Integer = Asc(e.KeyChar)
+        e.Handled = NOT (maphim >= 48 And maphim <= 57 Or maphim = 8 Or maphim = 46)
     End Sub
 
     Private Sub btn_find_Click(sender As Object, e As EventArgs) Handles btn_find.Click
@@ -124,7 +124,7 @@ Partial Public Class UniForm
 
             ' Nine slots, but only 0 to 7 are filled, one for each column added above.
             Dim SubItem(8) As String
-            Dim lv As ListViewItem
+            Dim itm As ListViewItem
             For i As Integer = 0 To dt.Rows.Count - 1
                 Dim row As DataRow = dt.Rows(i)
                 SubItem(0) = row.Item("ID_Un").ToString()
@@ -135,8 +135,8 @@ Partial Public Class UniForm
                 SubItem(5) = row.Item("Size").ToString()
                 SubItem(6) = row.Item("Ngayxuat").ToString()
                 SubItem(7) = row.Item("ID_Xuat").ToString()
-                lv = New ListViewItem(SubItem)
-                lv_timkiem.Items.Add(lv)
+                itm = New ListViewItem(SubItem)
+                lv_timkiem.Items.Add(itm)
             Next
             MessageBox.Show("Tìm thấy" & " [" & dt.Rows.Count & "] lần xuất kho đối với mã nhân viên" & " [" & txt_manv_ht.Text & "]!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         End If
@@ -158,7 +158,7 @@ Partial Public Class UniForm
         If dt.Rows.Count = 1 Then
             Dim row As DataRow = dt.Rows(0)
 
-            txt_makho_ht.Text = lv_timkiem.SelectedItems(0).SubItems(7).Text
+            txt_maxuat_ht.Text = lv_timkiem.SelectedItems(0).SubItems(7).Text
             txt_manv_ht.Text = row.Item("User_ID").ToString()
             txt_tennv_ht.Text = row.Item("User_Name").ToString()
             txt_madp_ht.Text = row.Item("ID_Un").ToString()
@@ -202,27 +202,27 @@ Partial Public Class UniForm
 
     Private Sub lv_ht_Click(sender As Object, e As EventArgs) Handles lv_ht.Click
         If Panel_hoantra.Visible = True Then
-            MsgBox("Đã chọn mã xuất kho: " & lv_ht.SelectedItems(0).SubItems(7).Text.ToString())
+            MsgBox("Đã chọn mã xuất kho: " & lv_ht.SelectedItems(0).SubItems(7).Text)
             Dim dt As New DataTable
             ' The N prefix makes the literal Unicode to match the other lookups.
-            dt = SQL.truyvan("Select * From UniForm_xuat where ID_Xuat = N'" & lv_ht.SelectedItems(0).SubItems(7).Text.ToString().Replace("'", "''") & "' ;", SQL.DBCon)
+            dt = SQL.truyvan("Select * From UniForm_xuat where ID_Xuat = N'" & lv_ht.SelectedItems(0).SubItems(7).Text.Replace("'", "''") & "' ;", SQL.DBCon)
             Dim row As DataRow = dt.Rows(0)
 
-            txt_makho_ht.Text = lv_ht.SelectedItems(0).SubItems(7).Text.ToString()
-            txt_manv_ht.Text = lv_ht.SelectedItems(0).SubItems(3).Text.ToString()
-            txt_tennv_ht.Text = lv_ht.SelectedItems(0).SubItems(2).Text.ToString()
+            txt_maxuat_ht.Text = lv_ht.SelectedItems(0).SubItems(7).Text
+            txt_manv_ht.Text = lv_ht.SelectedItems(0).SubItems(3).Text
+            txt_tennv_ht.Text = lv_ht.SelectedItems(0).SubItems(2).Text
             txt_madp_ht.Text = row.Item("ID_Un").ToString()
             txt_tendp_ht.Text = row.Item("Name_Un").ToString()
             txt_soluongmuon_ht.Text = row.Item("Soluong").ToString()
-            txt_size_ht.Text = row.Item("Size").ToString()
+            lb_size_ht.Text = row.Item("Size").ToString()
 
-            If txt_size_ht.Text = "Free Size" Then radio_free_ht.Checked = True
-            If txt_size_ht.Text = "S" Then radio_s_ht.Checked = True
-            If txt_size_ht.Text = "M" Then radio_m_ht.Checked = True
-            If txt_size_ht.Text = "L" Then radio_l_ht.Checked = True
-            If txt_size_ht.Text = "XL" Then radio_xl_ht.Checked = True
-            If txt_size_ht.Text = "XXL" Then radio_xxl_ht.Checked = True
-            If txt_size_ht.Text = "XXXL" Then radio_xxxl_ht.Checked = True
+            If lb_size_ht.Text = "Free Size" Then radio_free_ht.Checked = True
+            If lb_size_ht.Text = "S" Then radio_s_ht.Checked = True
+            If lb_size_ht.Text = "M" Then radio_m_ht.Checked = True
+            If lb_size_ht.Text = "L" Then radio_l_ht.Checked = True
+            If lb_size_ht.Text = "XL" Then radio_xl_ht.Checked = True
+            If lb_size_ht.Text = "XXL" Then radio_xxl_ht.Checked = True
+            If lb_size_ht.Text = "XXXL" Then radio_xxxl_ht.Checked = True
             Dim dt_2 As New DataTable
             dt_2 = SQL.truyvan("Select Donvi From UniForm_ID where ID_Un = N'" & txt_madp_ht.Text.Replace("'", "''") & "' ;", SQL.DBCon)
             lb_donvi_ht.Text = dt_2.Rows(0)(0).ToString()
@@ -257,16 +257,16 @@ Partial Public Class UniForm
             Dim rpt As New Refurn_Report_Crystal()
 
 
-            Dim _table As TextObject
+            Dim tienbangchu As TextObject
 
-            _table = rpt.Section1.ReportObjects("txt_tienbangchu")
+            tienbangchu = rpt.Section1.ReportObjects("txt_tienbangchu")
             ' The total's text must have at least three characters to be spelled out in words, so
             ' 150000 gets words followed by "đồng chẵn." while 0 or an empty NULL total leaves the
             ' line blank.
             If row.Item("VND").ToString().Length >= 3 Then
-                _table.Text = VND(CStr(row.Item("VND"))) & "đồng chẵn."
+                tienbangchu.Text = VND(CStr(row.Item("VND"))) & "đồng chẵn."
             Else
-                _table.Text = ""
+                tienbangchu.Text = ""
             End If
 
             rpt.SetDataSource(dt)

@@ -8,7 +8,7 @@ Partial Class UniForm
     Friend WithEvents radio_m As RadioButton
     Friend WithEvents radio_s As RadioButton
     Friend WithEvents radio_free As RadioButton
-    Friend WithEvents txt_size_nk As Label
+    Friend WithEvents lb_size_nk As Label
     Friend WithEvents gr_caythumuc As GroupBox
     Friend WithEvents gr_dsdp As GroupBox
     Friend WithEvents lb_totalid_dp As Label
@@ -29,9 +29,9 @@ Partial Class UniForm
     Friend WithEvents txt_tendp_xk As TextBox
     Friend WithEvents lb_tendp_xk As Label
     Friend WithEvents txt_madp_xk As TextBox
-    Friend WithEvents lb_makho_xk As Label
+    Friend WithEvents lb_maxuat As Label
     Friend WithEvents gr_size_kb As GroupBox
-    Friend WithEvents txt_size_kb As Label
+    Friend WithEvents lb_size_kb As Label
     Friend WithEvents radio_xxxl_kb As RadioButton
     Friend WithEvents radio_xxl_kb As RadioButton
     Friend WithEvents radio_xl_kb As RadioButton
@@ -41,7 +41,7 @@ Partial Class UniForm
     Friend WithEvents radio_free_kb As RadioButton
     Friend WithEvents txt_ngayxuat As MaskedTextBox
     Friend WithEvents gr_size_xk As GroupBox
-    Friend WithEvents txt_size_xk As Label
+    Friend WithEvents lb_size_xk As Label
     Friend WithEvents radio_xxxl_xk As RadioButton
     Friend WithEvents radio_xxl_xk As RadioButton
     Friend WithEvents radio_xl_xk As RadioButton
@@ -49,11 +49,11 @@ Partial Class UniForm
     Friend WithEvents radio_m_xk As RadioButton
     Friend WithEvents radio_s_xk As RadioButton
     Friend WithEvents radio_free_xk As RadioButton
-    Friend WithEvents txt_donvi_xk As Label
+    Friend WithEvents lb_donvi_xk As Label
     Friend WithEvents txt_tennv_xk As TextBox
     Friend WithEvents txt_manv_xk As TextBox
-    Friend WithEvents lb_ten_User As Label
-    Friend WithEvents lb_manv_User As Label
+    Friend WithEvents lb_tennv_xk As Label
+    Friend WithEvents lb_manv_xk As Label
     Friend WithEvents txt_maxuat As TextBox
     Friend WithEvents cb_khoa_nk As CheckBox
     Friend WithEvents cb_lock_xk As CheckBox

@@ -36,14 +36,14 @@ Partial Public Class UniForm
         End If
         SQL.AddParam("@id", Trim(txt_madp.Text))
         SQL.AddParam("@ten", Trim(txt_tendp.Text))
-        SQL.AddParam("@size", txt_size_kb.Text)
+        SQL.AddParam("@size", lb_size_kb.Text)
         SQL.AddParam("@gia", loclayso(txt_dongia.Text))
         SQL.AddParam("@donvi", Trim(txt_donvitinh.Text))
         SQL.AddParam("@ngay", CDate(txt_ngaykhaibao.Text))
         SQL.AddParam("@lock", cb_lock_kb.Checked)
         SQL.ExecQuery("INSERT INTO UniForm_ID (ID_Un, Name_Un, Size, Giatien, Donvi, Ngaynhap, Lock) VALUES (@id, @ten, @size, @gia, @donvi, @ngay, @lock);")
         If SQL.HasException(True) Then Exit Sub
-        LogAdd(Userlogin, "Khai báo đồng phục [" & Trim(txt_madp.Text) & "] " & Trim(txt_tendp.Text) & " - Size " & txt_size_kb.Text)
+        LogAdd(Userlogin, "Khai báo đồng phục [" & Trim(txt_madp.Text) & "] " & Trim(txt_tendp.Text) & " - Size " & lb_size_kb.Text)
         MessageBox.Show("Đã khai báo đồng phục thành công!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         khoitaokhaibao()
     End Sub
@@ -59,7 +59,7 @@ Partial Public Class UniForm
         If daKhoa() Then Exit Sub
         SQL.AddParam("@id", txt_madp.Text)
         SQL.AddParam("@ten", Trim(txt_tendp.Text))
-        SQL.AddParam("@size", txt_size_kb.Text)
+        SQL.AddParam("@size", lb_size_kb.Text)
         SQL.AddParam("@gia", loclayso(txt_dongia.Text))
         SQL.AddParam("@donvi", Trim(txt_donvitinh.Text))
         SQL.AddParam("@ngay", CDate(txt_ngaykhaibao.Text))
@@ -122,7 +122,7 @@ Partial Public Class UniForm
         If Panel_xuatkho.Visible = True Then
             txt_madp_xk.Text = row.Item("ID_Un").ToString()
             txt_tendp_xk.Text = row.Item("Name_Un").ToString()
-            txt_donvi_xk.Text = row.Item("Donvi").ToString()
+            lb_donvi_xk.Text = row.Item("Donvi").ToString()
             If size = "Free Size" Then radio_free_xk.Checked = True
             If size = "S" Then radio_s_xk.Checked = True
             If size = "M" Then radio_m_xk.Checked = True
@@ -145,7 +145,7 @@ Partial Public Class UniForm
         SQL.AddParam("@id", txt_madp_nk.Text)
         SQL.AddParam("@ten", txt_tendp_nk.Text)
         SQL.AddParam("@soluong", loclayso(txt_soluong_nk.Text))
-        SQL.AddParam("@size", txt_size_nk.Text)
+        SQL.AddParam("@size", lb_size_nk.Text)
         SQL.AddParam("@ngay", CDate(txt_ngaynhapkho.Text))
         SQL.AddParam("@lock", cb_khoa_nk.Checked)
         SQL.ExecQuery("INSERT INTO UniForm_kho (ID_Kho, ID_Un, Name_Un, Soluong, Size, Ngaynhap, Lock) VALUES (@kho, @id, @ten, @soluong, @size, @ngay, @lock);")
@@ -193,7 +193,7 @@ Partial Public Class UniForm
         SQL.AddParam("@id", txt_madp_nk.Text)
         SQL.AddParam("@ten", txt_tendp_nk.Text)
         SQL.AddParam("@soluong", loclayso(txt_soluong_nk.Text))
-        SQL.AddParam("@size", txt_size_nk.Text)
+        SQL.AddParam("@size", lb_size_nk.Text)
         SQL.AddParam("@ngay", CDate(txt_ngaynhapkho.Text))
         SQL.AddParam("@lock", cb_khoa_nk.Checked)
         SQL.ExecQuery("UPDATE UniForm_kho SET ID_Un = @id, Name_Un = @ten, Soluong = @soluong, Size = @size, Ngaynhap = @ngay, Lock = @lock WHERE ID_Kho = @kho ;")
@@ -220,7 +220,7 @@ Partial Public Class UniForm
         SQL.AddParam("@manv", txt_manv_xk.Text)
         SQL.AddParam("@tennv", txt_tennv_xk.Text)
         SQL.AddParam("@soluong", loclayso(txt_soluong_xk.Text))
-        SQL.AddParam("@size", txt_size_xk.Text)
+        SQL.AddParam("@size", lb_size_xk.Text)
         SQL.AddParam("@ngay", CDate(txt_ngayxuat.Text))
         SQL.AddParam("@lock", cb_lock_xk.Checked)
         SQL.ExecQuery("INSERT INTO UniForm_xuat (ID_Xuat, ID_Un, Name_Un, User_ID, User_Name, Soluong, Size, Ngayxuat, Refurn, Soluongmat, Tienmat, Lock) VALUES (@xuat, @id, @ten, @manv, @tennv, @soluong, @size, @ngay, false, 0, 0, @lock);")
@@ -249,7 +249,7 @@ Partial Public Class UniForm
             txt_manv_xk.Text = row.Item("User_ID").ToString()
             txt_tennv_xk.Text = row.Item("User_Name").ToString()
             txt_soluong_xk.Text = row.Item("Soluong").ToString()
-            txt_donvi_xk.Text = row.Item("Donvi").ToString()
+            lb_donvi_xk.Text = row.Item("Donvi").ToString()
             txt_ngayxuat.Text = ngayhienthi(row.Item("Ngayxuat"))
             If size = "Free Size" Then radio_free_xk.Checked = True
             If size = "S" Then radio_s_xk.Checked = True
@@ -264,7 +264,7 @@ Partial Public Class UniForm
             btn_save_xk.Visible = (khoa = False Or Permisson = True)
         End If
         If Panel_hoantra.Visible = True Then
-            txt_makho_ht.Text = row.Item("ID_Xuat").ToString()
+            txt_maxuat_ht.Text = row.Item("ID_Xuat").ToString()
             txt_manv_ht.Text = row.Item("User_ID").ToString()
             txt_tennv_ht.Text = row.Item("User_Name").ToString()
             txt_madp_ht.Text = row.Item("ID_Un").ToString()
@@ -301,7 +301,7 @@ Partial Public Class UniForm
         SQL.AddParam("@manv", txt_manv_xk.Text)
         SQL.AddParam("@tennv", txt_tennv_xk.Text)
         SQL.AddParam("@soluong", loclayso(txt_soluong_xk.Text))
-        SQL.AddParam("@size", txt_size_xk.Text)
+        SQL.AddParam("@size", lb_size_xk.Text)
         SQL.AddParam("@ngay", CDate(txt_ngayxuat.Text))
         SQL.AddParam("@lock", cb_lock_xk.Checked)
         SQL.ExecQuery("UPDATE UniForm_xuat SET ID_Un = @id, Name_Un = @ten, User_ID = @manv, User_Name = @tennv, Soluong = @soluong, Size = @size, Ngayxuat = @ngay, Lock = @lock WHERE ID_Xuat = @xuat ;")
@@ -318,22 +318,22 @@ Partial Public Class UniForm
 
 #Region "Hoàn trả"
     Private Sub btn_add_ht_Click(sender As Object, e As EventArgs) Handles btn_add_ht.Click
-        If Trim(txt_makho_ht.Text) = "" Or Trim(txt_soluong_ht.Text) = "" Or checkdate(txt_ngaytra.Text) = False Then
+        If Trim(txt_maxuat_ht.Text) = "" Or Trim(txt_soluong_ht.Text) = "" Or checkdate(txt_ngaytra.Text) = False Then
             MessageBox.Show("Vui lòng chọn lần xuất kho và nhập số lượng trả, ngày trả!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If
-        SQL.AddParam("@xuat", txt_makho_ht.Text)
+        SQL.AddParam("@xuat", txt_maxuat_ht.Text)
         SQL.ExecQuery("SELECT Lock FROM UniForm_xuat WHERE ID_Xuat = @xuat ;")
         If SQL.HasException(True) Then Exit Sub
         If daKhoa() Then Exit Sub
-        SQL.AddParam("@xuat", txt_makho_ht.Text)
+        SQL.AddParam("@xuat", txt_maxuat_ht.Text)
         SQL.AddParam("@ngay", CDate(txt_ngaytra.Text))
         SQL.AddParam("@mat", loclayso(txt_soluongmat_ht.Text))
         SQL.AddParam("@tien", loclayso(txt_tiendenbu_ht.Text))
         SQL.AddParam("@lock", cb_lock_ht.Checked)
         SQL.ExecQuery("UPDATE UniForm_xuat SET Refurn = true, Ngaytra = @ngay, Soluongmat = @mat, Tienmat = @tien, Lock = @lock WHERE ID_Xuat = @xuat ;")
         If SQL.HasException(True) Then Exit Sub
-        LogAdd(Userlogin, "Hoàn trả [" & txt_makho_ht.Text & "]: " & txt_tendp_ht.Text & " của [" & txt_manv_ht.Text & "] " & txt_tennv_ht.Text & ", mất " & loclayso(txt_soluongmat_ht.Text))
+        LogAdd(Userlogin, "Hoàn trả [" & txt_maxuat_ht.Text & "]: " & txt_tendp_ht.Text & " của [" & txt_manv_ht.Text & "] " & txt_tennv_ht.Text & ", mất " & loclayso(txt_soluongmat_ht.Text))
         MessageBox.Show("Đã hoàn trả thành công!", "THÔNG BÁO", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         khoitaohoantra()
     End Sub
@@ -437,16 +437,16 @@ Partial Public Class UniForm
     End Sub
 
     ''' <summary>
-    ''' Puts the size picked on the issue tab into txt_size_xk.
+    ''' Puts the size picked on the issue tab into lb_size_xk.
     ''' </summary>
     Private Sub Sizedp_xk()
-        If radio_free_xk.Checked = True Then txt_size_xk.Text = "Free Size"
-        If radio_s_xk.Checked = True Then txt_size_xk.Text = "S"
-        If radio_m_xk.Checked = True Then txt_size_xk.Text = "M"
-        If radio_l_xk.Checked = True Then txt_size_xk.Text = "L"
-        If radio_xl_xk.Checked = True Then txt_size_xk.Text = "XL"
-        If radio_xxl_xk.Checked = True Then txt_size_xk.Text = "XXL"
-        If radio_xxxl_xk.Checked = True Then txt_size_xk.Text = "XXXL"
+        If radio_free_xk.Checked = True Then lb_size_xk.Text = "Free Size"
+        If radio_s_xk.Checked = True Then lb_size_xk.Text = "S"
+        If radio_m_xk.Checked = True Then lb_size_xk.Text = "M"
+        If radio_l_xk.Checked = True Then lb_size_xk.Text = "L"
+        If radio_xl_xk.Checked = True Then lb_size_xk.Text = "XL"
+        If radio_xxl_xk.Checked = True Then lb_size_xk.Text = "XXL"
+        If radio_xxxl_xk.Checked = True Then lb_size_xk.Text = "XXXL"
     End Sub
 #End Region
 
@@ -470,7 +470,7 @@ Partial Public Class UniForm
         End If
     End Sub
 
-    Private Sub btn_lich_tv_Click(sender As Object, e As EventArgs) Handles btn_lich_tv.Click
+    Private Sub btn_lich_kb_Click(sender As Object, e As EventArgs) Handles btn_lich_kb.Click
         molich(1, txt_ngaykhaibao)
     End Sub
     Private Sub btn_lich_nk_Click(sender As Object, e As EventArgs) Handles btn_lich_nk.Click
@@ -541,22 +541,22 @@ Partial Public Class UniForm
 
 #Region "Số"
     Private Sub txt_dongia_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_dongia.KeyPress
-        Dim str As Integer = Asc(e.KeyChar)
-        e.Handled = Not (str >= 48 And str <= 57 Or str = 8 Or str = 46)
+        Dim maphim As Integer = Asc(e.KeyChar)
+        e.Handled = Not (maphim >= 48 And maphim <= 57 Or maphim = 8 Or maphim = 46)
     End Sub
 
     Private Sub txt_dongia_TextChanged(sender As Object, e As EventArgs) Handles txt_dongia.TextChanged
         If IsNumeric(txt_dongia.Text) Then
-            Dim str As Double = CDbl(txt_dongia.Text)
-            txt_dongia.Text = str.ToString("###,###,###")
+            Dim giatri As Double = CDbl(txt_dongia.Text)
+            txt_dongia.Text = giatri.ToString("###,###,###")
             txt_dongia.SelectionStart = txt_dongia.Text.Length
         End If
     End Sub
 
     Private Sub txt_dongia_ht_TextChanged(sender As Object, e As EventArgs) Handles txt_dongia_ht.TextChanged
         If IsNumeric(txt_dongia_ht.Text) Then
-            Dim str As Double = CDbl(txt_dongia_ht.Text)
-            txt_dongia_ht.Text = str.ToString("###,###,###")
+            Dim giatri As Double = CDbl(txt_dongia_ht.Text)
+            txt_dongia_ht.Text = giatri.ToString("###,###,###")
             txt_dongia_ht.SelectionStart = txt_dongia_ht.Text.Length
         End If
     End Sub
@@ -565,8 +565,8 @@ Partial Public Class UniForm
     ''' The quantity boxes take digits and backspace only.
     ''' </summary>
     Private Sub chiso(e As KeyPressEventArgs)
-        Dim str As Integer = Asc(e.KeyChar)
-        e.Handled = Not (str >= 48 And str <= 57 Or str = 8)
+        Dim maphim As Integer = Asc(e.KeyChar)
+        e.Handled = Not (maphim >= 48 And maphim <= 57 Or maphim = 8)
     End Sub
     Private Sub txt_soluong_nk_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_soluong_nk.KeyPress
         chiso(e)

@@ -13,7 +13,7 @@ Partial Public Class UniForm
     Friend WithEvents txt_soluongmat_ht As TextBox
     Friend WithEvents btn_mat As FontAwesome.Sharp.IconButton
     Friend WithEvents cb_lock_ht As CheckBox
-    Friend WithEvents txt_makho_ht As TextBox
+    Friend WithEvents txt_maxuat_ht As TextBox
     Friend WithEvents txt_tennv_ht As TextBox
     Friend WithEvents txt_manv_ht As TextBox
     Friend WithEvents lb_tennv_ht As Label
@@ -24,7 +24,7 @@ Partial Public Class UniForm
     ''' picked on another panel.
     ''' </summary>
     Friend WithEvents gr_size_ht As GroupBox
-    Friend WithEvents txt_size_ht As Label
+    Friend WithEvents lb_size_ht As Label
     Friend WithEvents radio_xxxl_ht As RadioButton
     Friend WithEvents radio_xxl_ht As RadioButton
     Friend WithEvents radio_xl_ht As RadioButton
@@ -42,7 +42,7 @@ Partial Public Class UniForm
     Friend WithEvents txt_tendp_ht As TextBox
     Friend WithEvents lb_tendp_ht As Label
     Friend WithEvents txt_madp_ht As TextBox
-    Friend WithEvents lb_makho_ht As Label
+    Friend WithEvents lb_maxuat_ht As Label
     Friend WithEvents gr_xuatkho As GroupBox
     Friend WithEvents lb_total_xk As Label
     Friend WithEvents lv_xk As ListView
@@ -57,25 +57,10 @@ Partial Public Class UniForm
     Friend WithEvents lv_timkiem As ListView
     Friend WithEvents btn_report As FontAwesome.Sharp.IconButton
 
-    ''' <summary>
-    ''' Declared without New, so this holds Nothing until something assigns it, and any member call
-    ''' before then throws a NullReferenceException.
-    ''' </summary>
     Private SQL As SQLControl = ModuleLogin.SQL
-    ''' <summary>
-    ''' All four share the String type from this single declaration and start as Nothing, so calling
-    ''' a String method on one before it is set throws.
-    ''' </summary>
     Private selectnhanvien, soluongcongty, soluongkhoi, soluongbophan As String
-    ''' <summary>
-    ''' Integer fields start at 0 with no explicit initialiser, as do the next two.
-    ''' </summary>
-    Private stt As Integer
+    Private trangthaicay As Integer
     Private SelectID As Integer
     Private IDCalary As Integer
-    ''' <summary>
-    ''' Public so code outside this form can set it before the form uses it; an Integer that is
-    ''' never set reads as 0, so 0 must be a value the reader of this field can handle.
-    ''' </summary>
     Public TypeReport As Integer
 End Class

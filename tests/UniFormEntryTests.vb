@@ -127,7 +127,7 @@ Public Class UniFormEntryTests
         f.btn_nhapkho.PerformClick()
         Dim ma = f.txt_makho.Text
         BamVao(f.lv_id, 0, "DP007")
-        Assert.Equal({"DP007", "Áo kho", "Cái", "M"}, {f.txt_madp_nk.Text, f.txt_tendp_nk.Text, f.lb_donvitinh_nk.Text, f.txt_size_nk.Text})
+        Assert.Equal({"DP007", "Áo kho", "Cái", "M"}, {f.txt_madp_nk.Text, f.txt_tendp_nk.Text, f.lb_donvitinh_nk.Text, f.lb_size_nk.Text})
         f.txt_soluong_nk.Text = "20"
         Using hop As New MsgBoxes
             f.btn_add_nk.PerformClick()
@@ -151,7 +151,7 @@ Public Class UniFormEntryTests
             f.tv_ds.SelectedNode = TatCa(f.tv_ds.Nodes).Single(Function(n) n.Text = "91001 - Đỗ Văn Giang")
         End Using
         BamVao(f.lv_id, 0, "DP007")
-        Assert.Equal({"91001", "Đỗ Văn Giang", "DP007", "M"}, {f.txt_manv_xk.Text, f.txt_tennv_xk.Text, f.txt_madp_xk.Text, f.txt_size_xk.Text})
+        Assert.Equal({"91001", "Đỗ Văn Giang", "DP007", "M"}, {f.txt_manv_xk.Text, f.txt_tennv_xk.Text, f.txt_madp_xk.Text, f.lb_size_xk.Text})
         Using hop As New MsgBoxes
             f.txt_soluong_xk.Text = "3"
             f.btn_add_xk.PerformClick()
@@ -172,7 +172,7 @@ Public Class UniFormEntryTests
         f.btn_xuatkho.PerformClick()
         Assert.True(f.lv_xk.Visible)
         BamVao(f.lv_xk, 7, Thang & "X901")
-        Assert.Equal({Thang & "X901", "DP007", "91001", "Đỗ Văn Giang", "3", "M"}, {f.txt_maxuat.Text, f.txt_madp_xk.Text, f.txt_manv_xk.Text, f.txt_tennv_xk.Text, f.txt_soluong_xk.Text, f.txt_size_xk.Text})
+        Assert.Equal({Thang & "X901", "DP007", "91001", "Đỗ Văn Giang", "3", "M"}, {f.txt_maxuat.Text, f.txt_madp_xk.Text, f.txt_manv_xk.Text, f.txt_tennv_xk.Text, f.txt_soluong_xk.Text, f.lb_size_xk.Text})
         f.txt_soluong_xk.Text = "5"
         Using hop As New MsgBoxes
             f.btn_save_xk.PerformClick()
@@ -191,7 +191,7 @@ Public Class UniFormEntryTests
         f.btn_hoantra.PerformClick()
         Assert.Equal({"DP007", "Áo kho", "M", "20", "3", "17"}, Ton(f, "DP007"))
         BamVao(f.lv_xk, 7, Thang & "X901")
-        Assert.Equal({Thang & "X901", "91001", "3", "150.000", "M"}, {f.txt_makho_ht.Text, f.txt_manv_ht.Text, f.txt_soluongmuon_ht.Text, f.txt_dongia_ht.Text, f.txt_size_ht.Text})
+        Assert.Equal({Thang & "X901", "91001", "3", "150.000", "M"}, {f.txt_maxuat_ht.Text, f.txt_manv_ht.Text, f.txt_soluongmuon_ht.Text, f.txt_dongia_ht.Text, f.lb_size_ht.Text})
         f.txt_soluong_ht.Text = "2"
         f.btn_mat.PerformClick()
         Assert.Equal({"1", "150.000"}, {f.txt_soluongmat_ht.Text, f.txt_tiendenbu_ht.Text})

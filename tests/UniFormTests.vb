@@ -92,7 +92,7 @@ Public Class UniFormTests
     End Sub
 
     <Fact>
-    Public Sub TickedEmployeesGoIntoTheListAndButton1ListsThem()
+    Public Sub TickedEmployeesGoIntoTheListAndTheListButtonShowsThem()
         Dim f = MoManHinh()
         Dim ct = Nut(f.tv_ds, "] " & CongTy)
         Dim resort = ct.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text.StartsWith("Khối Resort"))
@@ -101,7 +101,7 @@ Public Class UniFormTests
         resort.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text.StartsWith("Lễ tân")).Checked = False
         Assert.Equal({"90003 - Lê Văn Cường"}, f.lv_ds.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         Using hop As New MsgBoxes
-            f.Button1.PerformClick()
+            f.btn_dschon.PerformClick()
             Assert.Equal({"90003 - Lê Văn Cường"}, hop.Texts.ToArray())
         End Using
     End Sub
@@ -195,13 +195,13 @@ Public Class UniFormTests
             Assert.Equal("Đã chọn mã xuất kho: " & Thang & "X007", hop.LastText())
         End Using
         Assert.Equal({Thang & "X007", "TD002", "Quần thử", "2", "Cái", "L"},
-                     {f.txt_makho_ht.Text, f.txt_madp_ht.Text, f.txt_tendp_ht.Text, f.txt_soluongmuon_ht.Text, f.lb_donvimuon_ht.Text, f.txt_size_ht.Text})
+                     {f.txt_maxuat_ht.Text, f.txt_madp_ht.Text, f.txt_tendp_ht.Text, f.txt_soluongmuon_ht.Text, f.lb_donvimuon_ht.Text, f.lb_size_ht.Text})
         Assert.True(f.radio_l_ht.Checked)
         Using hop As New MsgBoxes
             BamVao(f.lv_ht, 7, Thang & "X002")
         End Using
         Assert.Equal({"90002", "Trần Thị Bình", "TD001", "3", "M"},
-                     {f.txt_manv_ht.Text, f.txt_tennv_ht.Text, f.txt_madp_ht.Text, f.txt_soluongmuon_ht.Text, f.txt_size_ht.Text})
+                     {f.txt_manv_ht.Text, f.txt_tennv_ht.Text, f.txt_madp_ht.Text, f.txt_soluongmuon_ht.Text, f.lb_size_ht.Text})
     End Sub
 
     <Fact>
