@@ -13,8 +13,8 @@ Public Class NewUserTests
     End Sub
 
     ''' <summary>Picks an entry of a list as the user does.</summary>
-    Private Shared Sub Chon(cb As ComboBox, mục As String)
-        cb.SelectedIndex = cb.FindStringExact(mục)
+    Private Shared Sub Chon(cb As ComboBox, muc As String)
+        cb.SelectedIndex = cb.FindStringExact(muc)
     End Sub
 
     ''' <summary>Types into a list's box as the user does: on Mono a key press drops its selection.</summary>

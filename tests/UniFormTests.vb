@@ -61,8 +61,8 @@ Public Class UniFormTests
         Return f
     End Function
 
-    Private Shared Function Nut(tv As TreeView, batdau As String) As TreeNode
-        Return tv.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text.EndsWith(batdau))
+    Private Shared Function Nut(tv As TreeView, duoi As String) As TreeNode
+        Return tv.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text.EndsWith(duoi))
     End Function
 
     Private Shared Function Dong(lv As ListView, cot As Integer, giatri As String) As String()
