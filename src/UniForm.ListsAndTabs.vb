@@ -336,8 +336,8 @@ Partial Public Class UniForm
         Next
     End Sub
     Private Sub btn_show_hide_Click(sender As Object, e As EventArgs) Handles btn_show_hide.Click
-        ' trangthaicay 0 means the tree is collapsed. Each click flips between expanding and collapsing and
-        ' swaps the button icon.
+        ' trangthaicay 0 means the tree is collapsed. Each click flips between expanding and
+        ' collapsing and swaps the button icon.
         If trangthaicay = 0 Then
             tv_ds.ExpandAll()
             trangthaicay = 1

@@ -2,9 +2,9 @@ Imports System.IO.Compression
 Imports System.Reflection
 
 ''' <summary>
-''' The staff screen as cPanel opens it: the two staff lists and the name search
-''' in List_Find, the return of a resigned employee, the next contract and decision numbers, and
-''' the import of positions from an Excel file. Codes 94xxx belong to these tests.
+''' The staff screen as cPanel opens it: the two staff lists and the name search in List_Find, the
+''' return of a resigned employee, the next contract and decision numbers, and the import of
+''' positions from an Excel file. Codes 94xxx belong to these tests.
 ''' </summary>
 Public Class NewUserListsAndImportTests
     Inherits ProgramTest
