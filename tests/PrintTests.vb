@@ -6,6 +6,7 @@ Imports Word = Microsoft.Office.Interop.Word
 ''' </summary>
 Public Class PrintTests
     Inherits ProgramTest
+    Implements IDisposable
 
     Private Const Ten As String = "Lê Thị Hoa"
 
@@ -63,6 +64,12 @@ Public Class PrintTests
             Return hop.LastText()
         End Using
     End Function
+
+    ''' <summary>Print and NewUser close after each test, so a later test opens them afresh.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Forms.Print.Hide()
+        Dong()
+    End Sub
 
     Private Shared Function DuongDan(nam As Integer, thang As Integer, ten As String) As String
         Return IO.Path.Combine(Application.StartupPath, "Export", CStr(nam), CStr(thang), ten & "_" & PrintTests.Ten)
